@@ -1,0 +1,50 @@
+Imports System.Data
+Imports System.Data.OleDb
+Imports MCTLMMM
+Module DatenBank
+    Public SPSTRING As String
+
+    Public Sub ErgebSchreiben(auto As Boolean)
+
+        ' The run is written first because every result row is written with R, which carries the
+        ' returned RunID.
+        R.RunID = MCTLMMM.DB.RunSchreiben(con, g, R)
+        Dim mt As Integer = g.maxtest
+        ' Steps are numbered from 1, and maxtest may not exceed 200.
+        For i = 1 To mt
+            Takt(i).OC_Comp = ""
+            Takt(i).SC_Comp = ""
+            Takt(i).Load_Comp = ""
+            MCTLMMM.DB.ResultSchreiben(con, Takt(i), i, g, R, False)
+        Next
+        If auto = False Then
+            MsgBox(GetLingu("diedaten"))
+        End If
+
+    End Sub
+    Public Sub DBauf()
+        MCTLMMM.DB.DS = New DataSet
+        ' g.AktKonf must be 0 to 3.
+        MCTLMMM.DB.DAtest = New OleDbDataAdapter("SELECT * FROM tblVoltechtestid", MTrafo.ConStr(g.AktKonf))
+        MCTLMMM.DB.DAtest.Fill(MCTLMMM.DB.DS, "DT_tblVoltechtestid")
+        MCTLMMM.DB.CBTest = New OleDbCommandBuilder(MCTLMMM.DB.DAtest)
+        ' The table lookup falls back to case-insensitive matching, so this finds
+        ' "DT_tblVoltechtestid".
+        MCTLMMM.DB.DTTest = MCTLMMM.DB.DS.Tables("DT_tblVoltechTestID")
+        MCTLMMM.DB.DAUnit = New OleDbDataAdapter("SELECT * FROM tblVoltechATUnitID", MTrafo.ConStr(g.AktKonf))
+        MCTLMMM.DB.DAUnit.Fill(MCTLMMM.DB.DS, "DT_tblVoltechATUnitID")
+        MCTLMMM.DB.CBUnit = New OleDbCommandBuilder(MCTLMMM.DB.DAUnit)
+        MCTLMMM.DB.DTUnit = MCTLMMM.DB.DS.Tables("DT_tblVoltechATUnitID")
+        ' ErgebSchreiben writes through this connection, so DBauf must run first.
+        con = New OleDbConnection()
+        con.ConnectionString = ConStr(g.AktKonf)
+        con.Open()
+
+    End Sub
+    Public Sub DBZu()
+
+
+    End Sub
+    Public con As OleDbConnection
+
+End Module

@@ -1,0 +1,4 @@
+Partial Class FrLMSerie
+    Inherits System.Windows.Forms.Form
+
+End Class
