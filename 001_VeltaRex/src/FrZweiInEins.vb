@@ -506,14 +506,14 @@ Public Class FrZweiInEins
         If Not hv Then
             Takt(Z).MinLimit = MT.StringToSingle(CStr(DGVPara("CMin", dgp).Value))
             Takt(Z).MaxLimit = MT.StringToSingle(CStr(DGVPara("CMax", dgp).Value))
-            Takt(Z).Test = CStr(DGVPara("CPara", dgp).Value)
+            Takt(Z).Mnemonic = CStr(DGVPara("CPara", dgp).Value)
         Else
             Takt(Z).MinLimit = MT.StringToSingle(CStr(DGHV("CMin", dgp).Value))
             Takt(Z).MaxLimit = MT.StringToSingle(CStr(DGHV("CMax", dgp).Value))
-            Takt(Z).Test = CStr(DGHV("CPara", dgp).Value)
+            Takt(Z).Mnemonic = CStr(DGHV("CPara", dgp).Value)
         End If
 
-        Takt(Z).Eh = HolEinheit(Takt(Z).Test)
+        Takt(Z).Eh = HolEinheit(Takt(Z).Mnemonic)
         Takt(Z).Checktyp = "abs"
 
     End Sub

@@ -13,6 +13,7 @@ Module MTrafo
     Public Rd As MTrafodll.MTrafo.readings
     Public Takt(200) As MTrafodll.MTrafo.Test
     Public ConStr(3) As String
+    Public BatchV(100), OperatorV(100), FixtureV(100) As String
     ''' <summary>
     ''' Only IDs with exactly two dashes are shortened: the first part minus its first character,
     ''' plus the third part. For example, "X12-34-56" gives "1256". Any other ID comes back

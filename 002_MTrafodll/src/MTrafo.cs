@@ -55,6 +55,7 @@ namespace MTrafodll
             public string SC_Comp;
             public string Load_Comp;
             public string TestStatus;
+            public string Eh;
         }
 
         public struct allgemein
@@ -104,6 +105,12 @@ namespace MTrafodll
             public bool Aktiv;
             public int MZähler;
             public bool DBAktiv;
+            public string Dropbox;
+            public string DatFileName;
+            public string FileArt;
+            public string AutoSaveOption;
+            public string Failbeepfile;
+            public int FailBeepOn;
         }
 
         public struct grafwert
@@ -286,7 +293,7 @@ namespace MTrafodll
         /// is Eh with the chosen prefix. For example, T = 0.0047 with Eh "V" gives Faktor 1000, WEh
         /// "mV" and the text "4.700 mV".
         /// </summary>
-        public string Wandlex(float T, string Eh, ref string WEh, ref double Faktor, bool NurMW)
+        public string Wandlex(float T, string Eh, ref string WEh, ref double Faktor, bool NurMW = false)
         {
             string functionReturnValue;
             var X = T;
@@ -359,6 +366,16 @@ namespace MTrafodll
             if (!NurMW)
                 functionReturnValue = functionReturnValue + WEh;
             return functionReturnValue;
+        }
+
+        /// <summary>
+        /// Reads a number whether its decimal mark is a dot or a comma; text that is no number gives 0.
+        /// </summary>
+        public float StringToSingle(string t)
+        {
+            float Wert;
+            float.TryParse((t ?? "").Trim().Replace(",", "."), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out Wert);
+            return Wert;
         }
 
         /// <summary>
