@@ -263,17 +263,16 @@ Public Class FrZweiInEins
                     DGHV.Item("CHVVolt", DGHVPos).Value = speicher(2)
                     DGHV.Item("CHVFreq", DGHVPos).Value = speicher(3)
                     DGHV.Item("CHVMax", DGHVPos).Value = speicher(4)
-                    ' DataGridView column lookup by name ignores case, so "ChvMin" finds CHVMin.
-                    DGHV.Item("ChvMin", DGHVPos).Value = speicher(5)
-                    DGHV.Item("Chvramp", DGHVPos).Value = speicher(6)
-                    DGHV.Item("Chvhaltezeit", DGHVPos).Value = speicher(7)
-                    DGHV.Item("ChvArc", DGHVPos).Value = speicher(10)
-                    DGHV.Item("Chvoffsr", DGHVPos).Value = speicher(11)
-                    DGHV.Item("Chvoffsi", DGHVPos).Value = speicher(12)
-                    DGHV.Item("Chvopen", DGHVPos).Value = speicher(13)  ''''Offen          
-                    DGHV.Item("Chvdly", DGHVPos).Value = speicher(14)  ''''Delay
+                    DGHV.Item("CHVMin", DGHVPos).Value = speicher(5)
+                    DGHV.Item("CHVRamp", DGHVPos).Value = speicher(6)
+                    DGHV.Item("CHVHaltezeit", DGHVPos).Value = speicher(7)
+                    DGHV.Item("CHVArc", DGHVPos).Value = speicher(10)
+                    DGHV.Item("CHVOffsr", DGHVPos).Value = speicher(11)
+                    DGHV.Item("CHVOffsi", DGHVPos).Value = speicher(12)
+                    DGHV.Item("CHVOpen", DGHVPos).Value = speicher(13)  ''''Offen          
+                    DGHV.Item("CHVDLY", DGHVPos).Value = speicher(14)  ''''Delay
                     TaktZ += 1
-                    DGtotakt(TaktZ, DG1Pos, False)
+                    DGtotakt(TaktZ, DGHVPos, True)
                     DGHV.Refresh()
                 End If
             Next
@@ -303,9 +302,9 @@ Public Class FrZweiInEins
 
             DGVPara.RowCount += 1
             DG1Pos = DGVPara.RowCount - 1
-            DGVPara.Item("CWind", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CSEC", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("CPara", DG1Pos).Value = "Short"
+            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DG1Pos).Value = "Short"
             TaktZ += 1
             DGtotakt(TaktZ, DG1Pos, False)
         Next
@@ -331,13 +330,13 @@ Public Class FrZweiInEins
 
             sss = ss(0).Split(","c)
 
-            DGVPara.Item("CWind", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CSEC", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("CPara", DG1Pos).Value = sss(2) ''''Para
+            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DG1Pos).Value = sss(2) ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = sss(3) ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = sss(4) ''''Volt
-            DGVPara.Item("CMax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("CMin", DG1Pos).Value = sss(6) ''''Min
+            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
             TaktZ += 1
             DGtotakt(TaktZ, DG1Pos, False)
 
@@ -360,21 +359,21 @@ Public Class FrZweiInEins
             DG1Pos = DGVPara.RowCount - 1
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
-            DGVPara.Item("CWind", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CSEC", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("CPara", DG1Pos).Value = "C"  ''''Para
+            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DG1Pos).Value = "C"  ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
             DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standart
             DGVPara.Item("CPrit", DG1Pos).Value = "" ''''Primäturns
-            DGVPara.Item("CPOL", DG1Pos).Value = "" ''''Polarität
-            DGVPara.Item("CMax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("CMin", DG1Pos).Value = sss(6) ''''Min
+            DGVPara.Item("CPol", DG1Pos).Value = "" ''''Polarität
+            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
             DGVPara.Item("CRate", DG1Pos).Value = sss(7) ''''Halten
-            DGVPara.Item("Cdly", DG1Pos).Value = sss(8) ''''Pre DLY
-            DGVPara.Item("CPinp", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinm", DG1Pos).Value = ss(2)
-            DGVPara.Item("Cshort1", DG1Pos).Value = ss(3)
+            DGVPara.Item("CDLY", DG1Pos).Value = sss(8) ''''Pre DLY
+            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
+            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
+            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
             DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
             TaktZ += 1
             DGtotakt(TaktZ, DG1Pos, False)
@@ -402,21 +401,21 @@ Public Class FrZweiInEins
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
 
-            DGVPara.Item("CWind", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("Csec", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("CPara", DG1Pos).Value = sss(7) ''''Para
+            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DG1Pos).Value = sss(7) ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
             DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standart
             DGVPara.Item("CPrit", DG1Pos).Value = sss(8) ''''Primäturns
-            DGVPara.Item("CPOL", DG1Pos).Value = sss(9) ''''Polarität
-            DGVPara.Item("CMax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("CMin", DG1Pos).Value = sss(6) ''''Min
+            DGVPara.Item("CPol", DG1Pos).Value = sss(9) ''''Polarität
+            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
             DGVPara.Item("CRate", DG1Pos).Value = sss(10) ''''Halten
-            DGVPara.Item("Cdly", DG1Pos).Value = sss(5) ''''Pre DLY
-            DGVPara.Item("CPinp", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinm", DG1Pos).Value = ss(2)
-            DGVPara.Item("Cshort1", DG1Pos).Value = ss(3)
+            DGVPara.Item("CDLY", DG1Pos).Value = sss(5) ''''Pre DLY
+            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
+            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
+            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
             DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
             TaktZ += 1
             DGtotakt(TaktZ, DG1Pos, False)
@@ -441,19 +440,19 @@ Public Class FrZweiInEins
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
 
-            DGVPara.Item("CWind", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CPara", DG1Pos).Value = sss(1) ''''Para
+            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("Cpara", DG1Pos).Value = sss(1) ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
             DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standart
-            DGVPara.Item("CMax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("CMin", DG1Pos).Value = sss(6) ''''Min
+            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
             DGVPara.Item("CRate", DG1Pos).Value = sss(7) ''''Halten
             DGVPara.Item("CBias", DG1Pos).Value = sss(8) ''''Bias
-            DGVPara.Item("Cdly", DG1Pos).Value = sss(9) ''''Pre DLY
-            DGVPara.Item("CPinp", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinm", DG1Pos).Value = ss(2)
-            DGVPara.Item("Cshort1", DG1Pos).Value = ss(3)
+            DGVPara.Item("CDLY", DG1Pos).Value = sss(9) ''''Pre DLY
+            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
+            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
+            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
             DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
             TaktZ += 1
             DGtotakt(TaktZ, DG1Pos, False)
@@ -478,18 +477,18 @@ Public Class FrZweiInEins
             DG1Pos = DGVPara.RowCount - 1
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
-            DGVPara.Item("CWind", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CPara", DG1Pos).Value = "RDC" ''''Para
+            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("Cpara", DG1Pos).Value = "RDC" ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = "" ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = "" ''''Volt
             DGVPara.Item("CStd", DG1Pos).Value = sss(1) ''''Standart
-            DGVPara.Item("CMax", DG1Pos).Value = sss(2) ''''Max
-            DGVPara.Item("CMin", DG1Pos).Value = sss(3) ''''Min
+            DGVPara.Item("Cmax", DG1Pos).Value = sss(2) ''''Max
+            DGVPara.Item("Cmin", DG1Pos).Value = sss(3) ''''Min
             DGVPara.Item("CRate", DG1Pos).Value = sss(4) ''''Halten
-            DGVPara.Item("Cdly", DG1Pos).Value = sss(5) ''''Pre DLY
-            DGVPara.Item("CPinp", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinm", DG1Pos).Value = ss(2)
-            DGVPara.Item("Cshort1", DG1Pos).Value = ss(3)
+            DGVPara.Item("CDLY", DG1Pos).Value = sss(5) ''''Pre DLY
+            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
+            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
+            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
             DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
             TaktZ += 1
             DGtotakt(TaktZ, DG1Pos, False)
@@ -504,13 +503,13 @@ Public Class FrZweiInEins
     ''' </summary>
     Private Sub DGtotakt(Z As Integer, dgp As Integer, hv As Boolean)
         If Not hv Then
-            Takt(Z).MinLimit = MT.StringToSingle(CStr(DGVPara("CMin", dgp).Value))
-            Takt(Z).MaxLimit = MT.StringToSingle(CStr(DGVPara("CMax", dgp).Value))
-            Takt(Z).Mnemonic = CStr(DGVPara("CPara", dgp).Value)
+            Takt(Z).MinLimit = MT.StringToSingle(CStr(DGVPara("Cmin", dgp).Value))
+            Takt(Z).MaxLimit = MT.StringToSingle(CStr(DGVPara("Cmax", dgp).Value))
+            Takt(Z).Mnemonic = CStr(DGVPara("Cpara", dgp).Value)
         Else
-            Takt(Z).MinLimit = MT.StringToSingle(CStr(DGHV("CMin", dgp).Value))
-            Takt(Z).MaxLimit = MT.StringToSingle(CStr(DGHV("CMax", dgp).Value))
-            Takt(Z).Mnemonic = CStr(DGHV("CPara", dgp).Value)
+            Takt(Z).MinLimit = MT.StringToSingle(CStr(DGHV("CHVMin", dgp).Value))
+            Takt(Z).MaxLimit = MT.StringToSingle(CStr(DGHV("CHVMax", dgp).Value))
+            Takt(Z).Mnemonic = CStr(DGHV("CHVPara", dgp).Value)
         End If
 
         Takt(Z).Eh = HolEinheit(Takt(Z).Mnemonic)
@@ -583,8 +582,7 @@ Public Class FrZweiInEins
     End Sub
 
     ''' <summary>
-    ''' The chosen path goes to ZinE.PFile and My.Settings. The INI entry that Load reads is written
-    ''' only when Pladen runs.
+    ''' The chosen path goes to ZinE.PFile, My.Settings and the INI entry that Load reads.
     ''' </summary>
     Private Sub TBTestfile_Click(sender As Object, e As EventArgs) Handles BTTestfile.Click
         Dim Wählen As New OpenFileDialog
@@ -597,12 +595,12 @@ Public Class FrZweiInEins
         Wählen = Nothing
         My.Settings.PFile = ZinE.PFile
         My.Settings.Save()
+        IniDatei.WriteStringIni("2in1", "Testfile", TBTestfile.Text, A.IniDatei)
 
     End Sub
 
     ''' <summary>
-    ''' The path goes to ZinE.Dfile and My.Settings. The INI entry is written only when TSBStart or
-    ''' TSBErgebLaden loads the file.
+    ''' The path goes to ZinE.Dfile, My.Settings and the INI entry that Load reads.
     ''' </summary>
     Private Sub BTErgebfile_Click(sender As Object, e As EventArgs) Handles BTErgebfile.Click
 
@@ -616,6 +614,7 @@ Public Class FrZweiInEins
         ZinE.Dfile = Wählen.FileName
         My.Settings.DFile = ZinE.Dfile
         My.Settings.Save()
+        IniDatei.WriteStringIni("2in1", "Datafile", TBErgebfile.Text, A.IniDatei)
         Wählen = Nothing
     End Sub
 
@@ -701,7 +700,7 @@ Public Class FrZweiInEins
                 Case 10
                 Case Else
 
-                    DGErgeb.Item("Cnr", i - 8).Value = speicher(0)
+                    DGErgeb.Item("CNR", i - 1).Value = speicher(0)
                     R.ResultNr = CLng(speicher(0))
                     DGErgeb.Item("CPass", i - 1).Value = speicher(2)
                     R.Pass = speicher(2)
@@ -784,7 +783,7 @@ Public Class FrZweiInEins
             Else
                 DGErgeb.RowCount += 1
                 j = DGErgeb.RowCount - 1
-                DGErgeb.Item("Cnr", j).Value = speicher(0)
+                DGErgeb.Item("CNR", j).Value = speicher(0)
                 DGErgeb.Item("CPass", j).Value = speicher(2)
                 DGErgeb.Item("CDate", j).Value = speicher(3)
                 DGErgeb.Item("CTime", j).Value = speicher(4)
@@ -987,7 +986,7 @@ Public Class FrZweiInEins
 
     ''' <summary>
     ''' Compares program and results by header text. Each DGVPara row's columns 0 and 2 are joined,
-    ''' stripped of spaces, upper-cased and matched against the DGErgeb header at index 4 + 3·i;
+    ''' stripped of spaces, upper-cased and matched against the DGErgeb header at index 4 + i;
     ''' e.g. "P1" and "LS" give "P1LS", which matches the header "P1 LS". The first mismatch marks
     ''' the result unequal. If the row-count condition fails, nothing is compared and the equal
     ''' state is shown.
@@ -1003,13 +1002,13 @@ Public Class FrZweiInEins
             For i = 0 To DGVPara.RowCount - 1
                 s1 = DGVPara(0, i).Value & "   " & DGVPara(2, i).Value
                 s1 = s1.Replace(" ", "").ToUpper
-                s2 = DGErgeb.Columns(4 + (i * 3)).HeaderText.Replace(" ", "").ToUpper
+                s2 = DGErgeb.Columns(4 + i).HeaderText.Replace(" ", "").ToUpper
                 If s1 <> s2 Then
                     vergleich = True
                     Exit For
                 End If
 
-                If DGVPara("CMin", i).Value <> DGErgeb(4 + i, 1).Value Then
+                If DGVPara("Cmin", i).Value <> DGErgeb(4 + i, 1).Value Then
                 End If
             Next
         End If
@@ -1096,11 +1095,11 @@ Public Class FrZweiInEins
             speicher(0) = speicher(0).Replace("[", "")
             If i = 1 Then DGErgeb(0, ausw).Value = s(0)
 
-            DGErgeb.Item("CWIND", ausw).Value = speicher(0)
+            DGErgeb.Item("CWind", ausw).Value = speicher(0)
             DGErgeb.Item("CFunc", ausw).Value = speicher(1)
             DGErgeb.Item("CValue", ausw).Value = speicher(2).Replace(".", ",")
-            DGErgeb.Item("CEh", ausw).Value = speicher(3)
-            DGErgeb.Item("CPasS", ausw).Value = speicher(5)
+            DGErgeb.Item("CEH", ausw).Value = speicher(3)
+            DGErgeb.Item("CPass", ausw).Value = speicher(5)
         Next
     End Sub
 

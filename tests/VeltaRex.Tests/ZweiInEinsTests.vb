@@ -1,0 +1,129 @@
+''' <summary>
+''' The offline 2in1 window FrZweiInEins, driven through its controls on files made here.
+''' </summary>
+Public Class ZweiInEinsTests
+    Const Programm As String = "Unit:T100" & vbCrLf & "n2" & vbCrLf & "n3" & vbCrLf & "n4" & vbCrLf &
+        "para:RDC,TURN,CAP,ACX,BAL,SHOR" & vbCrLf & "n6" & vbCrLf &
+        "RDCtotal=1" & vbCrLf & "P1,1.5,2.0,1.0,0.5,0.1;1;2;OFF;0" & vbCrLf &
+        "TURNtotal=1" & vbCrLf & "P1,S1,1000,1,10,11,9,TURN,100,+,0.5;1;3;OFF;0" & vbCrLf &
+        "******" & vbCrLf & "1,ACW,1500,50,5,0.1,1,2,1,3,0,0,0,0,0" & vbCrLf
+
+    Const Ergebnisse As String = "Nr,x,Pass,Date,Time,P1 RDC,a,b,P1 TURN,a,b" & vbCrLf &
+        "HV,6265" & vbCrLf & "TT,7631" & vbCrLf & "SW,1.0" & vbCrLf & "ID,T100" & vbCrLf & "FX,F1" & vbCrLf &
+        "OP,Max" & vbCrLf & "BA,B1" & vbCrLf & "WA,x" & vbCrLf &
+        "Min,,,,,1.0,,,9,," & vbCrLf & "Max,,,,,2.0,,,11,," & vbCrLf &
+        "1,,PASS,01.01.2026,10:00:00,1.5,,,10,," & vbCrLf &
+        "2,,FAIL,01.01.2026,10:01:00,2.5,,,10,," & vbCrLf &
+        "3,,pass,01.01.2026,10:02:00,1.2,,,10,," & vbCrLf
+
+    Private ReadOnly Ordner As String = NeueIni()
+
+    Private Function Datei(Name As String, Inhalt As String) As String
+        Dim Pfad As String = IO.Path.Combine(Ordner, Name)
+        IO.File.WriteAllText(Pfad, Inhalt)
+        Return Pfad
+    End Function
+
+    Private Function Fenster() As FrZweiInEins
+        Dim f As New FrZweiInEins
+        f.Show()
+        Return f
+    End Function
+
+    <Fact>
+    Sub Listen_Ports_und_Baudraten_kommen_beim_naechsten_Start_wieder()
+        MTrafo.BatchV = New String(100) {}
+        MTrafo.BatchV(0) = "B7" : MTrafo.BatchV(1) = "B8" : MTrafo.BatchV(2) = ""
+        MCTLMMM.Batch = "B8"
+        Dim f = Fenster()
+        Assert.Equal({"B7", "B8", ""}, f.CBBatch.Items.Cast(Of String).ToArray())
+        Assert.Equal("B8", f.CBBatch.Text)
+        Assert.Equal("115200", f.CBBoud626x.Text)
+        f.CBBoud626x.SelectedItem = "19200"
+        f.CBBoud7631.SelectedItem = "9600"
+        f.Close()
+
+        f = Fenster()
+        Assert.Equal("19200", f.CBBoud626x.Text)
+        Assert.Equal("9600", f.CBBoud7631.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub Dateiwahl_bleibt_fuer_den_naechsten_Start()
+        Dim Prog As String = Datei("T100.2i1", Programm)
+        Dim Erg As String = Datei("T100.csv", Ergebnisse)
+        Dim f = Fenster()
+        Beantworten(Sub() f.BTTestfile.PerformClick(), Prog)
+        Beantworten(Sub() f.BTErgebfile.PerformClick(), Erg)
+        Assert.Equal(Prog, ZinE.PFile)
+        f.Close()
+
+        f = Fenster()
+        Assert.Equal(Prog, f.TBTestfile.Text)
+        Assert.Equal(Erg, f.TBErgebfile.Text)
+        f.Close()
+    End Sub
+
+    Private Function MitProgramm() As FrZweiInEins
+        IniDatei.WriteStringIni("2in1", "Testfile", Datei("T100.2i1", Programm), A.IniDatei)
+        Dim f = Fenster()
+        f.TSBPLaden.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Sub Pruefprogramm_fuellt_Tabellen_und_Grenzen()
+        Dim f = MitProgramm()
+        Assert.EndsWith("T100", f.TBTransid.Text)
+        Assert.Equal(2, f.DGVPara.RowCount)
+        Assert.Equal("P1", f.DGVPara("CPrim", 0).Value)
+        Assert.Equal("TURN", f.DGVPara("Cpara", 1).Value)
+        Assert.Equal("100", f.DGVPara("CPrit", 1).Value)
+        Assert.Equal(1, f.DGHV.RowCount)
+        Assert.Equal("ACW", f.DGHV("CHVPara", 0).Value)
+        Assert.Equal({"RDC", "TURN", "ACW"}, {Takt(1).Mnemonic, Takt(2).Mnemonic, Takt(3).Mnemonic})
+        Assert.Equal({1.0, 2.0, 9.0, 11.0, 0.1F, 5.0}, {Takt(1).MinLimit, Takt(1).MaxLimit, Takt(2).MinLimit, Takt(2).MaxLimit, Takt(3).MinLimit, Takt(3).MaxLimit})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub Ergebnisdatei_zeigt_Pass_und_Fail()
+        IniDatei.WriteStringIni("2in1", "Datafile", Datei("T100.csv", Ergebnisse), A.IniDatei)
+        Dim f = Fenster()
+        f.TSBErgebLaden.PerformClick()
+        Assert.Equal(3, f.DGErgeb.RowCount)
+        Assert.Equal("P1 TURN", f.DGErgeb.Columns("CMW1").HeaderText)
+        Assert.Equal("2.5", f.DGErgeb("CMW0", 1).Value)
+        Assert.Equal({"3", "2", "1", CStr(Math.Round(200 / 3, 2)), CStr(Math.Round(100 / 3, 2))},
+                     {f.LBAnz.Text, f.LBAnzPass.Text, f.LBAnzFail.Text, f.LBAnzPassP.Text, f.LBAnzFailP.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub Vergleich_von_Programm_und_Ergebnissen()
+        IniDatei.WriteStringIni("2in1", "Datafile", Datei("T100.csv", Ergebnisse), A.IniDatei)
+        Dim f = MitProgramm()
+        f.TSBErgebLaden.PerformClick()
+        f.TSBVergleich.PerformClick()
+        Assert.Equal("Gleich <>", f.TSBV.Text)
+
+        f.DGVPara("Cpara", 1).Value = "LS"
+        f.TSBVergleich.PerformClick()
+        Assert.Equal("Ungleich <>", f.TSBV.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub Testdatei_wird_Zeile_fuer_Zeile_gezeigt()
+        Dim Test As String = Datei("binterm.txt", "T100;[P1],LS,1.234,mH,x,PASS;[S1],RDC,0.5,Ohm,x,FAIL" & vbCrLf &
+                                                  "T101;[P1],LS,1.5,mH,x,PASS" & vbCrLf)
+        Dim f = Fenster()
+        Dim Meldungen = Beantworten(Sub() f.ToolStripButton1.PerformClick(), Test)
+        Assert.Equal({"Taste", "Taste"}, Meldungen)
+        Assert.Equal({"T101", "P1", "LS", "1,5", "mH", "PASS"},
+                     {f.DGErgeb(0, 0).Value, f.DGErgeb("CWind", 0).Value, f.DGErgeb("CFunc", 0).Value,
+                      f.DGErgeb("CValue", 0).Value, f.DGErgeb("CEH", 0).Value, f.DGErgeb("CPass", 0).Value})
+        f.Close()
+    End Sub
+End Class
