@@ -134,8 +134,7 @@ Partial Public Class FRCT3010
         Else
             My.Computer.FileSystem.CreateDirectory(Folder)
 
-            ' Windows file names ignore case, so this is the same file later read as "batch.txt".
-            My.Computer.FileSystem.WriteAllText(Folder + "\BATCH.txt", "", False)
+            My.Computer.FileSystem.WriteAllText(Folder + "\batch.txt", "", False)
             My.Computer.FileSystem.WriteAllText(Folder + "\Fixture.txt", "", False)
 
             My.Computer.FileSystem.WriteAllText(Folder + "\Operator.txt", "", False)

@@ -35,7 +35,7 @@ Partial Public Class FRCT3010
                 Takt(x).Mnemonic = DGLim.Item(2, k).Value
                 Takt(x).Standard = DGLim.Item(4, k).Value
                 Standard = Takt(x).Standard
-                Takt(k).Checktyp = DGLim.Item(7, k).Value
+                Takt(x).Checktyp = DGLim.Item(7, k).Value
                 ' A "%" in the check type column makes both limits relative to the standard. With
                 ' standard 10, max 5 and min -5, the limits are 10.5 and 9.5. The min entry must
                 ' be negative to fall below the standard.
@@ -64,8 +64,6 @@ Partial Public Class FRCT3010
                         Takt(x).Checktyp = "NO"
                     End If
                 End If
-
-                Takt(x).Checktyp = Takt(k).Checktyp
 
                 ' The database returns the ID, which replaces the TestID read from the grid.
                 If A.DBAktiv Then
@@ -166,22 +164,20 @@ Partial Public Class FRCT3010
             End If
 
         End With
-        ' In Visual Basic the loop bound is read once at the start, so setting Adresse2 inside the
-        ' loop does not change how many grids are filled.
         For Adss = 1 To Adresse2
             Select Case Adss
                 Case 1
                     Grid = DG1
-                    Adresse = 0 : Adresse2 = 1
+                    Adresse = 0
                 Case 2
                     Grid = DG2
-                    Adresse = 1 : Adresse2 = 2
+                    Adresse = 1
                 Case 3
                     If Adresse2 = 4 Then Grid = DG3A Else Grid = DG3
-                    Adresse = 2 : Adresse2 = 3
+                    Adresse = 2
                 Case 4
                     Grid = DG4
-                    Adresse = 0 : Adresse2 = 1
+                    Adresse = 3
                 Case Else
                     Grid = DG1
             End Select

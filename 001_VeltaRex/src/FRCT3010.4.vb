@@ -430,7 +430,7 @@ naechsteDC:
             If Takt(TaktNr).Result > Takt(TaktNr).MinLimit Then
                 If Takt(TaktNr).Result < Takt(TaktNr).MaxLimit Then
                     RT = "PASS"
-                    Takt(TaktNr).PassFail = 0
+                    Takt(TaktNr).PassFail = True
                 End If
             End If
         End If

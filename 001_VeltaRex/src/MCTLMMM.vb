@@ -49,6 +49,13 @@ Module MCTLMMM
         End Try
     End Function
 
+    ''' <summary>
+    ''' A query to the LM meter (SerialPort2, or TCP when CP(1) is LAN).
+    ''' </summary>
+    Public Function Abfragen(T As String) As String
+        Return Abfragen(SerialPort2, T)
+    End Function
+
     Public Sub Schreiben(T As String)
         If CP(1).Lan Then
             MTrafo.TCPSchreiben(T, CP(1))

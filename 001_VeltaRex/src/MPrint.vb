@@ -52,6 +52,7 @@ Module MPrint
 
     Sub Lesmaske(ByVal filename As String, ByVal e As Printing.PrintPageEventArgs)
         Dim z As mk2
+        If P.v Is Nothing Then ReDim P.v(9)
 
         Dim x, y As Single
         If My.Computer.FileSystem.FileExists(filename) = False Then
@@ -87,9 +88,8 @@ Module MPrint
                             ' "#3" gives index 3.
                             Dim k As Integer = z.Befehl.Substring(1)
                             If IsNumeric(z.argument) Then
-                                ' P.v has to provide index 9, because it is not sized in this
-                                ' module. X and Y store the current cursor. Any other non-numeric
-                                ' argument leaves the slot unchanged.
+                                ' X and Y store the current cursor. Any other non-numeric argument
+                                ' leaves the slot unchanged.
                                 P.v(k) = CSng(z.argument)
                             Else
                                 If z.argument.ToUpper = "Y" Then
