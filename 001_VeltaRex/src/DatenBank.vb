@@ -1,5 +1,5 @@
 Imports System.Data
-Imports System.Data.OleDb
+Imports OleDbStandIn
 Imports MCTLMMM
 Module DatenBank
     Public SPSTRING As String
@@ -40,6 +40,18 @@ Module DatenBank
         con.ConnectionString = ConStr(g.AktKonf)
         con.Open()
 
+    End Sub
+    ''' <summary>
+    ''' Makes the new database file of the connection string with the tables of Schema.sql, which
+    ''' lies beside the program.
+    ''' </summary>
+    Public Sub DateiAnlegen(Verbindung As String)
+        Dim neu As New OleDbConnection With {.ConnectionString = Verbindung}
+        neu.Open()
+        Using befehl As New OleDbCommand(IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location), "Schema.sql")), neu)
+            befehl.ExecuteNonQuery()
+        End Using
+        neu.Close()
     End Sub
     Public Sub DBZu()
 

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDbStandIn
 Imports ADODB
 Imports MSDASC
 
@@ -260,6 +260,8 @@ Public Class FRVerbindung
             DBDatei = Application.CommonAppDataPath
         End If
         OpenFileDialog1.FileName = DBDatei
+        ' A name that does not exist yet makes a new database file.
+        OpenFileDialog1.CheckFileExists = False
         ' Cancel or an empty name leaves ConStr and the INI file unchanged.
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then
             Exit Sub
@@ -288,7 +290,7 @@ Public Class FRVerbindung
         End If
         WriteStringIni("allg", "constr" & g.AktKonf, ConStr(g.AktKonf), A.IniDatei)
         On Error Resume Next
-
+        If Not IO.File.Exists(DBDatei) Then DatenBank.DateiAnlegen(ConStr(g.AktKonf))
         On Error GoTo 0
         ' Any error while redisplaying jumps to err_, and End there terminates the whole
         ' application.
@@ -326,11 +328,13 @@ err_:
     End Sub
 
     ''' <summary>
-    ''' Expects ADOcon to be open already. Close and Open reconnect with its existing connection
-    ''' string.
+    ''' Connects ADOcon to the active setup's server. Close and Open reconnect with the same
+    ''' connection string.
     ''' </summary>
     Private Sub ErstelleMysqlDB(dbname As String)
         Try
+            ADOcon.ConnectionString = ConStr(g.AktKonf)
+            ADOcon.Open()
             ' Backticks are doubled inside the quoted name, so a`b becomes `a``b`.
             Dim dbnameSql As String = "`" & Replace(dbname, "`", "``") & "`"
             ADOcon.Execute("CREATE DATABASE " & dbnameSql & " ;")
@@ -368,9 +372,11 @@ err_:
 
     ''' <summary>
     ''' Unlike the MySQL version, there is no Try here, so errors reach the click handler. ADOcon
-    ''' must already be open.
+    ''' connects to the active setup's server.
     ''' </summary>
     Private Sub ErstelleSQLDB(dbname As String)
+        ADOcon.ConnectionString = ConStr(g.AktKonf)
+        ADOcon.Open()
         ' Closing brackets are doubled inside the quoted name, so a]b becomes [a]]b].
         Dim dbnameSql As String = "[" & Replace(dbname, "]", "]]") & "]"
         ADOcon.Execute("CREATE DATABASE " & dbnameSql & ";")

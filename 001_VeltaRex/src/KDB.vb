@@ -1,5 +1,5 @@
 Imports System.Data
-Imports System.Data.OleDb
+Imports OleDbStandIn
 
 Namespace Global.TalsavexDBDll
 
@@ -93,12 +93,12 @@ Namespace Global.TalsavexDBDll
         End Function
 
         ''' <summary>
-        ''' Runs the command with the values as "?" parameters, in order.
+        ''' Runs the command with the values as "?" parameters, in order; an unset value is NULL.
         ''' </summary>
         Private Sub Ausführen(con As OleDbConnection, sql As String, ParamArray werte() As Object)
             Using befehl As New OleDbCommand(sql, con)
                 For Each w In werte
-                    befehl.Parameters.AddWithValue("?", w)
+                    befehl.Parameters.AddWithValue("?", If(w, DBNull.Value))
                 Next
                 befehl.ExecuteNonQuery()
             End Using

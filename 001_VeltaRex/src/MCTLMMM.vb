@@ -148,6 +148,7 @@ Module MCTLMMM
             frmRegister.ShowDialog()
             LizenzPrüfen()
         End If
+        If A.DBAktiv Then vbzkauto = True : FRVerbindung.ShowDialog()
 
         Select Case If(Args.Length > 0, Args(0), "")
             Case "2in1"

@@ -1,7 +1,7 @@
 Imports System.Data.Common
 Imports SecurityAPI
 Imports System.IO.Ports
-Imports System.Data.OleDb
+Imports OleDbStandIn
 Imports MTrafodll
 Imports TeeChart
 Imports System.Threading
