@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Answers the modal windows that a handler opens, as a user would: a timer on the UI thread
 ''' closes each message box (keeping its text) and fills each file dialog with a file name and
-''' presses its Open button.
+''' presses its Open button; an input window (InputBox, a plain Form) gets the text and its OK.
 ''' </summary>
 Module Dialoge
     Function Beantworten(Aktion As Action, Optional Datei As String = "") As List(Of String)
@@ -13,6 +13,9 @@ Module Dialoge
                     If f.GetType().Name.Contains("MessageBox") Then
                         Meldungen.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                         f.Close()
+                    ElseIf f.GetType() Is GetType(Form) Then
+                        f.Controls.OfType(Of TextBox).First().Text = Datei
+                        CType(f.AcceptButton, Button).PerformClick()
                     ElseIf f.GetType().Namespace = "System.Windows.Forms" Then
                         Dim Alle = Steuerelemente(f)
                         Alle.Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Datei
