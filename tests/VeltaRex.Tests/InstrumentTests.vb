@@ -64,7 +64,7 @@ Public Class InstrumentTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each p In Prozesse
+        For Each p As Process In Prozesse
             If Not p.HasExited Then p.Kill()
             p.WaitForExit()
         Next
@@ -118,7 +118,7 @@ Public Class InstrumentTests
 
         Assert.Empty(Beantworten(Sub() f.BTConnect.PerformClick()))
         Assert.True(SpinWait.SpinUntil(Function() Befehle626x.Contains("*IDN?") And Befehle7631.Contains("*IDN?"), 2000))
-        For Each Feld In {"RS626x", "RS7631"}
+        For Each Feld As String In {"RS626x", "RS7631"}
             Dim Port As SerialPort = f.GetType().GetField(Feld, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
             Assert.Equal(0, Port.BytesToRead)
             Port.Close()
