@@ -54,9 +54,9 @@ Partial Public Class FrLMSerie
 
         Dim Gerstr() As String
 
-        ' Needs at least two comma-separated fields. For example, a second field of CT1010 sets
-        ' the device code 1030.
-        Gerstr = MTrafo.A.Gerät.Split(","c)
+        ' A second field of CT1010 sets the device code 1030; without a device string the type
+        ' stays empty.
+        Gerstr = (MTrafo.A.Gerät & ",").Split(","c)
         MTrafo.g.UnitTyp = Gerstr(1)
 
         If MTrafo.g.UnitTyp = "CT1010" Then
@@ -125,7 +125,7 @@ Partial Public Class FrLMSerie
 
             ' For a device string containing "-XXX-", loading ends here with the lists filled but
             ' the port not opened.
-            If MTrafo.A.Gerät.Contains("-XXX-") Then Exit Sub
+            If InStr(MTrafo.A.Gerät, "-XXX-") > 0 Then Exit Sub
 
             Try
                 MCTLMMM.SerialPort2.Open()
@@ -150,6 +150,9 @@ Partial Public Class FrLMSerie
 
         End If
 
+        ' The meter on CP(1) identifies itself; without an answer A.Gerät stays as it was.
+        Antwort = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "*IDN?")
+        If Antwort.Contains(",") Then MTrafo.A.Gerät = Antwort
 
         ' Without an identification string, the settings dialog is opened through its click
         ' handler and loading stops.

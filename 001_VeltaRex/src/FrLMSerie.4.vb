@@ -222,9 +222,9 @@ Partial Public Class FrLMSerie
             Case Else
                 MsgBox("Gerät:  " & MLMSerie.LMT.Gerät & " nicht bekannt")
         End Select
-        ' A timeout is returned as the text "Timeout" before MZähler is incremented, so the
-        ' counter only counts answered measurements.
-        If EW = "Timeout" Then EineMessung = EW : Exit Function
+        ' A timeout, or no answer at all (an unknown device code, a failed TCP query), is returned
+        ' before MZähler is incremented, so the counter only counts answered measurements.
+        If EW = "" Or EW = "Timeout" Then EineMessung = EW : Exit Function
         MTrafo.A.MZähler += 1
         W = MTrafo.A.MZähler & ";" & TimeOfDay.ToLongTimeString() & ";"
 

@@ -304,8 +304,8 @@ Partial Public Class FrLMSerie
             Takt(2).TestID = MCTLMMM.DB.TestSchreiben(DatenBank.con, Takt(2), 2, g)
             'Temperature nur einmal Schreiben
             If g.Anzahl > 2 Then
-                Takt(2).TestID = MCTLMMM.DB.TestSchreiben(DatenBank.con, Takt(2), 3, g)
-                Takt(3).TestID = MCTLMMM.DB.TestSchreiben(DatenBank.con, Takt(3), 4, g)
+                Takt(3).TestID = MCTLMMM.DB.TestSchreiben(DatenBank.con, Takt(3), 3, g)
+                Takt(4).TestID = MCTLMMM.DB.TestSchreiben(DatenBank.con, Takt(4), 4, g)
             End If
         End If
         ' The flag is set right before the check, so the write preparation always runs once this
@@ -371,7 +371,7 @@ Partial Public Class FrLMSerie
         End Select
     End Sub
 
-    Private Sub TCHMT1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCHMT1.Click
+    Private Sub TCHMT1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCHMT1.Click, TCH1.Click
 
     End Sub
 
@@ -445,7 +445,7 @@ Partial Public Class FrLMSerie
 
     End Sub
 
-    Private Sub TableLayoutPanel6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles TableLayoutPanel6.Paint
+    Private Sub TableLayoutPanel6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles TableLayoutPanel6.Paint, TableLayoutPanel5.Paint
 
     End Sub
 
