@@ -639,7 +639,6 @@ Partial Public Class FrLMSerie
         Me.TBMEAS.Controls.Add(Me.CBFunk)
         Me.TBMEAS.Controls.Add(Me.Label37)
         Me.TBMEAS.Controls.Add(Me.CBfreq)
-        Me.TBMEAS.Controls.Add(Me.CBFEH)
         Me.TBMEAS.Controls.Add(Me.Label38)
         Me.TBMEAS.Controls.Add(Me.CBLevel)
         Me.TBMEAS.Controls.Add(Me.CBLevelEH)
@@ -942,29 +941,20 @@ Partial Public Class FrLMSerie
         Me.CBfreq.Name = "CBfreq"
         Me.CBfreq.TabIndex = 4
         '
-        'CBFEH
-        '
-        Me.CBFEH.Location = New System.Drawing.Point(242, 282)
-        Me.CBFEH.Size = New System.Drawing.Size(60, 22)
-        Me.CBFEH.Items.AddRange(New Object() {"Hz", "kHz", "MHz"})
-        Me.CBFEH.Text = "Hz"
-        Me.CBFEH.Name = "CBFEH"
-        Me.CBFEH.TabIndex = 5
-        '
         'Label38
         '
         Me.Label38.AutoSize = True
         Me.Label38.Location = New System.Drawing.Point(6, 314)
         Me.Label38.Text = "Level"
         Me.Label38.Name = "Label38"
-        Me.Label38.TabIndex = 6
+        Me.Label38.TabIndex = 5
         '
         'CBLevel
         '
         Me.CBLevel.Location = New System.Drawing.Point(106, 310)
         Me.CBLevel.Size = New System.Drawing.Size(130, 22)
         Me.CBLevel.Name = "CBLevel"
-        Me.CBLevel.TabIndex = 7
+        Me.CBLevel.TabIndex = 6
         '
         'CBLevelEH
         '
@@ -973,7 +963,7 @@ Partial Public Class FrLMSerie
         Me.CBLevelEH.Items.AddRange(New Object() {"V", "mV"})
         Me.CBLevelEH.Text = "V"
         Me.CBLevelEH.Name = "CBLevelEH"
-        Me.CBLevelEH.TabIndex = 8
+        Me.CBLevelEH.TabIndex = 7
         '
         'Label39
         '
@@ -981,7 +971,7 @@ Partial Public Class FrLMSerie
         Me.Label39.Location = New System.Drawing.Point(6, 342)
         Me.Label39.Text = "Bereich"
         Me.Label39.Name = "Label39"
-        Me.Label39.TabIndex = 9
+        Me.Label39.TabIndex = 8
         '
         'CBRange
         '
@@ -989,7 +979,7 @@ Partial Public Class FrLMSerie
         Me.CBRange.Size = New System.Drawing.Size(130, 22)
         Me.CBRange.Items.AddRange(New Object() {"AUTO", "10", "100", "1000", "10000", "100000"})
         Me.CBRange.Name = "CBRange"
-        Me.CBRange.TabIndex = 10
+        Me.CBRange.TabIndex = 9
         '
         'LBBias
         '
@@ -997,7 +987,7 @@ Partial Public Class FrLMSerie
         Me.LBBias.Location = New System.Drawing.Point(6, 370)
         Me.LBBias.Text = "Bias"
         Me.LBBias.Name = "LBBias"
-        Me.LBBias.TabIndex = 11
+        Me.LBBias.TabIndex = 10
         '
         'CBBias
         '
@@ -1005,7 +995,7 @@ Partial Public Class FrLMSerie
         Me.CBBias.Size = New System.Drawing.Size(130, 22)
         Me.CBBias.Items.AddRange(New Object() {"OFF", "ON"})
         Me.CBBias.Name = "CBBias"
-        Me.CBBias.TabIndex = 12
+        Me.CBBias.TabIndex = 11
         '
         'Label41
         '
@@ -1013,7 +1003,7 @@ Partial Public Class FrLMSerie
         Me.Label41.Location = New System.Drawing.Point(6, 398)
         Me.Label41.Text = "Speed"
         Me.Label41.Name = "Label41"
-        Me.Label41.TabIndex = 13
+        Me.Label41.TabIndex = 12
         '
         'CBSpeed
         '
@@ -1021,7 +1011,7 @@ Partial Public Class FrLMSerie
         Me.CBSpeed.Size = New System.Drawing.Size(130, 22)
         Me.CBSpeed.Items.AddRange(New Object() {"FAST", "MED", "SLOW"})
         Me.CBSpeed.Name = "CBSpeed"
-        Me.CBSpeed.TabIndex = 14
+        Me.CBSpeed.TabIndex = 13
         '
         'Label14
         '
@@ -1029,14 +1019,14 @@ Partial Public Class FrLMSerie
         Me.Label14.Location = New System.Drawing.Point(6, 426)
         Me.Label14.Text = "Anzeige"
         Me.Label14.Name = "Label14"
-        Me.Label14.TabIndex = 15
+        Me.Label14.TabIndex = 14
         '
         'CBDisp
         '
         Me.CBDisp.Location = New System.Drawing.Point(106, 422)
         Me.CBDisp.Size = New System.Drawing.Size(130, 22)
         Me.CBDisp.Name = "CBDisp"
-        Me.CBDisp.TabIndex = 16
+        Me.CBDisp.TabIndex = 15
         '
         'Label61
         '
@@ -1044,7 +1034,7 @@ Partial Public Class FrLMSerie
         Me.Label61.Location = New System.Drawing.Point(6, 454)
         Me.Label61.Text = "Komparator"
         Me.Label61.Name = "Label61"
-        Me.Label61.TabIndex = 17
+        Me.Label61.TabIndex = 16
         '
         'CBComp
         '
@@ -1052,7 +1042,7 @@ Partial Public Class FrLMSerie
         Me.CBComp.Size = New System.Drawing.Size(130, 22)
         Me.CBComp.Items.AddRange(New Object() {"OFF", "ON"})
         Me.CBComp.Name = "CBComp"
-        Me.CBComp.TabIndex = 18
+        Me.CBComp.TabIndex = 17
         '
         'Label55
         '
@@ -1060,7 +1050,7 @@ Partial Public Class FrLMSerie
         Me.Label55.Location = New System.Drawing.Point(6, 482)
         Me.Label55.Text = "Komp.-Modus"
         Me.Label55.Name = "Label55"
-        Me.Label55.TabIndex = 19
+        Me.Label55.TabIndex = 18
         '
         'CBCompMode
         '
@@ -1068,7 +1058,7 @@ Partial Public Class FrLMSerie
         Me.CBCompMode.Size = New System.Drawing.Size(130, 22)
         Me.CBCompMode.Items.AddRange(New Object() {"ABS", "PCT", "DEV", "DEVP"})
         Me.CBCompMode.Name = "CBCompMode"
-        Me.CBCompMode.TabIndex = 20
+        Me.CBCompMode.TabIndex = 19
         '
         'Label1
         '
@@ -1076,7 +1066,7 @@ Partial Public Class FrLMSerie
         Me.Label1.Location = New System.Drawing.Point(306, 258)
         Me.Label1.Text = "V-Monitor"
         Me.Label1.Name = "Label1"
-        Me.Label1.TabIndex = 21
+        Me.Label1.TabIndex = 20
         '
         'CBVM
         '
@@ -1084,7 +1074,7 @@ Partial Public Class FrLMSerie
         Me.CBVM.Size = New System.Drawing.Size(130, 22)
         Me.CBVM.Items.AddRange(New Object() {"OFF", "ON"})
         Me.CBVM.Name = "CBVM"
-        Me.CBVM.TabIndex = 22
+        Me.CBVM.TabIndex = 21
         '
         'Label2
         '
@@ -1092,7 +1082,7 @@ Partial Public Class FrLMSerie
         Me.Label2.Location = New System.Drawing.Point(306, 286)
         Me.Label2.Text = "I-Monitor"
         Me.Label2.Name = "Label2"
-        Me.Label2.TabIndex = 23
+        Me.Label2.TabIndex = 22
         '
         'CBIM
         '
@@ -1100,7 +1090,7 @@ Partial Public Class FrLMSerie
         Me.CBIM.Size = New System.Drawing.Size(130, 22)
         Me.CBIM.Items.AddRange(New Object() {"OFF", "ON"})
         Me.CBIM.Name = "CBIM"
-        Me.CBIM.TabIndex = 24
+        Me.CBIM.TabIndex = 23
         '
         'Label3
         '
@@ -1108,7 +1098,7 @@ Partial Public Class FrLMSerie
         Me.Label3.Location = New System.Drawing.Point(306, 314)
         Me.Label3.Text = "Korr. Open"
         Me.Label3.Name = "Label3"
-        Me.Label3.TabIndex = 25
+        Me.Label3.TabIndex = 24
         '
         'CBCorrOpen
         '
@@ -1116,7 +1106,7 @@ Partial Public Class FrLMSerie
         Me.CBCorrOpen.Size = New System.Drawing.Size(130, 22)
         Me.CBCorrOpen.Items.AddRange(New Object() {"OFF", "ON"})
         Me.CBCorrOpen.Name = "CBCorrOpen"
-        Me.CBCorrOpen.TabIndex = 26
+        Me.CBCorrOpen.TabIndex = 25
         '
         'Label11
         '
@@ -1124,7 +1114,7 @@ Partial Public Class FrLMSerie
         Me.Label11.Location = New System.Drawing.Point(306, 342)
         Me.Label11.Text = "Korr. Short"
         Me.Label11.Name = "Label11"
-        Me.Label11.TabIndex = 27
+        Me.Label11.TabIndex = 26
         '
         'CBCorrShort
         '
@@ -1132,7 +1122,7 @@ Partial Public Class FrLMSerie
         Me.CBCorrShort.Size = New System.Drawing.Size(130, 22)
         Me.CBCorrShort.Items.AddRange(New Object() {"OFF", "ON"})
         Me.CBCorrShort.Name = "CBCorrShort"
-        Me.CBCorrShort.TabIndex = 28
+        Me.CBCorrShort.TabIndex = 27
         '
         'Label5
         '
@@ -1140,7 +1130,7 @@ Partial Public Class FrLMSerie
         Me.Label5.Location = New System.Drawing.Point(306, 370)
         Me.Label5.Text = "Gerät"
         Me.Label5.Name = "Label5"
-        Me.Label5.TabIndex = 29
+        Me.Label5.TabIndex = 28
         '
         'TBGerät
         '
@@ -1148,7 +1138,7 @@ Partial Public Class FrLMSerie
         Me.TBGerät.Size = New System.Drawing.Size(130, 22)
         Me.TBGerät.ReadOnly = True
         Me.TBGerät.Name = "TBGerät"
-        Me.TBGerät.TabIndex = 30
+        Me.TBGerät.TabIndex = 29
         '
         'Label4
         '
@@ -1156,14 +1146,14 @@ Partial Public Class FrLMSerie
         Me.Label4.Location = New System.Drawing.Point(306, 398)
         Me.Label4.Text = "Teil"
         Me.Label4.Name = "Label4"
-        Me.Label4.TabIndex = 31
+        Me.Label4.TabIndex = 30
         '
         'TBPart
         '
         Me.TBPart.Location = New System.Drawing.Point(406, 394)
         Me.TBPart.Size = New System.Drawing.Size(130, 22)
         Me.TBPart.Name = "TBPart"
-        Me.TBPart.TabIndex = 32
+        Me.TBPart.TabIndex = 31
         '
         'Label25
         '
@@ -1171,14 +1161,14 @@ Partial Public Class FrLMSerie
         Me.Label25.Location = New System.Drawing.Point(306, 426)
         Me.Label25.Text = "Auftrag"
         Me.Label25.Name = "Label25"
-        Me.Label25.TabIndex = 33
+        Me.Label25.TabIndex = 32
         '
         'CBBatch
         '
         Me.CBBatch.Location = New System.Drawing.Point(406, 422)
         Me.CBBatch.Size = New System.Drawing.Size(130, 22)
         Me.CBBatch.Name = "CBBatch"
-        Me.CBBatch.TabIndex = 34
+        Me.CBBatch.TabIndex = 33
         '
         'Label32
         '
@@ -1186,14 +1176,14 @@ Partial Public Class FrLMSerie
         Me.Label32.Location = New System.Drawing.Point(306, 454)
         Me.Label32.Text = "Prüfer"
         Me.Label32.Name = "Label32"
-        Me.Label32.TabIndex = 35
+        Me.Label32.TabIndex = 34
         '
         'CBOperator
         '
         Me.CBOperator.Location = New System.Drawing.Point(406, 450)
         Me.CBOperator.Size = New System.Drawing.Size(130, 22)
         Me.CBOperator.Name = "CBOperator"
-        Me.CBOperator.TabIndex = 36
+        Me.CBOperator.TabIndex = 35
         '
         'Label51
         '
@@ -1201,14 +1191,14 @@ Partial Public Class FrLMSerie
         Me.Label51.Location = New System.Drawing.Point(306, 482)
         Me.Label51.Text = "Fixture"
         Me.Label51.Name = "Label51"
-        Me.Label51.TabIndex = 37
+        Me.Label51.TabIndex = 36
         '
         'CBFixture
         '
         Me.CBFixture.Location = New System.Drawing.Point(406, 478)
         Me.CBFixture.Size = New System.Drawing.Size(130, 22)
         Me.CBFixture.Name = "CBFixture"
-        Me.CBFixture.TabIndex = 38
+        Me.CBFixture.TabIndex = 37
         '
         'Label7
         '
@@ -1216,26 +1206,26 @@ Partial Public Class FrLMSerie
         Me.Label7.Location = New System.Drawing.Point(306, 510)
         Me.Label7.Text = "Seriennr."
         Me.Label7.Name = "Label7"
-        Me.Label7.TabIndex = 39
+        Me.Label7.TabIndex = 38
         '
         'TBSerno
         '
         Me.TBSerno.Location = New System.Drawing.Point(406, 506)
         Me.TBSerno.Size = New System.Drawing.Size(130, 22)
         Me.TBSerno.Name = "TBSerno"
-        Me.TBSerno.TabIndex = 40
+        Me.TBSerno.TabIndex = 39
         '
         'TCH1
         '
         Me.TCH1.Location = New System.Drawing.Point(604, 56)
-        Me.TCH1.Size = New System.Drawing.Size(636, 320)
+        Me.TCH1.Size = New System.Drawing.Size(584, 320)
         Me.TCH1.Header.Lines = New String() {"LCR"}
         Me.TCH1.Series.Add(Me.LPrim)
         Me.TCH1.Series.Add(Me.LSec)
         Me.TCH1.Series.Add(Me.LW3)
         Me.TCH1.Series.Add(Me.LW4)
         Me.TCH1.Name = "TCH1"
-        Me.TCH1.TabIndex = 41
+        Me.TCH1.TabIndex = 40
         '
         'LPrim
         '
@@ -1253,12 +1243,12 @@ Partial Public Class FrLMSerie
         'DG1
         '
         Me.DG1.Location = New System.Drawing.Point(6, 540)
-        Me.DG1.Size = New System.Drawing.Size(1234, 170)
+        Me.DG1.Size = New System.Drawing.Size(1182, 176)
         Me.DG1.AllowUserToAddRows = False
         Me.DG1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.CSN, Me.CTime, Me.CR1, Me.CR2, Me.CR3, Me.CR4, Me.CPF})
         Me.DG1.Name = "DG1"
-        Me.DG1.TabIndex = 42
+        Me.DG1.TabIndex = 41
         '
         'Column1
         '
@@ -1304,7 +1294,7 @@ Partial Public Class FrLMSerie
         '
         Me.TSBTabelle.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBStart, Me.TSBStop, Me.TSBStatus, Me.ToolStripSeparator1, Me.TSBTrigger, Me.TSBZtrigger, Me.ToolStripLabel4, Me.tstbtcylus, Me.TSBschreiben, Me.TSLfilename})
         Me.TSBTabelle.Name = "TSBTabelle"
-        Me.TSBTabelle.TabIndex = 43
+        Me.TSBTabelle.TabIndex = 42
         '
         'TSBStart
         '
@@ -1365,7 +1355,7 @@ Partial Public Class FrLMSerie
         '
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MTrigger})
         Me.MenuStrip1.Name = "MenuStrip1"
-        Me.MenuStrip1.TabIndex = 44
+        Me.MenuStrip1.TabIndex = 43
         '
         'MTrigger
         '
@@ -2031,7 +2021,7 @@ Partial Public Class FrLMSerie
         'TCHMT1
         '
         Me.TCHMT1.Location = New System.Drawing.Point(752, 56)
-        Me.TCHMT1.Size = New System.Drawing.Size(488, 320)
+        Me.TCHMT1.Size = New System.Drawing.Size(436, 320)
         Me.TCHMT1.Header.Lines = New String() {"Microtest"}
         Me.TCHMT1.Series.Add(Me.LPrimMT)
         Me.TCHMT1.Series.Add(Me.LSecMT)
@@ -2056,7 +2046,7 @@ Partial Public Class FrLMSerie
         'DGMT1
         '
         Me.DGMT1.Location = New System.Drawing.Point(6, 540)
-        Me.DGMT1.Size = New System.Drawing.Size(1234, 170)
+        Me.DGMT1.Size = New System.Drawing.Size(1182, 176)
         Me.DGMT1.AllowUserToAddRows = False
         Me.DGMT1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGMT1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8})
@@ -3017,6 +3007,7 @@ Partial Public Class FrLMSerie
         Me.TableLayoutPanel2.Controls.Add(Me.CBsEnde, 1, 2)
         Me.TableLayoutPanel2.Controls.Add(Me.Label19, 0, 3)
         Me.TableLayoutPanel2.Controls.Add(Me.TBSSchritt, 1, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.CBFEH, 2, 3)
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(6, 32)
         Me.TableLayoutPanel2.Size = New System.Drawing.Size(420, 120)
         Me.TableLayoutPanel2.ColumnCount = 3
@@ -3085,6 +3076,13 @@ Partial Public Class FrLMSerie
         Me.TBSSchritt.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TBSSchritt.Name = "TBSSchritt"
         Me.TBSSchritt.TabIndex = 7
+        '
+        'CBFEH
+        '
+        Me.CBFEH.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CBFEH.Items.AddRange(New Object() {"%", "Hz", "kHz"})
+        Me.CBFEH.Name = "CBFEH"
+        Me.CBFEH.TabIndex = 8
         '
         'Label21
         '
@@ -3279,7 +3277,7 @@ Partial Public Class FrLMSerie
         'TCH2
         '
         Me.TCH2.Location = New System.Drawing.Point(436, 32)
-        Me.TCH2.Size = New System.Drawing.Size(804, 400)
+        Me.TCH2.Size = New System.Drawing.Size(752, 400)
         Me.TCH2.Header.Lines = New String() {"Sweep"}
         Me.TCH2.Series.Add(Me.LSprim)
         Me.TCH2.Series.Add(Me.LSSec)
@@ -3296,7 +3294,7 @@ Partial Public Class FrLMSerie
         'DG3
         '
         Me.DG3.Location = New System.Drawing.Point(436, 438)
-        Me.DG3.Size = New System.Drawing.Size(804, 272)
+        Me.DG3.Size = New System.Drawing.Size(752, 278)
         Me.DG3.AllowUserToAddRows = False
         Me.DG3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column15, Me.Column16, Me.Column17})
@@ -3576,7 +3574,7 @@ Partial Public Class FrLMSerie
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1260, 820)
+        Me.ClientSize = New System.Drawing.Size(1200, 800)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.ToolStrip1)

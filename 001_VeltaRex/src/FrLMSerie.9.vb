@@ -44,23 +44,35 @@ Partial Public Class FrLMSerie
         LMT.Funk = CBFunk.Text
     End Sub
 
-    Private Sub CBfreq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBfreq.SelectedIndexChanged, CBFEH.SelectedIndexChanged
+    Private Sub CBfreq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBfreq.SelectedIndexChanged
         If Gestartet Then FrequenzSenden()
     End Sub
 
-    Private Sub CBfreq_KeyDown(sender As Object, e As KeyEventArgs) Handles CBfreq.KeyDown, CBFEH.KeyDown
+    Private Sub CBfreq_KeyDown(sender As Object, e As KeyEventArgs) Handles CBfreq.KeyDown
         If Gestartet And e.KeyCode = Keys.Enter Then FrequenzSenden()
     End Sub
 
     ''' <summary>
-    ''' The number in CBfreq in the unit of CBFEH; a prefix in the text counts too ("1.000 k" and
-    ''' "Hz", or "1" and "kHz", both send FREQ 1000).
+    ''' The frequency in Hz, with a prefix in the text ("1000", "1.000 k" and "1 kHz" send FREQ 1000).
     ''' </summary>
     Private Sub FrequenzSenden()
         Dim eh As String = ""
-        Dim Wert As Single = MstrToSingle(CBfreq.Text, eh) * EH_to_Faktor(eh & CBFEH.Text)
+        Dim Wert As Single = MstrToSingle(CBfreq.Text, eh) * EH_to_Faktor(eh & "Hz")
         LMT.Freq = Wert.ToString(CultureInfo.InvariantCulture)
         Schreiben("FREQ " & LMT.Freq)
+    End Sub
+
+    ''' <summary>
+    ''' The unit of the sweep step, kept where Load restores it from.
+    ''' </summary>
+    Private Sub CBFEH_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBFEH.SelectedIndexChanged
+        If Not Gestartet Then Exit Sub
+        My.Settings.swstepeh = CBFEH.Text
+        My.Settings.Save()
+    End Sub
+
+    Private Sub CBFEH_KeyDown(sender As Object, e As KeyEventArgs) Handles CBFEH.KeyDown
+        If e.KeyCode = Keys.Enter Then CBFEH_SelectedIndexChanged(sender, e)
     End Sub
 
     Private Sub CBLevel_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBLevel.SelectedIndexChanged, CBLevelEH.SelectedIndexChanged
