@@ -258,13 +258,13 @@ Public Class FREinstell
     ''' <summary>
     ''' Serves both path buttons and tells them apart by the late-bound sender name. The chosen
     ''' folder is written to the INI file at once, so a later cancel does not undo it. The dialog
-    ''' result is not checked: for the MK3 path the old value is preset, so cancelling leaves it
-    ''' unchanged.
+    ''' result is not checked: the old value is preset, so cancelling leaves it unchanged.
     ''' </summary>
     Private Sub BTProgs_Click(sender As System.Object, e As System.EventArgs) Handles BTProgs.Click, BTMK3.Click
         Dim Dialog As New FolderBrowserDialog
         Dim OFD As New OpenFileDialog
         If sender.name = "BTProgs" Then
+            Dialog.SelectedPath = A.ProgPfad
             Dialog.ShowDialog()
             A.ProgPfad = Dialog.SelectedPath
             WriteStringIni("allgemein", "ProgPfad", A.ProgPfad, A.IniDatei)
@@ -464,10 +464,11 @@ Public Class FREinstell
 
     ''' <summary>
     ''' The chosen folder goes to A.Datapath and the INI file immediately, without waiting for
-    ''' apply.
+    ''' apply. The old folder is preset, so cancelling leaves it unchanged.
     ''' </summary>
     Private Sub BTDatapath_Click(sender As System.Object, e As System.EventArgs) Handles BTDatapath.Click
         Dim DBd As New FolderBrowserDialog
+        DBd.SelectedPath = A.Datapath
 
         DBd.ShowDialog()
 
@@ -484,7 +485,7 @@ Public Class FREinstell
     ''' Splits the chosen full path into folder and file name. For example, "D:\Messung\Serie.ktr"
     ''' gives the name "Serie.ktr" and then, after Replace and TrimEnd, the folder "D:\Messung". The
     ''' folder is written only when it differs from the stored Datapath, and the file name is always
-    ''' written.
+    ''' written. Cancelling changes nothing.
     ''' </summary>
     Private Sub BTDatafile_Click(sender As System.Object, e As System.EventArgs) Handles BTDatafile.Click
         Dim Sfd As New SaveFileDialog
@@ -493,12 +494,12 @@ Public Class FREinstell
 
         Sfd.InitialDirectory = A.Datapath
         Sfd.FileName = A.DatFileName
-        Sfd.ShowDialog()
+        If Sfd.ShowDialog() <> DialogResult.OK Then Exit Sub
         dpath = Sfd.FileName
-        Teile = dpath.Split("\")
+        Teile = dpath.Split(IO.Path.DirectorySeparatorChar)
         A.DatFileName = Teile(Teile.Length - 1)
         dpath = dpath.Replace(A.DatFileName, "")
-        dpath = dpath.TrimEnd("\")
+        dpath = dpath.TrimEnd(IO.Path.DirectorySeparatorChar)
         If dpath <> A.Datapath Then
             A.Datapath = dpath
             TBDatapath.Text = dpath
@@ -573,7 +574,7 @@ Public Class FREinstell
 
     ''' <summary>
     ''' Lets the operator pick a WAV file, starting in the data folder. The result only fills the
-    ''' text box and is saved as FailbeepFile on apply.
+    ''' text box and is saved as FailbeepFile on apply; cancelling changes nothing.
     ''' </summary>
     Private Sub BTFailbeep_Click(sender As Object, e As System.EventArgs) Handles BTFailbeep.Click
         Dim OFd As New OpenFileDialog
@@ -581,7 +582,7 @@ Public Class FREinstell
         OFd.InitialDirectory = A.Datapath
         OFd.Filter = "*.wav|*.wav"
         OFd.FileName = A.DatFileName
-        OFd.ShowDialog()
+        If OFd.ShowDialog() <> DialogResult.OK Then Exit Sub
         datei = OFd.FileName
         TBFailBeep.Text = datei
 

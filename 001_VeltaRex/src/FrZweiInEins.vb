@@ -131,7 +131,7 @@ Public Class FrZweiInEins
 
             ' The transformer ID is the file name without its last four characters, e.g.
             ' "C:\P\T100.2i1" gives "T100".
-            speicher = ZinE.PFile.Split("\")
+            speicher = ZinE.PFile.Split(IO.Path.DirectorySeparatorChar)
             TBTransid.Text = speicher(speicher.Length - 1)
             TBTransid.Text = TBTransid.Text.Substring(0, TBTransid.Text.Length - 4)
 

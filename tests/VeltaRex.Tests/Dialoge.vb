@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Answers the modal windows that a handler opens, as a user would: a timer on the UI thread
-''' closes each message box (keeping its text) and fills each file dialog with a file name and
-''' presses its Open button; an input window (InputBox, a plain Form) gets the text and its OK.
+''' closes each message box (keeping its text), fills each file dialog with Datei and presses its
+''' Open or Save button, accepts a folder dialog's preset folder, and cancels when Datei is Nothing;
+''' an input window (InputBox, a plain Form) gets the text and its OK.
 ''' </summary>
 Module Dialoge
     Function Beantworten(Aktion As Action, Optional Datei As String = "") As List(Of String)
@@ -18,8 +19,15 @@ Module Dialoge
                         CType(f.AcceptButton, Button).PerformClick()
                     ElseIf f.GetType().Namespace = "System.Windows.Forms" Then
                         Dim Alle = Steuerelemente(f)
-                        Alle.Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Datei
-                        Alle.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                        Dim Knopf As String = "Cancel"
+                        If Datei Is Nothing Then
+                        ElseIf Alle.OfType(Of TreeView).Any() Then
+                            Knopf = "OK"
+                        Else
+                            Alle.Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Datei
+                            Knopf = If(Alle.OfType(Of Button).Any(Function(b) b.Text.Replace("&", "") = "Open"), "Open", "Save")
+                        End If
+                        Alle.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = Knopf).PerformClick()
                     End If
                 Next
             End Sub

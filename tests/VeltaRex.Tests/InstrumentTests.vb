@@ -125,4 +125,17 @@ Public Class InstrumentTests
         Next
         f.Close()
     End Sub
+
+    <Fact>
+    Sub Porttest_der_Einstellungen_zeigt_die_Kennung()
+        Verbinden("/dev/ttyUSB1030", Messgerät("LM1030A"))
+        MCTLMMM.IniLesen()
+        Dim f As New FREinstell
+        f.Show()
+        f.CBLMCom.SelectedItem = "/dev/ttyUSB1030"
+        f.TabControl1.SelectedTab = f.TabPage1
+        Assert.Empty(Beantworten(Sub() f.TSBTest.PerformClick()))
+        Assert.Equal("TALSAVEX,LM1030A,Ver 1.2.0,AB12345CDEFGH", f.LBUnitLM.Text)
+        Beantworten(Sub() f.Close())
+    End Sub
 End Class
