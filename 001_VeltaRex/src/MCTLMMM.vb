@@ -160,6 +160,8 @@ Module MCTLMMM
         Select Case If(Args.Length > 0, Args(0), "")
             Case "2in1"
                 Application.Run(FrZweiInEins)
+            Case "CT"
+                Application.Run(FRCT3010)
         End Select
     End Sub
 End Module
