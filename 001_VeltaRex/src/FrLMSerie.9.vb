@@ -407,10 +407,12 @@ Partial Public Class FrLMSerie
     End Sub
 
     ''' <summary>
-    ''' The scanner of the multi-step list (MessenX, Messen) is opened on the port chosen.
+    ''' The scanner of the multi-step list (MessenX, Messen) is opened on the port chosen. Mono's
+    ''' ToolStripComboBox raises TextChanged only when Text is set, not on a choice from the list.
     ''' </summary>
-    Private Sub TSCScanner_TextChanged(sender As Object, e As EventArgs) Handles TSCScanner.TextChanged
+    Private Sub TSCScanner_TextChanged(sender As Object, e As EventArgs) Handles TSCScanner.TextChanged, TSCScanner.SelectedIndexChanged
         If SPScanner Is Nothing Or TSCScanner.Text = "" Then Exit Sub
+        If SPScanner.IsOpen And SPScanner.PortName = TSCScanner.Text Then Exit Sub
         SPScanner.Close()
         SPScanner.PortName = TSCScanner.Text
         Try

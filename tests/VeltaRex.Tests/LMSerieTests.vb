@@ -1,0 +1,252 @@
+Imports System.IO.Ports
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+
+''' <summary>
+''' The LCR-meter window FrLMSerie, driven through its controls against the instrument stand-in
+''' playing an LM meter (and a Microtest meter) over TCP.
+''' </summary>
+Public Class LMSerieTests
+    Implements IDisposable
+
+    ''' <summary>Bin 1 and bin 2 of the comparator; the three measurements fall in bin 1, bin 2 and none.</summary>
+    Const Eingabe As String = "Version=Ver 1.2.0" & vbLf & "UCID:Prod SnUm?=AB12345CDEFGH" & vbLf &
+        "TRIG:SOUR?=INT" & vbLf & "DISP:PAGE?=MEAS DISP" & vbLf & "FUNC:IMP?=LSRS" & vbLf & "FUNC:IMP:RANG?=100" & vbLf &
+        "FREQ?=1.00000E+3" & vbLf & "VOLT?=1.00000E+0" & vbLf & "APER?=MED,1" & vbLf & "TRIG:DEL?=0" & vbLf &
+        "CORR:OPEN:STAT?=0" & vbLf & "CORR:SHORT:STAT?=0" & vbLf & "FUNC:DEV1:REF?=0" & vbLf & "FUNC:DEV2:REF?=0" & vbLf &
+        "COMP:MODE?=ABS" & vbLf & "COMP:STAT?=ON" & vbLf & "BIAS:STAT?=OFF" & vbLf & "COMP:NOM?=1.00000E-3" & vbLf &
+        "COMP:BIN1?=9.90000E-4,1.01000E-3" & vbLf & "COMP:BIN2?=9.50000E-4,1.05000E-3" & vbLf & "COMP:SLIM?=0,1.00000E+1" & vbLf &
+        "FETC?=1.00213E-3,2.50210E+0" & vbLf & "FETC?=1.03000E-3,2.40000E+0" & vbLf & "FETC?=1.30000E-3,2.40000E+0" & vbLf
+
+    Const EingabeMT As String = "Version=V2.1" & vbLf & "UCID:Prod SnUm?=MT4711" & vbLf &
+        ":MEAS:AVER?=1" & vbLf & ":MEAS:TIME?=MED" & vbLf & ":MEAS:FREQ?=1.00000E+3" & vbLf & ":MEAS:VOLT?=1.00000E+0" & vbLf &
+        ":MEAS:TRIG:DEL?=0" & vbLf & ":MEAS:PARA?=LS,Q" & vbLf & ":MEAS:COMP:NOM?=1.00000E-3" & vbLf &
+        ":MEAS:COMP:LOW?=-5" & vbLf & ":MEAS:COMP:UPP?=5" & vbLf & ":MEAS:COMP:MODE?=PERC" & vbLf & ":MEAS:COMP:STAT?=ON" & vbLf
+
+    Private ReadOnly Ordner As String = NeueIni()
+    Private ReadOnly Prozesse As New List(Of Process)
+    Private ReadOnly Befehle As New List(Of String)
+    Private f As FrLMSerie
+
+    Private Sub Starten(Programm As String, Argumente As String, Zeilen As List(Of String))
+        Dim p As New Process With {.StartInfo = New ProcessStartInfo(Programm, Argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler p.OutputDataReceived,
+            Sub(s, e)
+                If e.Data Is Nothing Then Return
+                SyncLock Zeilen
+                    Zeilen.Add(e.Data)
+                End SyncLock
+            End Sub
+        p.Start()
+        p.BeginOutputReadLine()
+        Prozesse.Add(p)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the stand-in playing Modell on Text, points [LM] at it over TCP and opens the window,
+    ''' whose Load connects, identifies the meter and reads its settings.
+    ''' </summary>
+    Private Function Fenster(Modell As String, Optional Text As String = Eingabe) As List(Of String)
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim Port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Dim Datei As String = IO.Path.Combine(Ordner, "Eingabe.txt")
+        IO.File.WriteAllText(Datei, Text)
+        Starten("mono", $"""{IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LMSerieTests).Assembly.Location), "Instrument.exe")}"" {Port} {Modell} ""{Datei}""", Befehle)
+        Assert.True(SpinWait.SpinUntil(Function() Befehle.Count > 0, 10000))
+        WriteStringIni("LM", "Anschluss", "LAN", A.IniDatei)
+        WriteStringIni("LM", "TCP", "127.0.0.1", A.IniDatei)
+        WriteStringIni("LM", "Port", Port, A.IniDatei)
+        MCTLMMM.IniLesen()
+        A.Gerät = Nothing
+        MLMSerie.LMT = New MLMSerie.LMEinstellungen
+        f = New FrLMSerie
+        Return Beantworten(Sub() f.Show())
+    End Function
+
+    ''' <summary>Whether the stand-in gets Befehl (n times) within two seconds.</summary>
+    Private Function Gesendet(Befehl As String, Optional n As Integer = 1) As Boolean
+        Return SpinWait.SpinUntil(Function()
+                                      SyncLock Befehle
+                                          Return Befehle.Where(Function(b) b = Befehl).Count = n
+                                      End SyncLock
+                                  End Function, 2000)
+    End Function
+
+    Private Sub Taste(c As Control, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If f IsNot Nothing AndAlso Not f.IsDisposed Then f.Close()
+        A.Aktiv = False : A.Schreiben = False : A.AutoStart = False
+        For Each pr As Process In Prozesse
+            If Not pr.HasExited Then pr.Kill()
+            pr.WaitForExit()
+        Next
+    End Sub
+
+    <Fact>
+    Sub Start_erkennt_das_Messgeraet_und_liest_seine_Einstellungen()
+        Assert.Empty(Fenster("LM1020A"))
+
+        Assert.Equal("LM1020A", f.TBGerät.Text)
+        Assert.Equal("TALSAVEX,LM1020A,Ver 1.2.0,AB12345CDEFGH", f.TSSL2.Text)
+        Assert.Equal({16, 13, 8}, {f.CBFunk.Items.Count, f.CBfreq.Items.Count, f.CBLevel.Items.Count})
+        Assert.Equal({"LSRS", "MED", "100", "ON"}, {f.CBFunk.Text, f.CBSpeed.Text, f.CBRange.Text, f.CBComp.Text})
+        Assert.Equal({"H", "Ohm"}, {A.EH1, A.EH2})
+        Assert.Equal(0.00105F, MLMSerie.LMT.B2.HighWert)
+        ' The measuring page; the pages behind the licence gate stay off
+        Assert.Equal({True, False, False, False}, {0, 1, 3, 4}.Select(Function(i) f.TabControl1.TabPages(i).Enabled))
+        Assert.True(Gesendet("TRIG:SOUR INT"))
+    End Sub
+
+    <Fact>
+    Sub Start_mit_einem_Microtest_zeigt_dessen_Seite()
+        Assert.Empty(Fenster("MICROTEST6366", EingabeMT))
+
+        Assert.Same(f.TPMT, f.TabControl1.SelectedTab)
+        Assert.False(f.TBMEAS.Enabled)
+        Assert.Equal(9, f.MTCBFunc1.Items.Count)
+        Assert.Equal({"LS", "Q", "H"}, {f.MTCBFunc1.Text, f.MTCBFunc2.Text, f.MTLBE1.Text})
+        Assert.Equal({"Δ%", "ON"}, {f.CBMode1.Text, f.CBComp1.Text})
+    End Sub
+
+    <Fact>
+    Sub Einstellungen_gehen_an_das_Messgeraet_und_kommen_beim_Lesen_zurueck()
+        Fenster("LM1020A")
+        f.CBFunk.SelectedItem = "CPD"
+        f.CBfreq.Text = "10 k"
+        Taste(f.CBfreq, Keys.Enter)
+        f.CBLevelEH.SelectedItem = "mV"
+        f.CBLevel.Text = "500"
+        Taste(f.CBLevel, Keys.Enter)
+        f.CBRange.SelectedItem = "AUTO"
+        f.CBBias.SelectedItem = "ON"
+        f.CBSpeed.SelectedItem = "SLOW"
+        f.CBDisp.SelectedItem = "BNUM"
+        f.CBCompMode.SelectedItem = "PCT"
+        f.CBComp.SelectedItem = "OFF"
+        f.CBVM.SelectedItem = "ON"
+        f.CBIM.SelectedItem = "ON"
+        f.CBCorrShort.SelectedItem = "ON"
+
+        For Each b In {"FUNC:IMP CPD", "FREQ 10000", "VOLT 0.5", "FUNC:IMP:RANG:AUTO 1", "BIAS:STAT ON", "APER SLOW,1",
+                       "DISP:PAGE BNUM", "COMP:MODE PCT", "COMP:STATE OFF", "FETC:SMON:VAC ON", "FETC:SMON:IAC ON", "CORR:SHORT:STAT 1"}
+            Assert.True(Gesendet(b), b)
+        Next
+        Assert.Equal({"F", ""}, {A.EH1, A.EH2})
+        f.TSBLesen.PerformClick()
+        Assert.Equal({"CPD", "SLOW", "AUTO", "ON", "PCT", "OFF"}, {f.CBFunk.Text, f.CBSpeed.Text, f.CBRange.Text, f.CBBias.Text, f.CBCompMode.Text, f.CBComp.Text})
+        Assert.Equal({"10000", "0.50"}, {MLMSerie.LMT.Freq, MLMSerie.LMT.Level})
+    End Sub
+
+    <Fact>
+    Sub Lesen_sendet_keine_Einstellung_zurueck()
+        Fenster("LM1020A")
+        SyncLock Befehle
+            Befehle.Clear()
+        End SyncLock
+        f.TSBLesen.PerformClick()
+
+        Assert.True(Gesendet("COMP:SLIM?"))
+        SyncLock Befehle
+            Assert.All(Befehle, Sub(b) Assert.EndsWith("?", b.Trim()))
+        End SyncLock
+    End Sub
+
+    <Fact>
+    Sub Einzelmessung_zeigt_Werte_Einheiten_und_Bin()
+        Fenster("LM1020A")
+        f.TSBTrigger.PerformClick()
+        Assert.Equal({"1.002 ", "mH", "2.502 ", "Ohm", "BIN 1"}, {f.LBPrim.Text, f.LBE1.Text, f.LBSec.Text, f.LBE2.Text, f.LBBin.Text})
+
+        f.MTrigger.PerformClick()
+        Assert.Equal("BIN 2", f.LBBin.Text)
+
+        A.AutoStart = True
+        Taste(f.TBSerno, Keys.Enter)
+        Assert.Equal({"1.300 ", "FAIL", "HI"}, {f.LBPrim.Text, f.LBBin.Text, Takt(1).SPass})
+        Assert.Equal(Drawing.Color.Red, f.LBhigh.ForeColor)
+    End Sub
+
+    ''' <summary>
+    ''' A device code that EineMessung doesn't know gives a message and no measurement, rather than
+    ''' splitting an answer that never came.
+    ''' </summary>
+    <Fact>
+    Sub Einzelmessung_mit_unbekanntem_Geraet_meldet_es()
+        Fenster("LM1020A")
+        MLMSerie.LMT.Gerät = 4711
+
+        Assert.Equal({"Gerät:  4711 nicht bekannt"}, Beantworten(Sub() f.TSBTrigger.PerformClick()))
+        Assert.Equal("--.---", f.LBPrim.Text)
+    End Sub
+
+    <Fact>
+    Sub Serie_fuellt_Tabelle_Grafik_und_Ergebnisdatei()
+        Fenster("LM1020A")
+        Dim Datei As String = IO.Path.Combine(Ordner, "Ergebnis.CSV")
+        Beantworten(Sub() f.TSBschreiben.PerformClick(), Datei)
+        f.TBSerno.Text = "S1"
+        f.TSBZtrigger.PerformClick()
+        f.TSBStart.PerformClick()
+        ' The cyclic trigger sits behind the licence gate; its timer is started here directly
+        Assert.False(f.Timer1.Enabled)
+        f.TSBTrigger.PerformClick()
+        f.Timer1.Interval = 50
+        f.Timer1.Start()
+        Assert.True(SpinWait.SpinUntil(Function()
+                                           Application.DoEvents()
+                                           Return f.DG1.Rows.Count >= 3
+                                       End Function, 10000))
+        f.TSBStop.PerformClick()
+
+        Assert.False(f.Timer1.Enabled)
+        Assert.Equal({"1", "S1", "0.00100213", "PASS"}, {1, 2, 4, 8}.Select(Function(i) CStr(f.DG1.Rows(0).Cells(i - 1).Value)))
+        Assert.Equal("HI", f.DG1.Rows(2).Cells("CPF").Value)
+        Assert.Equal(0.0013, f.LPrim.YValues.Maximum, 6)
+        Dim Zeilen = IO.File.ReadAllLines(Datei).Where(Function(z) z.StartsWith("1;S1;") Or z.StartsWith("2;S1;"))
+        Assert.Equal(2, Zeilen.Count)
+        Assert.Contains(";PASS;;", Zeilen.First())
+    End Sub
+
+    <Fact>
+    Sub Schnittstellen_Einstellungen_und_Ende()
+        Fenster("LM1020A")
+        Dim Link As String = "/dev/ttyUSBlm9"
+        Starten("socat", $"pty,link={Link},raw,echo=0 tcp:127.0.0.1:{MCTLMMM.CP(1).Port}", New List(Of String))
+        Assert.True(SpinWait.SpinUntil(Function() IO.File.Exists(Link), 5000))
+        Try
+            f.TSCPorts.PerformClick()
+            Assert.Contains(Link, f.TSCPorts.Items.Cast(Of String))
+            f.TSCScanner.PerformClick()
+            f.TSCScanner.SelectedItem = Link
+            Assert.True(MCTLMMM.SPScanner.IsOpen)
+            Assert.Equal(Link, MCTLMMM.SPScanner.PortName)
+
+            Dim Geoeffnet As Boolean = False
+            Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}
+            AddHandler Uhr.Tick, Sub()
+                                     For Each Dialog In Application.OpenForms.OfType(Of FREinstell).ToList()
+                                         Geoeffnet = True
+                                         Dialog.Close()
+                                     Next
+                                 End Sub
+            Uhr.Start()
+            f.TSBSettings.PerformClick()
+            Uhr.Stop()
+            Assert.True(Geoeffnet)
+
+            Dim Verbindung = MCTLMMM.CP(1).TCPClient
+            f.TSBEnde.PerformClick()
+            Assert.True(f.IsDisposed)
+            Assert.False(Verbindung.Connected)
+            Assert.False(MCTLMMM.SPScanner.IsOpen)
+        Finally
+            IO.File.Delete(Link)
+        End Try
+    End Sub
+End Class
