@@ -1218,7 +1218,7 @@ Partial Public Class FrLMSerie
         'TCH1
         '
         Me.TCH1.Location = New System.Drawing.Point(604, 56)
-        Me.TCH1.Size = New System.Drawing.Size(584, 320)
+        Me.TCH1.Size = New System.Drawing.Size(480, 236)
         Me.TCH1.Header.Lines = New String() {"LCR"}
         Me.TCH1.Series.Add(Me.LPrim)
         Me.TCH1.Series.Add(Me.LSec)
@@ -1242,8 +1242,8 @@ Partial Public Class FrLMSerie
         '
         'DG1
         '
-        Me.DG1.Location = New System.Drawing.Point(6, 540)
-        Me.DG1.Size = New System.Drawing.Size(1182, 176)
+        Me.DG1.Location = New System.Drawing.Point(604, 298)
+        Me.DG1.Size = New System.Drawing.Size(480, 366)
         Me.DG1.AllowUserToAddRows = False
         Me.DG1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.CSN, Me.CTime, Me.CR1, Me.CR2, Me.CR3, Me.CR4, Me.CPF})
@@ -1454,7 +1454,7 @@ Partial Public Class FrLMSerie
         Me.TableLayoutPanel1.Controls.Add(Me.MTLBHigth, 2, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.MTLBBin, 3, 5)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(6, 56)
-        Me.TableLayoutPanel1.Size = New System.Drawing.Size(740, 190)
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(600, 190)
         Me.TableLayoutPanel1.ColumnCount = 8
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 12.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 20.0!))
@@ -1900,14 +1900,14 @@ Partial Public Class FrLMSerie
         'Label83
         '
         Me.Label83.AutoSize = True
-        Me.Label83.Location = New System.Drawing.Point(376, 258)
+        Me.Label83.Location = New System.Drawing.Point(306, 258)
         Me.Label83.Text = "Teil"
         Me.Label83.Name = "Label83"
         Me.Label83.TabIndex = 18
         '
         'TBMTPart
         '
-        Me.TBMTPart.Location = New System.Drawing.Point(476, 254)
+        Me.TBMTPart.Location = New System.Drawing.Point(406, 254)
         Me.TBMTPart.Size = New System.Drawing.Size(130, 22)
         Me.TBMTPart.Name = "TBMTPart"
         Me.TBMTPart.TabIndex = 19
@@ -1915,14 +1915,14 @@ Partial Public Class FrLMSerie
         'Label80
         '
         Me.Label80.AutoSize = True
-        Me.Label80.Location = New System.Drawing.Point(376, 286)
+        Me.Label80.Location = New System.Drawing.Point(306, 286)
         Me.Label80.Text = "Auftrag"
         Me.Label80.Name = "Label80"
         Me.Label80.TabIndex = 20
         '
         'CBMTBatch
         '
-        Me.CBMTBatch.Location = New System.Drawing.Point(476, 282)
+        Me.CBMTBatch.Location = New System.Drawing.Point(406, 282)
         Me.CBMTBatch.Size = New System.Drawing.Size(130, 22)
         Me.CBMTBatch.Name = "CBMTBatch"
         Me.CBMTBatch.TabIndex = 21
@@ -1930,14 +1930,14 @@ Partial Public Class FrLMSerie
         'Label81
         '
         Me.Label81.AutoSize = True
-        Me.Label81.Location = New System.Drawing.Point(376, 314)
+        Me.Label81.Location = New System.Drawing.Point(306, 314)
         Me.Label81.Text = "Prüfer"
         Me.Label81.Name = "Label81"
         Me.Label81.TabIndex = 22
         '
         'CBMTOPer
         '
-        Me.CBMTOPer.Location = New System.Drawing.Point(476, 310)
+        Me.CBMTOPer.Location = New System.Drawing.Point(406, 310)
         Me.CBMTOPer.Size = New System.Drawing.Size(130, 22)
         Me.CBMTOPer.Name = "CBMTOPer"
         Me.CBMTOPer.TabIndex = 23
@@ -1945,14 +1945,14 @@ Partial Public Class FrLMSerie
         'Label82
         '
         Me.Label82.AutoSize = True
-        Me.Label82.Location = New System.Drawing.Point(376, 342)
+        Me.Label82.Location = New System.Drawing.Point(306, 342)
         Me.Label82.Text = "Fixture"
         Me.Label82.Name = "Label82"
         Me.Label82.TabIndex = 24
         '
         'CBMTFixture
         '
-        Me.CBMTFixture.Location = New System.Drawing.Point(476, 338)
+        Me.CBMTFixture.Location = New System.Drawing.Point(406, 338)
         Me.CBMTFixture.Size = New System.Drawing.Size(130, 22)
         Me.CBMTFixture.Name = "CBMTFixture"
         Me.CBMTFixture.TabIndex = 25
@@ -1960,14 +1960,14 @@ Partial Public Class FrLMSerie
         'Label97
         '
         Me.Label97.AutoSize = True
-        Me.Label97.Location = New System.Drawing.Point(376, 370)
+        Me.Label97.Location = New System.Drawing.Point(306, 370)
         Me.Label97.Text = "Seriennr."
         Me.Label97.Name = "Label97"
         Me.Label97.TabIndex = 26
         '
         'TBMTSern
         '
-        Me.TBMTSern.Location = New System.Drawing.Point(476, 366)
+        Me.TBMTSern.Location = New System.Drawing.Point(406, 366)
         Me.TBMTSern.Size = New System.Drawing.Size(130, 22)
         Me.TBMTSern.Name = "TBMTSern"
         Me.TBMTSern.TabIndex = 27
@@ -1975,14 +1975,14 @@ Partial Public Class FrLMSerie
         'Label111
         '
         Me.Label111.AutoSize = True
-        Me.Label111.Location = New System.Drawing.Point(376, 398)
+        Me.Label111.Location = New System.Drawing.Point(306, 398)
         Me.Label111.Text = "Kommentar"
         Me.Label111.Name = "Label111"
         Me.Label111.TabIndex = 28
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(476, 394)
+        Me.TextBox5.Location = New System.Drawing.Point(406, 394)
         Me.TextBox5.Size = New System.Drawing.Size(130, 22)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.TabIndex = 29
@@ -1990,7 +1990,7 @@ Partial Public Class FrLMSerie
         'CheckBox4
         '
         Me.CheckBox4.AutoSize = True
-        Me.CheckBox4.Location = New System.Drawing.Point(612, 396)
+        Me.CheckBox4.Location = New System.Drawing.Point(542, 396)
         Me.CheckBox4.Text = "Ein"
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.TabIndex = 30
@@ -1998,14 +1998,14 @@ Partial Public Class FrLMSerie
         'Label113
         '
         Me.Label113.AutoSize = True
-        Me.Label113.Location = New System.Drawing.Point(376, 426)
+        Me.Label113.Location = New System.Drawing.Point(306, 426)
         Me.Label113.Text = "Kommentar 2"
         Me.Label113.Name = "Label113"
         Me.Label113.TabIndex = 31
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(476, 422)
+        Me.TextBox7.Location = New System.Drawing.Point(406, 422)
         Me.TextBox7.Size = New System.Drawing.Size(130, 22)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.TabIndex = 32
@@ -2013,15 +2013,15 @@ Partial Public Class FrLMSerie
         'CheckBox3
         '
         Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(612, 424)
+        Me.CheckBox3.Location = New System.Drawing.Point(542, 424)
         Me.CheckBox3.Text = "Ein"
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.TabIndex = 33
         '
         'TCHMT1
         '
-        Me.TCHMT1.Location = New System.Drawing.Point(752, 56)
-        Me.TCHMT1.Size = New System.Drawing.Size(436, 320)
+        Me.TCHMT1.Location = New System.Drawing.Point(612, 56)
+        Me.TCHMT1.Size = New System.Drawing.Size(472, 236)
         Me.TCHMT1.Header.Lines = New String() {"Microtest"}
         Me.TCHMT1.Series.Add(Me.LPrimMT)
         Me.TCHMT1.Series.Add(Me.LSecMT)
@@ -2045,8 +2045,8 @@ Partial Public Class FrLMSerie
         '
         'DGMT1
         '
-        Me.DGMT1.Location = New System.Drawing.Point(6, 540)
-        Me.DGMT1.Size = New System.Drawing.Size(1182, 176)
+        Me.DGMT1.Location = New System.Drawing.Point(612, 298)
+        Me.DGMT1.Size = New System.Drawing.Size(472, 366)
         Me.DGMT1.AllowUserToAddRows = False
         Me.DGMT1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGMT1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8})
@@ -3277,7 +3277,7 @@ Partial Public Class FrLMSerie
         'TCH2
         '
         Me.TCH2.Location = New System.Drawing.Point(436, 32)
-        Me.TCH2.Size = New System.Drawing.Size(752, 400)
+        Me.TCH2.Size = New System.Drawing.Size(648, 360)
         Me.TCH2.Header.Lines = New String() {"Sweep"}
         Me.TCH2.Series.Add(Me.LSprim)
         Me.TCH2.Series.Add(Me.LSSec)
@@ -3293,8 +3293,8 @@ Partial Public Class FrLMSerie
         '
         'DG3
         '
-        Me.DG3.Location = New System.Drawing.Point(436, 438)
-        Me.DG3.Size = New System.Drawing.Size(752, 278)
+        Me.DG3.Location = New System.Drawing.Point(436, 398)
+        Me.DG3.Size = New System.Drawing.Size(648, 266)
         Me.DG3.AllowUserToAddRows = False
         Me.DG3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column15, Me.Column16, Me.Column17})
@@ -3574,7 +3574,7 @@ Partial Public Class FrLMSerie
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1200, 800)
+        Me.ClientSize = New System.Drawing.Size(1090, 740)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.ToolStrip1)
