@@ -260,7 +260,7 @@ Partial Public Class FrLMSerie
         Dim d As String = ""
         Dim f As Single = 1
 
-        CBSpeed.Text = MLMSerie.LMT.Speed
+        CB2Speed.Text = MLMSerie.LMT.Speed
         CB2Trig.Text = MLMSerie.LMT.TrigSource
         ' The stored delay text is converted to a number and multiplied by 1000; for example,
         ' "0.05" is shown as "50". Text that does not convert to a number throws here.
@@ -298,6 +298,7 @@ Partial Public Class FrLMSerie
         CB2Devb.Text = MLMSerie.LMT.DevBMode
         TB2REFA.Text = MLMSerie.LMT.DevARef
         TB2REFB.Text = MLMSerie.LMT.DevBRef
+        SetupZeigen()
 
         '********************************************************
         '********************************************************

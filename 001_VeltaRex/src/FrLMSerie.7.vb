@@ -24,7 +24,7 @@ Partial Public Class FrLMSerie
         ' Each setup value is stored in the shared LMT first and then copied to its control, so
         ' LMT keeps the text exactly as read from the file.
         LMT.CorrO = inidatei.GetStringIni("Corr", "Corro", "", 50, Datei_Name)
-        CBComp.Text = LMT.CorrO
+        CBCorrOpen.Text = LMT.CorrO
         LMT.CorrS = inidatei.GetStringIni("corr", "Corrs", "", 50, Datei_Name)
         CBCorrShort.Text = LMT.CorrS
         LMT.Speed = inidatei.GetStringIni("Speed", "Speed", "", 50, Datei_Name)
@@ -98,6 +98,9 @@ Partial Public Class FrLMSerie
         ' numbered bin.
         LMT.Sec.Low = inidatei.GetStringIni("Bsec", "Low", "0", 30, Datei_Name)
         LMT.Sec.High = inidatei.GetStringIni("Bsec", "High", "0", 30, Datei_Name)
+        LMT.B1 = BinWerte(LMT.B1) : LMT.B2 = BinWerte(LMT.B2) : LMT.B3 = BinWerte(LMT.B3) : LMT.B4 = BinWerte(LMT.B4)
+        LMT.B5 = BinWerte(LMT.B5) : LMT.B6 = BinWerte(LMT.B6) : LMT.B7 = BinWerte(LMT.B7) : LMT.B8 = BinWerte(LMT.B8)
+        LMT.B9 = BinWerte(LMT.B9) : LMT.Sec = BinWerte(LMT.Sec)
 
         TBFile.Text = Datei_Name
         ' Save writes Lastfile right away, so the chosen path is stored even if the application
@@ -108,6 +111,7 @@ Partial Public Class FrLMSerie
         ' assigned, so they see the complete loaded setup.
         ToTB1()
         ToTB2()
+        Gestartet = True
     End Sub
 
 End Class

@@ -45,19 +45,19 @@ Partial Public Class FrLMSerie
     End Sub
 
     Private Sub CBfreq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBfreq.SelectedIndexChanged
-        If Gestartet Then FrequenzSenden()
+        If Gestartet Then FrequenzSenden(CBfreq.Text)
     End Sub
 
     Private Sub CBfreq_KeyDown(sender As Object, e As KeyEventArgs) Handles CBfreq.KeyDown
-        If Gestartet And e.KeyCode = Keys.Enter Then FrequenzSenden()
+        If Gestartet And e.KeyCode = Keys.Enter Then FrequenzSenden(CBfreq.Text)
     End Sub
 
     ''' <summary>
     ''' The frequency in Hz, with a prefix in the text ("1000", "1.000 k" and "1 kHz" send FREQ 1000).
     ''' </summary>
-    Private Sub FrequenzSenden()
+    Private Sub FrequenzSenden(Text As String)
         Dim eh As String = ""
-        Dim Wert As Single = MstrToSingle(CBfreq.Text, eh) * EH_to_Faktor(eh & "Hz")
+        Dim Wert As Single = MstrToSingle(Text, eh) * EH_to_Faktor(eh & "Hz")
         LMT.Freq = Wert.ToString(CultureInfo.InvariantCulture)
         Schreiben("FREQ " & LMT.Freq)
     End Sub
@@ -76,32 +76,35 @@ Partial Public Class FrLMSerie
     End Sub
 
     Private Sub CBLevel_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBLevel.SelectedIndexChanged, CBLevelEH.SelectedIndexChanged
-        If Gestartet Then LevelSenden()
+        If Gestartet Then LevelSenden(CBLevel.Text, CBLevelEH.Text)
     End Sub
 
     Private Sub CBLevel_KeyDown(sender As Object, e As KeyEventArgs) Handles CBLevel.KeyDown
-        If Gestartet And e.KeyCode = Keys.Enter Then LevelSenden()
+        If Gestartet And e.KeyCode = Keys.Enter Then LevelSenden(CBLevel.Text, CBLevelEH.Text)
     End Sub
 
     ''' <summary>
     ''' The level in CBLevel in the unit of CBLevelEH ("500" and "mV" send VOLT 0.5).
     ''' </summary>
-    Private Sub LevelSenden()
+    Private Sub LevelSenden(Text As String, Einheit As String)
         Dim eh As String = ""
-        LMT.LevelVal = MstrToSingle(CBLevel.Text, eh) * EH_to_Faktor(eh & CBLevelEH.Text)
+        LMT.LevelVal = MstrToSingle(Text, eh) * EH_to_Faktor(eh & Einheit)
         LMT.Level = LMT.LevelVal.ToString("f2")
         Schreiben("VOLT " & LMT.LevelVal.ToString(CultureInfo.InvariantCulture))
     End Sub
 
     Private Sub CBRange_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBRange.SelectedIndexChanged
-        If Not Gestartet Then Exit Sub
-        LMT.RangeAuto = CBRange.Text = "AUTO"
+        If Gestartet Then BereichSenden(CBRange.Text)
+    End Sub
+
+    Private Sub BereichSenden(Text As String)
+        LMT.RangeAuto = Text = "AUTO"
         If LMT.RangeAuto Then
             Schreiben("FUNC:IMP:RANG:AUTO 1")
         Else
             Schreiben("FUNC:IMP:RANG:AUTO 0")
-            Schreiben("FUNC:IMP:RANG " & CBRange.Text)
-            LMT.Range = CBRange.Text
+            Schreiben("FUNC:IMP:RANG " & Text)
+            LMT.Range = Text
         End If
     End Sub
 

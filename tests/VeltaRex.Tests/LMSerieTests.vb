@@ -249,4 +249,81 @@ Public Class LMSerieTests
             IO.File.Delete(Link)
         End Try
     End Sub
+
+    <Fact>
+    Sub Setup_geht_an_das_Messgeraet_und_kommt_beim_Lesen_zurueck()
+        Fenster("LM1020A")
+        f.TabControl1.SelectedTab = f.TBMSetup
+        f.CB2funk.SelectedItem = "CPD"
+        f.CB2Trig.SelectedItem = "EXT"
+        f.CB2Deva.SelectedItem = "FIX"
+        f.CB2Mode.SelectedItem = "DEV"
+        f.CB2Aux.SelectedItem = "ON"
+        f.CB2CorrOpen.SelectedItem = "ON"
+        f.CB2Rsou.Text = "50"
+        Taste(f.CB2Rsou, Keys.Enter)
+        f.TB2Delay.Text = "20"
+        Taste(f.TB2Delay, Keys.Enter)
+        f.TB2AVG.Text = "4"
+        Taste(f.TB2AVG, Keys.Enter)
+        f.TB2REFA.Text = "2 m"
+        Taste(f.TB2REFA, Keys.Enter)
+
+        For Each b In {"FUNC:IMP CPD", "TRIG:SOUR EXT", "FUNC:DEV1:MODE FIX", "COMP:MODE DEV", "COMP:ABIN ON", "CORR:OPEN:STAT 1",
+                       "ORES 50", "TRIG:DEL 0.02", "APER MED,4", "FUNC:DEV1:REF 0.002"}
+            Assert.True(Gesendet(b), b)
+        Next
+        Assert.Equal({"CPD", "DEV"}, {f.CBFunk.Text, f.CBCompMode.Text})
+        f.TSBLesen.PerformClick()
+        Assert.Equal({"CPD", "EXT", "FIX", "DEV", "ON", "1", "50", "20", "4", "0.002"},
+                     {f.CB2funk.Text, f.CB2Trig.Text, f.CB2Deva.Text, f.CB2Mode.Text, f.CB2Aux.Text, f.CB2CorrOpen.Text,
+                      f.CB2Rsou.Text, f.TB2Delay.Text, f.TB2AVG.Text, f.TB2REFA.Text})
+    End Sub
+
+    <Fact>
+    Sub Nominalwert_und_Bins_gehen_an_das_Messgeraet_und_in_die_naechste_Messung()
+        Fenster("LM1020A")
+        f.TabControl1.SelectedTab = f.TBMSetup
+        f.TBBIN1Low.Text = "1.005 m"
+        Taste(f.TBBIN1Low, Keys.Enter)
+        f.TBBIN3Low.Text = "1.1 m"
+        f.TBBIN3hi.Text = "1.2 m"
+        Taste(f.TBBIN3Low, Keys.Enter)
+        f.TB2Nom.Text = "1"
+        f.CB2Einheit.Text = "m"
+        Taste(f.TB2Nom, Keys.Enter)
+        f.TBSecHi.Text = "5"
+        Taste(f.TBSecHi, Keys.Enter)
+
+        ' The low limit of bin 3 is the high limit of bin 2
+        Assert.Equal("1.1 m", f.TBBIN2hi.Text)
+        For Each b In {"COMP:BIN1 0.001005,0.00101", "COMP:BIN2 0.00095,0.0011", "COMP:BIN3 0.0011,0.0012", "COMP:NOM 0.001", "COMP:SLIM 0,5"}
+            Assert.True(Gesendet(b), b)
+        Next
+        f.TSBLesen.PerformClick()
+        Assert.Equal({"1.005 m", "1.100 m"}, {f.TBBIN1Low.Text, f.TBBIN2hi.Text})
+        ' 1.00213 mH is below bin 1 now, in bin 2; 2.5 Ohm is within the secondary limits
+        f.TSBTrigger.PerformClick()
+        Assert.Equal("BIN 2", f.LBBin.Text)
+    End Sub
+
+    <Fact>
+    Sub Setup_in_Datei_und_zurueck()
+        Fenster("LM1020A")
+        Dim Datei As String = IO.Path.Combine(Ordner, "Setup.LMx")
+        f.TBPart.Text = "T100"
+        Beantworten(Sub() f.TSBSDatei.PerformClick(), Datei)
+        Assert.Equal("LSRS", GetStringIni("Funk", "F", "", 50, Datei))
+        Assert.Equal("0.00099", GetStringIni("B1", "Low", "", 50, Datei))
+
+        MLMSerie.LMT = New MLMSerie.LMEinstellungen With {.Gerät = 1020, .MaxBin = 4}
+        f.TBPart.Text = ""
+        Beantworten(Sub() f.TSBLdatei.PerformClick(), Datei)
+        Assert.Equal({"T100", "LSRS", "1", "0"}, {f.TBPart.Text, f.CBFunk.Text, f.TB2AVG.Text, f.CBCorrOpen.Text})
+        Assert.Equal({"990.000 µ", "1.010 m"}, {f.TBBIN1Low.Text, f.TBBIN1hi.Text})
+        Assert.Equal(0.00105F, MLMSerie.LMT.B2.HighWert)
+        ' The handlers send again after loading
+        f.CBBias.SelectedItem = "ON"
+        Assert.True(Gesendet("BIAS:STAT ON"))
+    End Sub
 End Class
