@@ -371,7 +371,7 @@ Partial Public Class FrLMSerie
         End Select
     End Sub
 
-    Private Sub TCHMT1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCHMT1.Click, TCH1.Click
+    Private Sub TCHMT1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCHMT1.Click, TCH1.Click, TCH2.Click
 
     End Sub
 

@@ -3331,6 +3331,7 @@ Partial Public Class FrLMSerie
         'TSB3Stop
         '
         Me.TSB3Stop.Text = "Stop"
+        Me.TSB3Stop.Enabled = False
         Me.TSB3Stop.Image = Global.VeltaRex.My.Resources.Resources.stop1
         Me.TSB3Stop.Name = "TSB3Stop"
         '

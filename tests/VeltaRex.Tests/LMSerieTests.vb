@@ -54,8 +54,9 @@ Public Class LMSerieTests
         l.Stop()
         Dim Datei As String = IO.Path.Combine(Ordner, "Eingabe.txt")
         IO.File.WriteAllText(Datei, Text)
+        Dim n As Integer = Befehle.Count
         Starten("mono", $"""{IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LMSerieTests).Assembly.Location), "Instrument.exe")}"" {Port} {Modell} ""{Datei}""", Befehle)
-        Assert.True(SpinWait.SpinUntil(Function() Befehle.Count > 0, 10000))
+        Assert.True(SpinWait.SpinUntil(Function() Befehle.Count > n, 10000))
         WriteStringIni("LM", "Anschluss", "LAN", A.IniDatei)
         WriteStringIni("LM", "TCP", "127.0.0.1", A.IniDatei)
         WriteStringIni("LM", "Port", Port, A.IniDatei)
@@ -325,5 +326,83 @@ Public Class LMSerieTests
         ' The handlers send again after loading
         f.CBBias.SelectedItem = "ON"
         Assert.True(Gesendet("BIAS:STAT ON"))
+    End Sub
+
+    ''' <summary>
+    ''' The sweep page sits behind the licence gate; it is switched on here directly. The LM1030
+    ''' takes any start, end and level (for the LM1010 and LM1020 only listed ones).
+    ''' </summary>
+    Private Sub Sweepseite()
+        f.TPSweep.Enabled = True
+        f.TabControl1.SelectedTab = f.TPSweep
+    End Sub
+
+    <Fact>
+    Sub Frequenzsweep_linear_und_logarithmisch()
+        Fenster("LM1030A")
+        Sweepseite()
+        f.CB3Funk1.SelectedItem = "LSRS"
+        f.CB3Level.Text = "0,5"
+        f.CBSAnfang.Text = "1000"
+        f.CBsEnde.Text = "4000"
+        f.TBSSchritt.Text = "1000"
+        f.CBFEH.SelectedItem = "Hz"
+        f.TSB3Start.PerformClick()
+
+        Assert.True(Gesendet("VOLT 0.5"))
+        Assert.Equal({1000.0, 2000.0, 3000.0, 4000.0}, f.DG3.Rows.Cast(Of DataGridViewRow).Select(Function(r) CDbl(r.Cells("Column15").Value)))
+        Assert.True(Gesendet("FREQ 3000"))
+        Assert.Equal(0.00100213, CDbl(f.DG3.Rows(0).Cells("Column16").Value), 8)
+        Assert.Equal(0.0013, f.LSprim.YValues.Maximum, 8)
+        Assert.Equal(4000, f.LSSec.XValues.Maximum)
+
+        f.TSMLog.PerformClick()
+        f.TBSSchritt.Text = "100"
+        f.CBFEH.SelectedItem = "%"
+        f.TSB3Start.PerformClick()
+        Assert.Equal("Logarithmisch", f.TSBLinLog.Text)
+        Assert.Equal({1000.0, 2000.0, 4000.0}, f.DG3.Rows.Cast(Of DataGridViewRow).Select(Function(r) CDbl(r.Cells(0).Value)))
+    End Sub
+
+    <Fact>
+    Sub Levelsweep_und_Stop()
+        Fenster("LM1030A")
+        Sweepseite()
+        f.RBSSweep.Checked = True
+        f.CB3Level.Text = "100"
+        f.CB3LevelEnd.Text = "500"
+        f.CB3LevelEH.SelectedItem = "mV"
+        f.TB3Schritt.Text = "100"
+        f.TSB3Start.PerformClick()
+        For Each b In {"VOLT 0.1", "VOLT 0.2", "VOLT 0.3", "VOLT 0.4", "VOLT 0.5"}
+            Assert.True(Gesendet(b), b)
+        Next
+        Assert.Equal(5, f.DG3.Rows.Count)
+        Assert.Equal("Level", f.Column15.HeaderText)
+
+        ' Stop during the sweep ends it after the step under way
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 10}
+        AddHandler Uhr.Tick, Sub() If f.DG3.Rows.Count > 0 Then f.TSB3Stop.PerformClick()
+        Uhr.Start()
+        f.TSB3Start.PerformClick()
+        Uhr.Stop()
+        Assert.InRange(f.DG3.Rows.Count, 1, 2)
+        Assert.True(f.TSB3Start.Enabled)
+    End Sub
+
+    <Fact>
+    Sub Sweepeinstellungen_kommen_beim_naechsten_Start_wieder()
+        Fenster("LM1030A")
+        Sweepseite()
+        f.CBSAnfang.Text = "200"
+        f.CBsEnde.Text = "800"
+        f.TBSSchritt.Text = "20"
+        f.CBFEH.SelectedItem = "%"
+        f.CB3Level.Text = "0,3"
+        f.TSB3Start.PerformClick()
+        f.Close()
+
+        Fenster("LM1030A")
+        Assert.Equal({"200", "800", "20", "%", "0,3"}, {f.CBSAnfang.Text, f.CBsEnde.Text, f.TBSSchritt.Text, f.CBFEH.Text, f.CB3Level.Text})
     End Sub
 End Class
