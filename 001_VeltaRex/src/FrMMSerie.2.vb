@@ -109,7 +109,7 @@ Partial Public Class FrMMSerie
         ' The identification reply is comma separated: field 1 is the model and field 2 the
         ' firmware version.
         Dim Teile() As String = Antwort.Split(","c)
-        If Teile.Length > 1 Then
+        If Teile.Length > 2 Then
             MTrafo.A.Gerät = Teile(1)
             MTrafo.A.VersNr = Teile(2)
         End If
@@ -477,8 +477,13 @@ Partial Public Class FrMMSerie
         If TSBSchreiben.BackColor = Color.Salmon Then
             TSBSchreiben.BackColor = Color.LightGreen
             SaveFileDialog1.Filter = "*.CSV|*.CSV"
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+                TSBSchreiben.BackColor = Color.Salmon
+                Exit Sub
+            End If
             MTrafo.A.Fname = SaveFileDialog1.FileName
+            ' DatSchreiben appends each result row to FileName.
+            MTrafo.A.FileName = MTrafo.A.Fname
             Dim Kopf As String = "Talsavex Elektronik GmbH" & vbCrLf
             Kopf = Kopf & MTrafo.A.Gerät & " " & MTrafo.A.VersNr & vbCrLf
             Kopf = Kopf & "Datum: " & DateTime.Now.Date & vbCrLf

@@ -317,19 +317,6 @@ Partial Public Class FrMMSerie
     End Sub
 
     ''' <summary>
-    ''' This handler and CB4Stats_SelectedIndexChanged both handle CB4Stats. One selection therefore
-    ''' sends both :CALC:LIM:STAT and :CALC:STAT:STAT.
-    ''' </summary>
-    Private Sub CBSTate_CheckedChanged(sender As Object, e As EventArgs) Handles CB4Stats.SelectedIndexChanged
-        If Not gestartet Then Exit Sub
-        If sender.text = "ON" Then
-            Schreiben(":CALC:LIM:STAT ON")
-        Else
-            Schreiben(":CALC:LIM:STAT OFF")
-        End If
-    End Sub
-
-    ''' <summary>
     ''' There is no gestartet check here, so this also fires while lesen fills the box and sends the
     ''' value just read.
     ''' </summary>
@@ -348,12 +335,12 @@ Partial Public Class FrMMSerie
     End Sub
 
     ''' <summary>
-    ''' Short and load share this handler on Click, not on selection. Each sends its own text after
-    ''' "ADJ", and AdjShort holds whichever was clicked last.
+    ''' Short and load share this handler: each sends its selection with the setter of the query
+    ''' lesen reads it with, and AdjShort holds whichever was chosen last.
     ''' </summary>
-    Private Sub CB2Short_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CB2Short.Click, CBLoad.Click
+    Private Sub CB2Short_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CB2Short.SelectedIndexChanged, CBLoad.SelectedIndexChanged
         If Not gestartet Then Exit Sub
-        Schreiben("ADJ " & sender.text)
+        Schreiben(If(sender Is CBLoad, ":CORR:LOAD ", ":CORR:SHORT ") & sender.text)
         MMT.AdjShort = sender.text
     End Sub
 
@@ -363,9 +350,9 @@ Partial Public Class FrMMSerie
         If e.KeyCode = Keys.Enter Then
             Select Case sender.name
                 Case "TBPart" : My.Settings.Teil = TBPart.Text
-                Case "TBBatch" : My.Settings.Auftrag = Me.CBbatch.Text
-                Case "TBFixture" : My.Settings.Fixture = Me.CBFixture.Text
-                Case "TBOperator" : My.Settings.Prüfer = Me.CBOper.Text
+                Case "CBbatch" : My.Settings.Auftrag = Me.CBbatch.Text
+                Case "CBFixture" : My.Settings.Fixture = Me.CBFixture.Text
+                Case "CBOper" : My.Settings.Prüfer = Me.CBOper.Text
                 Case Else : MsgBox(GetLingu("nichtvorhanden"))
             End Select
             My.Settings.Save()
@@ -385,32 +372,114 @@ Partial Public Class FrMMSerie
 
     End Sub
 
-
-    ''' <summary>
-    ''' Only the meter is changed here. MMT.Speed keeps the value read in lesen.
-    ''' </summary>
-    Private Sub CB3Speed_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBSpeed.SelectedIndexChanged
-        If Not gestartet Then Exit Sub
-        Dim hi As String = ":SAMP:RATE  " & sender.text
-        Schreiben(hi)
-    End Sub
-
     Private Sub CBTrig_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBTrig.SelectedIndexChanged, CB4Trig.SelectedIndexChanged
         If Not gestartet Then Exit Sub
         Schreiben(":TRIG:SOUR " & sender.text)
         MMT.TrigSource = sender.text
     End Sub
 
-
-
-
     ''' <summary>
-    ''' The range text is sent as shown in the box, and MMT.Range is not updated.
+    ''' The limit mode on either tab is sent to the meter; the limits are then read back, which
+    ''' also enables the boxes that the mode uses.
     ''' </summary>
-    Private Sub CB3Range_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBRange.SelectedIndexChanged
+    Private Sub CBMode_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMode.SelectedIndexChanged, CB2Mode.SelectedIndexChanged
         If Not gestartet Then Exit Sub
-        Schreiben(":SENS:RES:RANG " & sender.text)
+        Schreiben("CALC:LIM:MODE " & sender.text)
+        gestartet = False
+        LimitLesen()
+        gestartet = True
     End Sub
 
+    ''' <summary>
+    ''' Enter sends a limit as typed, with the setter of the query LimitLesen reads it with, and
+    ''' reads the limits back. The deviations are the percentages "high,low" in % mode and the
+    ''' meter's low and high limits (offsets from nominal) in HL mode.
+    ''' </summary>
+    Private Sub TBNom_KeyDown(sender As Object, e As KeyEventArgs) Handles TBNom.KeyDown, TB4Nom.KeyDown, TBMinWert.KeyDown, TB4MinWert.KeyDown, TBMaxWert.KeyDown, TB4MaxWert.KeyDown, TBMinAbw.KeyDown, TB4MinAbw.KeyDown, TBMaxAbw.KeyDown, TB4MaxAbw.KeyDown
+        If Not gestartet Then Exit Sub
+        If e.KeyCode <> Keys.Return OrElse Not IsNumeric(sender.Text) Then Exit Sub
+        Select Case sender.Name
+            Case "TBNom", "TB4Nom" : Schreiben(":CALC:LIM:NOM " & sender.Text)
+            Case "TBMinWert", "TB4MinWert" : Schreiben(":CALC:LIM:LOW " & sender.Text)
+            Case "TBMaxWert", "TB4MaxWert" : Schreiben(":CALC:LIM:UPP " & sender.Text)
+            Case "TBMinAbw", "TB4MinAbw"
+                If MMT.Mode = "%" Then Schreiben(":CALC:LIM:PERC " & MMT.HighPerc & "," & sender.Text) Else Schreiben(":CALC:LIM:LOW " & sender.Text)
+            Case "TBMaxAbw", "TB4MaxAbw"
+                If MMT.Mode = "%" Then Schreiben(":CALC:LIM:PERC " & sender.Text & "," & MMT.LowPerc) Else Schreiben(":CALC:LIM:UPP " & sender.Text)
+        End Select
+        gestartet = False
+        LimitLesen()
+        gestartet = True
+    End Sub
+
+    ''' <summary>
+    ''' A limit typed on one tab shows on the other one too.
+    ''' </summary>
+    Private Sub TBNom_TextChanged(sender As Object, e As EventArgs) Handles TBNom.TextChanged, TBMinWert.TextChanged, TBMinAbw.TextChanged, TB4MinAbw.TextChanged
+        Select Case sender.Name
+            Case "TBNom" : TB4Nom.Text = TBNom.Text
+            Case "TBMinWert" : TB4MinWert.Text = TBMinWert.Text
+            Case "TBMinAbw" : TB4MinAbw.Text = TBMinAbw.Text
+            Case "TB4MinAbw" : TBMinAbw.Text = TB4MinAbw.Text
+        End Select
+    End Sub
+
+    Private Sub TB2SN_KeyDown(sender As Object, e As KeyEventArgs) Handles TB2SN.KeyDown
+        If MTrafo.A.AutoStart Then
+            If e.KeyCode = Keys.Enter Then
+                TSB2Trigger_Click(sender, e)
+                ' Refocus and select all so the next scanned serial replaces the previous one.
+                TB2SN.Focus()
+                TB2SN.SelectAll()
+            End If
+        End If
+    End Sub
+
+    Private Sub CBFixture_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBFixture.SelectedIndexChanged
+        If Not gestartet Then Exit Sub
+        My.Settings.LastFixture = CBFixture.Text
+        My.Settings.Save()
+    End Sub
+
+    ''' <summary>
+    ''' Loads the setup kept in the meter's memory slot chosen in FrSave and reads the settings again.
+    ''' </summary>
+    Private Sub TSBLgerät_Click(sender As Object, e As EventArgs) Handles TSBLgerät.Click
+        My.Forms.FrSave.ShowDialog()
+        If A.recNr > 0 Then
+            Schreiben(":SYST:LOAD " & A.recNr.ToString())
+            lesen()
+        End If
+    End Sub
+
+    Private Sub TSBEnglisch_Click(sender As Object, e As EventArgs) Handles TSBEnglisch.Click
+        ' The setting is saved before Application.Restart so that the new process starts with the
+        ' chosen language.
+        My.Settings.Sprache = "en-GB"
+        My.Settings.Save()
+        LadeAusgewählteSprach()
+        Application.Restart()
+    End Sub
+
+    Private Sub TSBDeutsch_Click(sender As Object, e As EventArgs) Handles TSBDeutsch.Click
+        My.Settings.Sprache = "de-DE"
+        My.Settings.Save()
+        LadeAusgewählteSprach()
+        Application.Restart()
+    End Sub
+
+    ''' <summary>
+    ''' Opening the scanner's port list fills it with the ports this computer has.
+    ''' </summary>
+    Private Sub TSCScanner_Click(sender As Object, e As EventArgs) Handles TSCScanner.Click
+        TSCScanner.Items.Clear()
+        TSCScanner.Items.Add("--")
+        TSCScanner.Items.AddRange(IO.Ports.SerialPort.GetPortNames())
+    End Sub
+
+    Private Sub TCH2_DoubleClick(sender As Object, e As EventArgs) Handles TCH2.DoubleClick, DToolStripMenuItem.Click
+        ' Double-clicking the chart (or its menu) opens the TeeChart editor at run time.
+        TCH2.ShowEditor()
+    End Sub
 
 End Class

@@ -49,6 +49,13 @@ Module MCTLMMM
         End Try
     End Function
 
+    ''' <summary>
+    ''' The milliohm meter (CP(2)) through the window that holds its port and log, FrMMSerie.
+    ''' </summary>
+    Public Function Abfragen(T As String) As String
+        Return My.Forms.FrMMSerie.Abfragen(T)
+    End Function
+
     Public Sub Schreiben(T As String)
         If CP(1).Lan Then
             MTrafo.TCPSchreiben(T, CP(1))
@@ -152,6 +159,8 @@ Module MCTLMMM
         Select Case If(Args.Length > 0, Args(0), "")
             Case "2in1"
                 Application.Run(FrZweiInEins)
+            Case "MM"
+                Application.Run(FrMMSerie)
         End Select
     End Sub
 End Module

@@ -146,7 +146,7 @@ Module MMMSerie
         End If
         ' There is one file per port and day, so later batches on the same day append to it.
         MTrafo.A.Fname = "K" & temp & Now.Year & Now.Month.ToString("00") & Now.Day.ToString("00") & ".Ktr"
-        MTrafo.A.FileName = "C:\programdata\Talsavex\" & MTrafo.A.Fname
+        MTrafo.A.FileName = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Talsavex", MTrafo.A.Fname)
         ' The header is written only when the file is created. Each call then appends its own
         ' batch block.
         If Not My.Computer.FileSystem.FileExists(MTrafo.A.FileName) Then
