@@ -306,11 +306,12 @@ Partial Public Class FrMMSerie
                 Takt(1).TestStatus = "0000"
                 R.SerialNr = DG1.Item(1, zahl).Value
                 ' A new database record is written only when none exists yet and the database is
-                ' active. DatSchreiben runs for every archived row.
+                ' active. DatSchreiben adds the row to the result file while writing is on (A.Schreiben:
+                ' set by the start or by TSBSchreiben, which also name the file).
                 If g.Registriert = -1 Then ' Datensatz existiert noch nicht
                     If A.DBAktiv Then DatenBank.ErgebSchreiben(True) 'Dann speichern (Neuer Datensatz "True")
                 End If
-                DatSchreiben(ZZ, 2, 1)
+                If A.Schreiben Then DatSchreiben(ZZ, 2, 1)
             End If
         End If
 
