@@ -111,6 +111,9 @@ Partial Public Class FrMMSerie
         Else
             MMT.LowWert = MMT.Low
         End If
+        ' The limits a reading is judged by (TSB2Trigger), as TSB2Start sets them.
+        Takt(1).MaxLimit = If(MMT.Mode = "HL", MMT.NomWert + MMT.HighWert, MMT.HighWert)
+        Takt(1).MinLimit = If(MMT.Mode = "HL", MMT.NomWert + MMT.LowWert, MMT.LowWert)
         TBNom.Text = MT.Wandle(MMT.Nom, ".R", Takt(0).WEh, Takt(0).WFaktor)
         TB4Nom.Text = TBNom.Text
 

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Answers the modal windows that a handler opens, as a user would: a timer on the UI thread
 ''' closes each message box (keeping its text) and fills each file dialog with a file name and
-''' presses its Open button; an input window (InputBox, a plain Form) gets the text and its OK.
+''' presses its Open or Save button; an input window (InputBox, a plain Form) gets the text and its OK.
 ''' </summary>
 Module Dialoge
     Function Beantworten(Aktion As Action, Optional Datei As String = "") As List(Of String)
@@ -19,7 +19,7 @@ Module Dialoge
                     ElseIf f.GetType().Namespace = "System.Windows.Forms" Then
                         Dim Alle = Steuerelemente(f)
                         Alle.Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = Datei
-                        Alle.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                        Alle.OfType(Of Button).First(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", ""))).PerformClick()
                     End If
                 Next
             End Sub
