@@ -70,7 +70,7 @@ Public Class MMSerieTests
     End Function
 
     ''' <summary>Types Text into t and presses Enter.</summary>
-    Private Sub Eingeben(t As TextBox, Text As String)
+    Private Sub Eingeben(t As Control, Text As String)
         t.Text = Text
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New KeyEventArgs(Keys.Return)})
     End Sub
@@ -129,7 +129,7 @@ Public Class MMSerieTests
         f.CBSpeed.Text = "" : f.CB2Short.Text = "" : f.CBLoad.Text = ""
         f.TSBLesen.PerformClick()
         Assert.Equal({"MED", "MED", "ON", "ON", "ON"}, {f.CBSpeed.Text, f.CB4Speed.Text, f.CB4Stats.Text, f.CB2Short.Text, f.CBLoad.Text})
-        f.CB4Range.SelectedItem = "20"
+        f.CBRange.SelectedItem = "20"
         Assert.Equal(1, Anzahl(":SENS:RES:RANG 20"))
     End Sub
 
@@ -150,6 +150,7 @@ Public Class MMSerieTests
 
     <Fact>
     Sub Einzelmessung_zeigt_Widerstand_Temperatur_und_PASS_gegen_die_Grenzen()
+        Takt(1).MaxLimit = 0 : Takt(1).MinLimit = 0 ' no series started yet
         Dim f = Fenster()
         f.TSB2Trigger.PerformClick()
         Assert.Equal({"1.020 Ω", "23.1", "PASS"}, {f.LBPrim.Text, f.LBTemp.Text, Takt(1).SPass})
@@ -227,6 +228,13 @@ Public Class MMSerieTests
         MitFrSave(Sub() f.TSBSGerät.PerformClick(), 3, "Serie A")
         MitFrSave(Sub() f.TSBSGerät.PerformClick(), 0, "")
         Assert.Equal(1, Anzahl(":SYST:SAVE 3 , Serie A"))
+    End Sub
+
+    <Fact>
+    Sub Enter_im_Auftrag_merkt_ihn_ohne_Meldung()
+        Dim f = Fenster()
+        Assert.Empty(Beantworten(Sub() Eingeben(f.CBbatch, "B42")))
+        Assert.Equal("B42", Global.VeltaRex.My.Settings.Auftrag)
     End Sub
 
     <Fact>
