@@ -268,6 +268,30 @@ Public Class CT3010Tests
     End Sub
 
     <Fact>
+    Sub Menues_oeffnen_Einstellungen_und_Datenbank_und_Ende_schliesst()
+        Fenster()
+        Dim Geöffnet As New List(Of String)
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick,
+            Sub()
+                For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                    Geöffnet.Add(d.GetType().Name)
+                    d.Close()
+                Next
+            End Sub
+        Uhr.Start()
+        Try
+            f.SettingsToolStripMenuItem.PerformClick()
+            f.TSMDatabase.PerformClick()
+        Finally
+            Uhr.Stop()
+        End Try
+        Assert.Equal({"FREinstell", "FRVerbindung"}, Geöffnet.Distinct().Where(Function(n) n.StartsWith("FR")).ToArray())
+        f.TSMEnde.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
     Sub Listen_nehmen_Eintraege_mit_Enter_auf_und_merken_die_Auswahl()
         If IO.Directory.Exists(Listen) Then IO.Directory.Delete(Listen, True)
         MCTLMMM.IniLesen()
