@@ -50,10 +50,10 @@ Module MCTLMMM
     End Function
 
     ''' <summary>
-    ''' The milliohm meter (CP(2)) through the window that holds its port and log, FrMMSerie.
+    ''' A query to the LM meter (SerialPort2, or TCP when CP(1) is LAN).
     ''' </summary>
     Public Function Abfragen(T As String) As String
-        Return My.Forms.FrMMSerie.Abfragen(T)
+        Return Abfragen(SerialPort2, T)
     End Function
 
     Public Sub Schreiben(T As String)
@@ -160,6 +160,8 @@ Module MCTLMMM
         Select Case If(Args.Length > 0, Args(0), "")
             Case "2in1"
                 Application.Run(FrZweiInEins)
+            Case "CT"
+                Application.Run(FRCT3010)
             Case "MM"
                 Application.Run(FrMMSerie)
         End Select

@@ -166,7 +166,7 @@ Public Class MMSerieTests
         Assert.True(A.Aktiv)
         Assert.False(f.TSB2Start.Enabled)
         ' What the licence gate guards in TSB2Start: writing on, the result file prepared.
-        Dim Datei As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Talsavex", "K97" & Now.ToString("yyyyMMdd") & ".Ktr")
+        Dim Datei As String = IO.Path.Combine(Ordner, "K97" & Now.ToString("yyyyMMdd") & ".Ktr")
         IO.File.Delete(Datei)
         A.Schreiben = True
         MMMSerie.SchreibenVorbereiten("MM", 2, "COM97")
