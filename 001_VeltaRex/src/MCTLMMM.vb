@@ -164,6 +164,8 @@ Module MCTLMMM
                 Application.Run(FRCT3010)
             Case "MM"
                 Application.Run(FrMMSerie)
+            Case "LM"
+                Application.Run(FrLMSerie)
         End Select
     End Sub
 End Module
