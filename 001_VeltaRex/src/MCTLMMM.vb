@@ -162,6 +162,8 @@ Module MCTLMMM
                 Application.Run(FrZweiInEins)
             Case "CT"
                 Application.Run(FRCT3010)
+            Case "MM"
+                Application.Run(FrMMSerie)
             Case "LM"
                 Application.Run(FrLMSerie)
         End Select
