@@ -178,6 +178,25 @@ Partial Public Class FrLMSerie
     End Function
 
     ''' <summary>
+    ''' Keeps the meter's setup in the memory slot chosen in FrSave, under the name given there.
+    ''' </summary>
+    Private Sub TSBSGerät_Click(sender As Object, e As EventArgs) Handles TSBSGerät.Click
+        My.Forms.FrSave.ShowDialog()
+        If A.recNr > 0 Then Schreiben("SYST:SAVE " & A.recNr & "," & A.Fname)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the setup of the memory slot chosen in FrSave into the meter and reads it back.
+    ''' </summary>
+    Private Sub TSBLgerät_Click(sender As Object, e As EventArgs) Handles TSBLgerät.Click
+        My.Forms.FrSave.ShowDialog()
+        If A.recNr > 0 Then
+            Schreiben("SYST:LOAD " & A.recNr)
+            TSBLesen_Click(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Writes the setup into an .LMx file, in the sections and keys TSBLdatei reads.
     ''' </summary>
     Private Sub TSBSDatei_Click(sender As Object, e As EventArgs) Handles TSBSDatei.Click

@@ -309,6 +309,30 @@ Public Class LMSerieTests
     End Sub
 
     <Fact>
+    Sub Setup_im_Geraet_speichern_und_laden()
+        Fenster("LM1020A")
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim d As FrSave = Application.OpenForms.OfType(Of FrSave)().FirstOrDefault()
+                                 If d Is Nothing OrElse Not d.Visible Then Return
+                                 d.NUDNr.Value = 3
+                                 d.TBName.Text = "Spulen"
+                                 d.BTOK.PerformClick()
+                             End Sub
+        Uhr.Start()
+        f.TSBSGerät.PerformClick()
+        Dim Gelesen As Integer
+        SyncLock Befehle
+            Gelesen = Befehle.Where(Function(b) b = "COMP:SLIM?").Count
+        End SyncLock
+        f.TSBLgerät.PerformClick()
+        Uhr.Stop()
+        Assert.True(Gesendet("SYST:SAVE 3,Spulen"))
+        Assert.True(Gesendet("SYST:LOAD 3"))
+        Assert.True(Gesendet("COMP:SLIM?", Gelesen + 1))
+    End Sub
+
+    <Fact>
     Sub Setup_in_Datei_und_zurueck()
         Fenster("LM1020A")
         Dim Datei As String = IO.Path.Combine(Ordner, "Setup.LMx")
