@@ -317,7 +317,8 @@ Partial Public Class FrLMSerie
         End If
     End Sub
     Private Sub TSBMTStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBMTStop.Click
-        ' Stop only switches the status image and the buttons and clears A.Aktiv.
+        ' Stop switches the status image and the buttons, ends the cyclic trigger and clears A.Aktiv.
+        Timer2.Enabled = False
         TSBMTSTAtus.Image = My.Resources.rot
         TSBMTStart.Enabled = True : TSBMTStop.Enabled = False
         A.Aktiv = False

@@ -267,6 +267,7 @@ Partial Public Class FrLMSerie
             If A.DBAktiv Then DatenBank.ErgebSchreiben(True)
         End If
         If A.Schreiben Then DatSchreiben(ZZ, 2, 1)
+        Drucken()
     End Sub
 
     ''' <summary>
@@ -355,44 +356,20 @@ Partial Public Class FrLMSerie
         MTLBBin.Text = R.Pass
         If Not A.Aktiv Then Exit Sub
 
-        ZZ += 1
-        DGMT1.Rows.Add(ZZ, TBMTSern.Text, Date.Now.ToLongTimeString(), Werte(0), Werte(1), Werte(2), Werte(3), R.Pass)
+        Dim n As Integer = DGMT1.Rows.Count + 1
+        DGMT1.Rows.Add(n, TBMTSern.Text, Date.Now.ToLongTimeString(), Werte(0), Werte(1), Werte(2), Werte(3), R.Pass)
         Dim Linien() As Steema.TeeChart.Styles.Line = {LPrimMT, LSecMT, LW3MT, LW4MT}
         For k = 0 To 3
-            If Werte(k) IsNot Nothing Then Linien(k).Add(ZZ, Werte(k))
+            If Werte(k) IsNot Nothing Then Linien(k).Add(n, Werte(k))
         Next
         R.SerialNr = TBMTSern.Text : R.Time = Date.Now
         If g.Registriert = -1 Then
             If A.DBAktiv Then DatenBank.ErgebSchreiben(True)
-            If A.Schreiben Then DatSchreiben(ZZ, y, 1)
+            If A.Schreiben Then DatSchreiben(n, y, 1)
         End If
+        Drucken()
     End Sub
 
-    ''' <summary>
-    ''' Measures every step of DGalle once: Mu from the row, then MessenX, MessenMT or Messen
-    ''' as FrMulti's TSBMeasure chooses; the result and pass/fail against CMin / CMax go into the
-    ''' row.
-    ''' </summary>
-    Private Sub TSB4Trigger_Click(sender As Object, e As EventArgs) Handles TSB4Trigger.Click
-        Dim eh As String = "", eh2 As String = "", Erg As String
-        For Each Zeile As DataGridViewRow In DGalle.Rows
-            Mu.Func = Zeile.Cells("Column12").Value
-            Mu.Pin1 = Zeile.Cells("CPin1").Value : Mu.Pin2 = Zeile.Cells("CPin2").Value
-            Mu.Freq = MstrToSingle(Zeile.Cells("Column28").Value, Mu.Freqeh)
-            Mu.Level = MstrToSingle(Zeile.Cells("Column21").Value, Mu.LevelEh)
-            Mu.EH = Zeile.Cells("Column13").Value
-            Select Case LMT.Gerät
-                Case 1014, 1015 : Erg = MLM1010x1.MessenX(eh, eh2, Mu.Result)
-                Case 6366, 6630 : Erg = MessenMT(eh, eh2, Mu.Result)
-                Case Else : Erg = Messen(eh, eh2, Mu.Result)
-            End Select
-            Zeile.Cells("CResult").Value = Erg
-            Zeile.Cells("Column27").Value = eh
-            Dim Min As Single = MstrToSingle(Zeile.Cells("CMin").Value & Mu.EH)
-            Dim Max As Single = MstrToSingle(Zeile.Cells("CMax").Value & Mu.EH)
-            Zeile.Cells("CPass").Value = If(Erg <> "--" And Mu.Result >= Min And Mu.Result <= Max, "PASS", "FAIL")
-        Next
-    End Sub
 #End Region
 
 #Region "Allgemein"

@@ -429,4 +429,162 @@ Public Class LMSerieTests
         Fenster("LM1030A")
         Assert.Equal({"200", "800", "20", "%", "0,3"}, {f.CBSAnfang.Text, f.CBsEnde.Text, f.TBSSchritt.Text, f.CBFEH.Text, f.CB3Level.Text})
     End Sub
+
+    ''' <summary>Runs Aktion; FrMulti, once open, gets its step from Schritt, or Abbrechen without one.</summary>
+    Private Sub MitFrMulti(Aktion As Action, Optional Schritt As Action(Of FrMulti) = Nothing)
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim d As FrMulti = Application.OpenForms.OfType(Of FrMulti)().FirstOrDefault()
+                                 If d Is Nothing OrElse Not d.Visible Then Return
+                                 Uhr.Stop()
+                                 If Schritt Is Nothing Then d.ToolStripButton1.PerformClick() : Return
+                                 Schritt(d)
+                                 d.ToolStripButton2.PerformClick()
+                             End Sub
+        Uhr.Start()
+        Aktion()
+    End Sub
+
+    Private Function LSRS(Max As String) As Action(Of FrMulti)
+        Return Sub(d)
+                   d.CBfunk.SelectedItem = "LSRS" : d.TBFreq.Text = "1" : d.CBFreqEH.Text = "kHz"
+                   d.TBLevel.Text = "1" : d.CBLevelEH.Text = "V"
+                   d.TBStd.Text = "1" : d.CBStdeh.Text = "mH" : d.TBMin.Text = "-5" : d.CBMinEh.Text = "%"
+                   d.TBMax.Text = Max : d.CBMaxeh.Text = "%"
+               End Sub
+    End Function
+
+    ''' <summary>The list page sits behind the licence gate; it is switched on here directly.</summary>
+    Private Sub Listenseite()
+        f.TabPage1.Enabled = True
+        f.TabControl1.SelectedTab = f.TabPage1
+    End Sub
+
+    Private Function Zeilen() As String()
+        Return f.DGalle.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", Enumerable.Range(0, 10).Select(Function(i) CStr(r.Cells(i).Value)))).ToArray()
+    End Function
+
+    <Fact>
+    Sub Liste_bauen_bearbeiten_speichern_und_laden()
+        Fenster("LM1020A")
+        Listenseite()
+        MitFrMulti(Sub() f.TSBAppend.PerformClick(), LSRS("5"))
+        MitFrMulti(Sub() f.TSBAppend.PerformClick(), Sub(d)
+                                                         d.CBfunk.SelectedItem = "CPD" : d.TBStd.Text = "10" : d.CBStdeh.Text = "nF"
+                                                         d.TBMin.Text = "9" : d.CBMinEh.Text = "nF" : d.TBMax.Text = "11" : d.CBMaxeh.Text = "nF"
+                                                     End Sub)
+        MitFrMulti(Sub() f.TSBAppend.PerformClick())
+        f.DGalle.CurrentCell = f.DGalle.Rows(1).Cells(1)
+        MitFrMulti(Sub() f.TSBInsert.PerformClick(), Sub(d) d.TBPin1.Text = "3")
+        Assert.Equal({"1|LSRS||", "2|CPD|3|", "3|CPD||"}, Zeilen().Select(Function(z) z.Substring(0, z.IndexOf("|1 kHz"))))
+
+        f.DGalle.CurrentCell = f.DGalle.Rows(0).Cells(1)
+        MitFrMulti(Sub() f.DGalle.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DGalle, {EventArgs.Empty}),
+                   Sub(d) d.TBMax.Text = "8")
+        f.DGalle.CurrentCell = f.DGalle.Rows(1).Cells(1)
+        f.TSBdelete.PerformClick()
+        Dim Vorher = Zeilen()
+        Assert.Equal({"1|LSRS|||1 kHz|1 V|1 mH|H|-5 %|8 %", "2|CPD|||1 kHz|1 V|10 nF|F|9 nF|11 nF"}, Vorher)
+
+        Dim Datei As String = IO.Path.Combine(Ordner, "Liste.LMl")
+        Beantworten(Sub() f.TSBSaveList.PerformClick(), Datei)
+        f.DGalle.Rows.Clear()
+        Beantworten(Sub() f.TSBLoadList.PerformClick(), Datei)
+        Assert.Equal(Vorher, Zeilen())
+    End Sub
+
+    <Fact>
+    Sub Liste_einmal_und_zyklisch_messen()
+        Fenster("LM1020A")
+        Listenseite()
+        MitFrMulti(Sub() f.TSBAppend.PerformClick(), LSRS("5"))
+        MitFrMulti(Sub() f.TSBAppend.PerformClick(), LSRS("2"))
+        f.TSB4Start.PerformClick()
+
+        For Each b In {"FUNC:IMP LSRS", "FREQ 1000", "VOLT 1", "*TRG"}
+            Assert.True(Gesendet(b, 2), b)
+        Next
+        Assert.Equal({"1.002", "mH", "PASS", "1.030", "FAIL"}, {f.DGalle.Rows(0).Cells("CResult").Value, f.DGalle.Rows(0).Cells("Column27").Value,
+                     f.DGalle.Rows(0).Cells("CPass").Value, f.DGalle.Rows(1).Cells("CResult").Value, f.DGalle.Rows(1).Cells("CPass").Value})
+        Assert.True(f.TSB4Start.Enabled)
+
+        f.TSBMultizycl.PerformClick()
+        f.TSTTime.Text = "300"
+        f.TSB4Start.PerformClick()
+        Assert.True(f.TimerMulti.Enabled)
+        Assert.True(SpinWait.SpinUntil(Function()
+                                           Application.DoEvents()
+                                           SyncLock Befehle
+                                               Return Befehle.Where(Function(b) b = "FETC?").Count >= 6
+                                           End SyncLock
+                                       End Function, 10000))
+        f.TSB4Stop.PerformClick()
+        Assert.False(f.TimerMulti.Enabled)
+    End Sub
+
+    ''' <summary>
+    ''' Bin 1 (LS) 1 mH ±5 %, bin 2 (Q) 25 ±10 %, asked in turn; the second measurement's LS is too high.
+    ''' </summary>
+    Const EingabeMTSerie As String = "Version=V2.1" & vbLf & "UCID:Prod SnUm?=MT4711" & vbLf &
+        ":MEAS:AVER?=1" & vbLf & ":MEAS:FREQ?=1.00000E+3" & vbLf & ":MEAS:VOLT?=1.00000E+0" & vbLf & ":MEAS:TRIG:DEL?=0" & vbLf &
+        ":MEAS:PARA?=LS,Q,OFF,OFF" & vbLf & ":MEAS:COMP:NOM?=1.00000E-3" & vbLf & ":MEAS:COMP:NOM?=25" & vbLf &
+        ":MEAS:COMP:LOW?=-5" & vbLf & ":MEAS:COMP:LOW?=-10" & vbLf & ":MEAS:COMP:UPP?=5" & vbLf & ":MEAS:COMP:UPP?=10" & vbLf &
+        ":MEAS:COMP:MODE?=PERC" & vbLf & ":MEAS:COMP:STAT?=ON" & vbLf &
+        ":FETC?=1.02000E-3,2.60000E+1" & vbLf & ":FETC?=1.20000E-3,2.60000E+1" & vbLf
+
+    <Fact>
+    Sub Microtest_Serie_mit_Pass_Fail_und_zyklischem_Trigger()
+        Fenster("MICROTEST6366", EingabeMTSerie)
+        Assert.Equal({"LS", "Q", "OFF"}, {f.MTCBFunc1.Text, f.MTCBFunc2.Text, f.MTCBFunc3.Text})
+        f.TBMTSern.Text = "M1"
+        f.TSBMTZtrigger.PerformClick()
+        f.TSBMTStart.PerformClick()
+        f.TSBMTTRrigger.PerformClick()
+        Assert.Equal({"1.020 ", "26.000 "}, {f.MTLBPRIM.Text, f.MTLBSEC.Text})
+        ' The cyclic trigger sits behind the licence gate; its timer is started here directly
+        Assert.False(f.Timer2.Enabled)
+        f.Timer2.Interval = 300
+        f.Timer2.Start()
+        Assert.True(SpinWait.SpinUntil(Function()
+                                           Application.DoEvents()
+                                           Return f.DGMT1.Rows.Count >= 2
+                                       End Function, 10000))
+        f.TSBMTStop.PerformClick()
+
+        Assert.False(f.Timer2.Enabled)
+        Assert.Equal({"1", "M1", "0.00102", "26", "PASS"}, {1, 2, 4, 5, 8}.Select(Function(i) CStr(f.DGMT1.Rows(0).Cells(i - 1).Value)))
+        Assert.Equal("FAIL", f.DGMT1.Rows(1).Cells(7).Value)
+        Assert.Equal(0.0012, f.LPrimMT.YValues.Maximum, 6)
+    End Sub
+
+    <Fact>
+    Sub Serienmessung_druckt_das_Protokoll()
+        Fenster("LM1020A")
+        A.MK3Path = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LMSerieTests).Assembly.Location), "..", "..", "..", "..", "..", "001_VeltaRex", "MK3"))
+        Dim PDF As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        IO.Directory.CreateDirectory(PDF)
+        Dim Vorher = IO.Directory.GetFiles(PDF)
+        f.TSCPrint.SelectedItem = "only fail"
+        f.TBPart.Text = "T100"
+        f.TBSerno.Text = "S7"
+        f.TSBStart.PerformClick()
+        f.TSBTrigger.PerformClick()
+        Thread.Sleep(1000)
+        Assert.Empty(IO.Directory.GetFiles(PDF, "*.pdf").Except(Vorher))
+        f.TSCPrint.SelectedItem = "pass and fail"
+        f.TSBTrigger.PerformClick()
+
+        Dim Neu As String = Nothing
+        Assert.True(SpinWait.SpinUntil(Function()
+                                           Neu = IO.Directory.GetFiles(PDF, "*.pdf").Except(Vorher).FirstOrDefault()
+                                           Return Neu IsNot Nothing AndAlso New IO.FileInfo(Neu).Length > 0
+                                       End Function, 30000))
+        Thread.Sleep(500)
+        Dim Leser As Process = Process.Start(New ProcessStartInfo("pdftotext", $"-raw ""{Neu}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Text As String = Leser.StandardOutput.ReadToEnd()
+        Leser.WaitForExit()
+        Assert.Contains("Pruefprotokoll T100", Text)
+        Assert.Contains("Seriennummer: S7", Text)
+        Assert.Matches("LSRS\s*990\.000 .H\s+1\.010 mH\s+1\.030 mH\s+PASS", Text)
+    End Sub
 End Class
