@@ -110,7 +110,7 @@ Public Class LMSerieTests
 
         Assert.Same(f.TPMT, f.TabControl1.SelectedTab)
         Assert.False(f.TBMEAS.Enabled)
-        Assert.Equal(9, f.MTCBFunc1.Items.Count)
+        Assert.Equal(10, f.MTCBFunc1.Items.Count)
         Assert.Equal({"LS", "Q", "H"}, {f.MTCBFunc1.Text, f.MTCBFunc2.Text, f.MTLBE1.Text})
         Assert.Equal({"Δ%", "ON"}, {f.CBMode1.Text, f.CBComp1.Text})
     End Sub
