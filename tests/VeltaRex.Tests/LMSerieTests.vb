@@ -587,4 +587,36 @@ Public Class LMSerieTests
         Assert.Contains("Seriennummer: S7", Text)
         Assert.Matches("LSRS\s*990\.000 .H\s+1\.010 mH\s+1\.030 mH\s+PASS", Text)
     End Sub
+
+    ''' <summary>
+    ''' Without a meter answering on CP(1) the start says so and opens the settings, rather than
+    ''' splitting a device string it never got.
+    ''' </summary>
+    <Fact>
+    Sub Start_ohne_Messgeraet_oeffnet_die_Einstellungen()
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim Port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        WriteStringIni("LM", "Anschluss", "LAN", A.IniDatei)
+        WriteStringIni("LM", "TCP", "127.0.0.1", A.IniDatei)
+        WriteStringIni("LM", "Port", Port, A.IniDatei)
+        MCTLMMM.IniLesen()
+        A.Gerät = Nothing
+        Dim Geoeffnet As Boolean = False
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Dialog In Application.OpenForms.OfType(Of FREinstell).ToList()
+                                     Geoeffnet = True
+                                     Dialog.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        f = New FrLMSerie
+        Dim Meldungen = Beantworten(Sub() f.Show())
+        Uhr.Stop()
+
+        Assert.Contains("kein Gerät gefunden", Meldungen)
+        Assert.True(Geoeffnet)
+    End Sub
 End Class
