@@ -32,35 +32,14 @@ Public Class CT3010Tests
     Private ReadOnly Listen As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "TALSAVEX")
     Private f As FRCT3010
 
-    Private Sub Starten(Programm As String, Argumente As String, Zeilen As List(Of String))
-        Dim p As New Process With {.StartInfo = New ProcessStartInfo(Programm, Argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
-        AddHandler p.OutputDataReceived,
-            Sub(s, e)
-                If e.Data Is Nothing Then Return
-                SyncLock Zeilen
-                    Zeilen.Add(e.Data)
-                End SyncLock
-            End Sub
-        p.Start()
-        p.BeginOutputReadLine()
-        Prozesse.Add(p)
-    End Sub
-
     ''' <summary>
     ''' Starts the stand-in playing a CT3010 on Text, links COM3 in a new working folder to it and
     ''' points [CT] there; then opens the window, whose Load connects.
     ''' </summary>
     Private Function Fenster(Optional Text As String = Eingabe) As FRCT3010
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim Port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim Datei As String = IO.Path.Combine(Ordner, "Eingabe.txt")
-        IO.File.WriteAllText(Datei, Text)
-        Starten("mono", $"""{IO.Path.Combine(IO.Path.GetDirectoryName(GetType(CT3010Tests).Assembly.Location), "Instrument.exe")}"" {Port} CT3010 ""{Datei}""", Befehle)
-        Assert.True(SpinWait.SpinUntil(Function() Befehle.Count > 0, 10000))
+        Dim Port As Integer = Messgerät("CT3010", Text, Ordner, Befehle, Prozesse)
         Environment.CurrentDirectory = Ordner
-        Starten("socat", $"pty,link=COM3,raw,echo=0 tcp:127.0.0.1:{Port}", New List(Of String))
+        Starten("socat", $"pty,link=COM3,raw,echo=0 tcp:127.0.0.1:{Port}", New List(Of String), Prozesse)
         Assert.True(SpinWait.SpinUntil(Function() IO.File.Exists("COM3"), 5000))
         WriteStringIni("CT", "COM", "COM3", A.IniDatei)
         MCTLMMM.IniLesen()
@@ -84,10 +63,6 @@ Public Class CT3010Tests
                                       End SyncLock
                                   End Function, 2000)
     End Function
-
-    Private Sub Taste(c As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
-    End Sub
 
     ''' <summary>Loads program 1 and starts a series.</summary>
     Private Sub Laden_und_Starten()

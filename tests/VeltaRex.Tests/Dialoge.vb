@@ -59,4 +59,46 @@ Module Dialoge
         IO.File.WriteAllText(A.IniDatei, Inhalt)
         Return Ordner
     End Function
+
+    ''' <summary>
+    ''' Starts Programm; each line it prints goes to Zeilen. The process joins Prozesse, which the
+    ''' test class ends in Dispose.
+    ''' </summary>
+    Sub Starten(Programm As String, Argumente As String, Zeilen As List(Of String), Prozesse As List(Of Process))
+        Dim p As New Process With {.StartInfo = New ProcessStartInfo(Programm, Argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler p.OutputDataReceived,
+            Sub(s, e)
+                If e.Data Is Nothing Then Return
+                SyncLock Zeilen
+                    Zeilen.Add(e.Data)
+                End SyncLock
+            End Sub
+        p.Start()
+        p.BeginOutputReadLine()
+        Prozesse.Add(p)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the instrument stand-in playing Modell on a free loopback port, with Eingabe as its
+    ''' input file in Ordner, and returns the port once it has printed its first line to Befehle.
+    ''' </summary>
+    Function Messgerät(Modell As String, Eingabe As String, Ordner As String, Befehle As List(Of String), Prozesse As List(Of Process)) As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim Port As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim Datei As String = IO.Path.Combine(Ordner, "Eingabe.txt")
+        IO.File.WriteAllText(Datei, Eingabe)
+        Dim n As Integer = Befehle.Count
+        Starten("mono", $"""{IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Dialoge).Assembly.Location), "Instrument.exe")}"" {Port} {Modell} ""{Datei}""", Befehle, Prozesse)
+        Assert.True(Threading.SpinWait.SpinUntil(Function() Befehle.Count > n, 10000))
+        Return Port
+    End Function
+
+    ''' <summary>
+    ''' Raises KeyDown on c as a key press k would.
+    ''' </summary>
+    Sub Taste(c As Control, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    End Sub
 End Module

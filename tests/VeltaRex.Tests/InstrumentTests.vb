@@ -19,37 +19,12 @@ Public Class InstrumentTests
     Private ReadOnly Prozesse As New List(Of Process)
     Private ReadOnly Links As New List(Of String)
 
-    Private Function Starten(Programm As String, Argumente As String, Zeilen As List(Of String)) As Process
-        Dim p As New Process With {.StartInfo = New ProcessStartInfo(Programm, Argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
-        AddHandler p.OutputDataReceived,
-            Sub(s, e)
-                If e.Data Is Nothing Then Return
-                SyncLock Zeilen
-                    Zeilen.Add(e.Data)
-                End SyncLock
-            End Sub
-        p.Start()
-        p.BeginOutputReadLine()
-        Prozesse.Add(p)
-        Return p
-    End Function
-
     ''' <summary>
     ''' Starts the stand-in playing Modell and returns its port; the commands it gets land in
     ''' Befehle after its first line.
     ''' </summary>
     Private Function Messgerät(Modell As String, Optional Befehle As List(Of String) = Nothing) As Integer
-        Befehle = If(Befehle, New List(Of String))
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim Port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim Datei As String = IO.Path.Combine(Ordner, "Eingabe.txt")
-        IO.File.WriteAllText(Datei, Eingabe)
-        Starten("mono", $"""{IO.Path.Combine(IO.Path.GetDirectoryName(GetType(InstrumentTests).Assembly.Location), "Instrument.exe")}"" {Port} {Modell} ""{Datei}""", Befehle)
-        Dim b = Befehle
-        Assert.True(SpinWait.SpinUntil(Function() b.Count > 0, 10000))
-        Return Port
+        Return Dialoge.Messgerät(Modell, Eingabe, Ordner, If(Befehle, New List(Of String)), Prozesse)
     End Function
 
     ''' <summary>
@@ -59,7 +34,7 @@ Public Class InstrumentTests
     Private Sub Verbinden(Name As String, Port As Integer)
         Environment.CurrentDirectory = Ordner
         Links.Add(IO.Path.GetFullPath(Name))
-        Starten("socat", $"pty,link={Name},raw,echo=0 tcp:127.0.0.1:{Port}", New List(Of String))
+        Starten("socat", $"pty,link={Name},raw,echo=0 tcp:127.0.0.1:{Port}", New List(Of String), Prozesse)
         Assert.True(SpinWait.SpinUntil(Function() IO.File.Exists(Name), 5000))
     End Sub
 

@@ -29,34 +29,12 @@ Public Class LMSerieTests
     Private ReadOnly Befehle As New List(Of String)
     Private f As FrLMSerie
 
-    Private Sub Starten(Programm As String, Argumente As String, Zeilen As List(Of String))
-        Dim p As New Process With {.StartInfo = New ProcessStartInfo(Programm, Argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
-        AddHandler p.OutputDataReceived,
-            Sub(s, e)
-                If e.Data Is Nothing Then Return
-                SyncLock Zeilen
-                    Zeilen.Add(e.Data)
-                End SyncLock
-            End Sub
-        p.Start()
-        p.BeginOutputReadLine()
-        Prozesse.Add(p)
-    End Sub
-
     ''' <summary>
     ''' Starts the stand-in playing Modell on Text, points [LM] at it over TCP and opens the window,
     ''' whose Load connects, identifies the meter and reads its settings.
     ''' </summary>
     Private Function Fenster(Modell As String, Optional Text As String = Eingabe) As List(Of String)
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim Port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim Datei As String = IO.Path.Combine(Ordner, "Eingabe.txt")
-        IO.File.WriteAllText(Datei, Text)
-        Dim n As Integer = Befehle.Count
-        Starten("mono", $"""{IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LMSerieTests).Assembly.Location), "Instrument.exe")}"" {Port} {Modell} ""{Datei}""", Befehle)
-        Assert.True(SpinWait.SpinUntil(Function() Befehle.Count > n, 10000))
+        Dim Port As Integer = Messgerät(Modell, Text, Ordner, Befehle, Prozesse)
         WriteStringIni("LM", "Anschluss", "LAN", A.IniDatei)
         WriteStringIni("LM", "TCP", "127.0.0.1", A.IniDatei)
         WriteStringIni("LM", "Port", Port, A.IniDatei)
@@ -75,10 +53,6 @@ Public Class LMSerieTests
                                       End SyncLock
                                   End Function, 2000)
     End Function
-
-    Private Sub Taste(c As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If f IsNot Nothing AndAlso Not f.IsDisposed Then f.Close()
@@ -218,7 +192,7 @@ Public Class LMSerieTests
     Sub Schnittstellen_Einstellungen_und_Ende()
         Fenster("LM1020A")
         Dim Link As String = "/dev/ttyUSBlm9"
-        Starten("socat", $"pty,link={Link},raw,echo=0 tcp:127.0.0.1:{MCTLMMM.CP(1).Port}", New List(Of String))
+        Starten("socat", $"pty,link={Link},raw,echo=0 tcp:127.0.0.1:{MCTLMMM.CP(1).Port}", New List(Of String), Prozesse)
         Assert.True(SpinWait.SpinUntil(Function() IO.File.Exists(Link), 5000))
         Try
             f.TSCPorts.PerformClick()

@@ -23,31 +23,14 @@ Public Class MMSerieTests
 
     Private ReadOnly Ordner As String = NeueIni()
     Private ReadOnly Befehle As New List(Of String)
-    Private Gerät As Process
+    Private ReadOnly Prozesse As New List(Of Process)
     Private f As FrMMSerie
 
     ''' <summary>
     ''' Starts the stand-in on a free loopback port, points [MM] at it and opens the window.
     ''' </summary>
     Private Function Fenster() As FrMMSerie
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim Port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Dim Datei As String = IO.Path.Combine(Ordner, "Eingabe.txt")
-        IO.File.WriteAllText(Datei, Eingabe)
-        Dim Programm As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MMSerieTests).Assembly.Location), "Instrument.exe")
-        Gerät = New Process With {.StartInfo = New ProcessStartInfo("mono", $"""{Programm}"" {Port} MM2030 ""{Datei}""") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
-        AddHandler Gerät.OutputDataReceived,
-            Sub(s, e)
-                If e.Data Is Nothing Then Return
-                SyncLock Befehle
-                    Befehle.Add(e.Data)
-                End SyncLock
-            End Sub
-        Gerät.Start()
-        Gerät.BeginOutputReadLine()
-        Assert.True(SpinWait.SpinUntil(Function() Befehle.Count > 0, 10000))
+        Dim Port As Integer = Messgerät("MM2030", Eingabe, Ordner, Befehle, Prozesse)
         WriteStringIni("MM", "Anschluss", "LAN", A.IniDatei)
         WriteStringIni("MM", "TCP", "127.0.0.1", A.IniDatei)
         WriteStringIni("MM", "Port", Port, A.IniDatei)
@@ -72,7 +55,7 @@ Public Class MMSerieTests
     ''' <summary>Types Text into t and presses Enter.</summary>
     Private Sub Eingeben(t As Control, Text As String)
         t.Text = Text
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New KeyEventArgs(Keys.Return)})
+        Taste(t, Keys.Return)
     End Sub
 
     ''' <summary>Runs Aktion; FrSave, once open, gets slot Nr, Name and OK (Nr 0: Abbrechen).</summary>
@@ -100,9 +83,10 @@ Public Class MMSerieTests
         If f IsNot Nothing AndAlso Not f.IsDisposed Then f.Close()
         A.Aktiv = False
         A.Schreiben = False
-        If Gerät Is Nothing Then Return
-        If Not Gerät.HasExited Then Gerät.Kill()
-        Gerät.WaitForExit()
+        For Each p As Process In Prozesse
+            If Not p.HasExited Then p.Kill()
+            p.WaitForExit()
+        Next
     End Sub
 
     <Fact>
