@@ -158,7 +158,7 @@ Module MCTLMMM
         If A.DBAktiv Then vbzkauto = True : FRVerbindung.ShowDialog()
 
         Select Case If(Args.Length > 0, Args(0), "")
-            Case "2in1"
+            Case "2in1", ""
                 Application.Run(FrZweiInEins)
             Case "CT"
                 Application.Run(FRCT3010)

@@ -36,6 +36,23 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Sub Ohne_Argument_oeffnet_das_2in1_Fenster()
+        Dim Fenster As New List(Of String)
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    Fenster.Add(f.Name)
+                    f.Close()
+                Next
+            End Sub
+        Uhr.Start()
+        MCTLMMM.Main({})
+        Uhr.Stop()
+        Assert.Equal("FrZweiInEins", Fenster.Last())
+    End Sub
+
+    <Fact>
     Sub Lizenz_bleibt_gesperrt()
         g.Registriert = 0
         MCTLMMM.LizenzPrüfen()
