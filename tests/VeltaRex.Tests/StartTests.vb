@@ -53,6 +53,14 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Sub Einzeltrafo_Fenster_ist_im_Build()
+        Dim f As New FrSingleTrans
+        f.Show()
+        Assert.Equal({"Cancel", "accept"}, f.ToolStrip1.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray())
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub Lizenz_bleibt_gesperrt()
         g.Registriert = 0
         MCTLMMM.LizenzPrüfen()
