@@ -1022,8 +1022,9 @@ Public Class FrZweiInEins
     End Sub
 
     ''' <summary>
-    ''' Reads the chosen file, splits it at CR and hands each non-empty line to FileAuswerten3,
-    ''' pausing with a message box after each line.
+    ''' Reads the chosen file, puts back the grid's own columns (a results file replaces them),
+    ''' splits it at CR and hands each non-empty line to FileAuswerten3, pausing with a message box
+    ''' after each line.
     ''' </summary>
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Dim Wählen As New OpenFileDialog
@@ -1036,6 +1037,8 @@ Public Class FrZweiInEins
         If My.Computer.FileSystem.FileExists(Sfile) Then
             s = My.Computer.FileSystem.ReadAllText(Sfile)
             Dim ss As String() = s.Split(Chr(13))
+            DGErgeb.Columns.Clear()
+            DGErgeb.Columns.AddRange(New DataGridViewColumn() {CNr, CWind, CFunc, CMinE, CMaxE, CValue, CEH, CPass})
             DGErgeb.Refresh()
             For i = 0 To ss.Length - 1
                 ss(i) = ss(i).Replace(vbLf, "")

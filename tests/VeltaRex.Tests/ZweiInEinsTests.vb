@@ -126,4 +126,14 @@ Public Class ZweiInEinsTests
                       f.DGErgeb("CValue", 0).Value, f.DGErgeb("CEH", 0).Value, f.DGErgeb("CPass", 0).Value})
         f.Close()
     End Sub
+
+    <Fact>
+    Sub Testdatei_nach_Ergebnisdatei()
+        IniDatei.WriteStringIni("2in1", "Datafile", Datei("T100.csv", Ergebnisse), A.IniDatei)
+        Dim f = Fenster()
+        f.TSBErgebLaden.PerformClick()
+        Beantworten(Sub() f.ToolStripButton1.PerformClick(), Datei("binterm.txt", "T101;[P1],LS,1.5,mH,x,PASS"))
+        Assert.Equal({"T101", "LS", "PASS"}, {f.DGErgeb(0, 0).Value, f.DGErgeb("CFunc", 0).Value, f.DGErgeb("CPass", 0).Value})
+        f.Close()
+    End Sub
 End Class
