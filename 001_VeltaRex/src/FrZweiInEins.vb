@@ -684,12 +684,10 @@ Public Class FrZweiInEins
                 Case 8
                     Dim Spcount As Integer = speicher.Length
                     ' Each fourth field from 5 on adds two to spalte. When the field is non-empty,
-                    ' the grid is sized to 3 + spalte columns and the last column is renamed after
-                    ' the field.
-                    For j = 5 To Spcount Step 4
+                    ' it heads that group's value column CMW…, at 2 + spalte.
+                    For j = 5 To Spcount - 1 Step 4
                         spalte += 2
                         If speicher(j) > "" Then
-                            DGErgeb.ColumnCount = 3 + spalte
                             DGErgeb.Columns(2 + spalte).HeaderText = speicher(j)
                         End If
 

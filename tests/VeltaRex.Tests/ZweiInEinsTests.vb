@@ -16,6 +16,13 @@ Public Class ZweiInEinsTests
         "2,,FAIL,01.01.2026,10:01:00,2.5,,,10,," & vbCrLf &
         "3,,pass,01.01.2026,10:02:00,1.2,,,10,," & vbCrLf
 
+    Const Vierer As String = "Nr,6265,Pass,Date,Time,RDC,a,b,c,TURN,a,b,c" & vbCrLf &
+        "TT,7631" & vbCrLf & "SW,1.0" & vbCrLf & "ID,T100" & vbCrLf & "FX,F1" & vbCrLf & "OP,Max" & vbCrLf &
+        "BA,B1" & vbCrLf & "WA,x" & vbCrLf & "Name,,,,,P1 RDC,,,,P1 TURN,,," & vbCrLf &
+        "Std,,,,,1.5,,,,10,,," & vbCrLf & "Tol,,,,,0.5,,,,1,,," & vbCrLf &
+        "1,,PASS,01.01.2026,10:00:00,RDC,1.5,Ohm,PASS,TURN,10,T,PASS" & vbCrLf &
+        "2,,FAIL,01.01.2026,10:01:00,RDC,2.5,Ohm,FAIL,TURN,10,T,PASS" & vbCrLf
+
     Private ReadOnly Ordner As String = NeueIni()
 
     Private Function Datei(Name As String, Inhalt As String) As String
@@ -97,6 +104,17 @@ Public Class ZweiInEinsTests
         Assert.Equal("2.5", f.DGErgeb("CMW0", 1).Value)
         Assert.Equal({"3", "2", "1", CStr(Math.Round(200 / 3, 2)), CStr(Math.Round(100 / 3, 2))},
                      {f.LBAnz.Text, f.LBAnzPass.Text, f.LBAnzFail.Text, f.LBAnzPassP.Text, f.LBAnzFailP.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Sub Ergebnisdatei_mit_vier_Feldern_je_Gruppe()
+        IniDatei.WriteStringIni("2in1", "Datafile", Datei("T100.csv", Vierer), A.IniDatei)
+        Dim f = Fenster()
+        f.TSBErgebLaden.PerformClick()
+        Assert.Equal({"2", "1", "1"}, {f.LBAnz.Text, f.LBAnzPass.Text, f.LBAnzFail.Text})
+        Assert.Equal({"P1 RDC", "P1 TURN"}, {f.DGErgeb.Columns("CMW0").HeaderText, f.DGErgeb.Columns("CMW1").HeaderText})
+        Assert.Equal({"2.5", "Ohm", "10"}, {f.DGErgeb("CMW0", 11).Value, f.DGErgeb("CMW20", 11).Value, f.DGErgeb("CMW1", 11).Value})
         f.Close()
     End Sub
 
