@@ -85,8 +85,8 @@ Public Class FrZweiInEins
 
 
         ' When the INI file has no entry, the defaults are COM2, COM3 and 115200 baud.
-        CB626X.Text = IniDatei.GetStringIni("2in1", "Com626X", "COM2", 10, A.IniDatei)
-        CB7631.Text = IniDatei.GetStringIni("2in1", "Com7631", "COM3", 10, A.IniDatei)
+        CB626X.Text = IniDatei.GetStringIni("2in1", "Com626X", "COM2", 20, A.IniDatei)
+        CB7631.Text = IniDatei.GetStringIni("2in1", "Com7631", "COM3", 20, A.IniDatei)
         CBBoud626x.Text = IniDatei.GetStringIni("2in1", "BOUD626X", "115200", 10, A.IniDatei)
         CBBoud7631.Text = IniDatei.GetStringIni("2in1", "BOUD7631", "115200", 10, A.IniDatei)
 

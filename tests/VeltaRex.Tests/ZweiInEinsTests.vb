@@ -57,6 +57,23 @@ Public Class ZweiInEinsTests
     End Sub
 
     <Fact>
+    Sub Lange_Portnamen_kommen_beim_naechsten_Start_wieder()
+        Dim Prozesse As New List(Of Process)
+        Starten("socat", "pty,link=/dev/ttyUSB15,raw,echo=0 pty,raw,echo=0", New List(Of String), Prozesse)
+        Assert.True(Threading.SpinWait.SpinUntil(Function() IO.File.Exists("/dev/ttyUSB15"), 5000))
+        Dim f = Fenster()
+        f.CB626X.SelectedItem = "/dev/ttyUSB15"
+        f.CB7631.SelectedItem = "/dev/ttyUSB15"
+        f.Close()
+
+        f = Fenster()
+        Prozesse(0).Kill()
+        IO.File.Delete("/dev/ttyUSB15")
+        Assert.Equal({"/dev/ttyUSB15", "/dev/ttyUSB15"}, {f.CB626X.Text, f.CB7631.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub Dateiwahl_bleibt_fuer_den_naechsten_Start()
         Dim Prog As String = Datei("T100.2i1", Programm)
         Dim Erg As String = Datei("T100.csv", Ergebnisse)
