@@ -36,10 +36,12 @@ Module MCTLMMM
 
     ''' <summary>
     ''' Sends T to the meter and returns its reply line. SerialPort2 goes over TCP when CP(1) is a
-    ''' LAN connection. A serial read that times out gives "Timeout".
+    ''' LAN connection. No reply gives "Timeout": a read that times out, a port that is not open, a
+    ''' TCP query that gets no answer.
     ''' </summary>
     Public Function Abfragen(port As SerialPort, T As String) As String
         If port Is SerialPort2 And CP(1).Lan Then Return MTrafo.TCPAbfragen(T, CP(1))
+        If Not port.IsOpen Then Return "Timeout"
         If port.BytesToRead > 0 Then port.ReadExisting()
         port.Write(T & vbLf)
         Try

@@ -62,14 +62,15 @@ Module MTrafo
 
     End Sub
     ''' <summary>
-    ''' Returns "" when the write or read throws, including the read timeout.
+    ''' Returns "Timeout" when no reply comes, as a serial query does: the write or read throws
+    ''' (no connection, the read timeout) or the connection has ended.
     ''' </summary>
     Function TCPAbfragen(T As String, cp As MCTLMMM.ComportEinstellungen)
-        Dim Answer As String = ""
+        Dim Answer As String = "Timeout"
         Try
             cp.Writer.WriteLine(T & vbLf)
             Thread.Sleep(50)
-            Answer = cp.Reader.ReadLine()
+            Answer = If(cp.Reader.ReadLine(), Answer)
         Catch ex As Exception
             MsgBox(Today & " " & TimeOfDay & " #FEHLER// " & ex.Message)
         End Try

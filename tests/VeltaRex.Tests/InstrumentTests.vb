@@ -101,6 +101,21 @@ Public Class InstrumentTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' A port that fails to open (a plain file, no terminal) is reported and answers "Timeout".
+    ''' </summary>
+    <Fact>
+    Sub Verbinden_mit_einem_Port_der_nicht_aufgeht_meldet_es()
+        IO.File.WriteAllText("/dev/ttyUSB17", "")
+        Links.Add("/dev/ttyUSB17")
+        Dim f As New FrZweiInEins
+        f.Show()
+        f.CB626X.SelectedItem = "/dev/ttyUSB17"
+        f.CB7631.SelectedItem = "/dev/ttyUSB17"
+        Assert.Equal(2, Beantworten(Sub() f.BTConnect.PerformClick()).Count)
+        f.Close()
+    End Sub
+
     <Fact>
     Sub Porttest_der_Einstellungen_zeigt_die_Kennung()
         Verbinden("/dev/ttyUSB1030", Messgerät("LM1030A"))

@@ -103,6 +103,24 @@ Public Class MMSerieTests
     End Sub
 
     <Fact>
+    Sub Ohne_Messgeraet_meldet_der_Start_kein_Geraet()
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        WriteStringIni("MM", "Anschluss", "LAN", A.IniDatei)
+        WriteStringIni("MM", "TCP", "127.0.0.1", A.IniDatei)
+        WriteStringIni("MM", "Port", CType(l.LocalEndpoint, IPEndPoint).Port, A.IniDatei)
+        l.Stop()
+        MCTLMMM.IniLesen()
+        MCTLMMM.CP(2).Writer = Nothing ' as at the program's start: no connection yet
+        A.Gerät = Nothing
+        f = New FrMMSerie
+        Dim Meldungen = Beantworten(Sub() f.Show())
+        ' "Connection refused" from Connect and from Load, the failed *IDN? query, and no more queries.
+        Assert.Equal(4, Meldungen.Count)
+        Assert.Equal("Kein Gerät gefunden", Meldungen.Last())
+    End Sub
+
+    <Fact>
     Sub Einstellung_geht_einmal_ans_Geraet_und_kommt_beim_Lesen_zurueck()
         Dim f = Fenster()
         f.CBSpeed.SelectedItem = "MED"
