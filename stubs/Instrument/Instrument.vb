@@ -13,7 +13,8 @@ Imports System.Text
 ''' answered with ("FETC?=1.2E-3,0.05"; a key given on several lines answers with its values in
 ''' turn, the last one stays), Version=, and the CT3010's program dumps (Programm.n.field=) and
 ''' result frame (Ergebnis.field=), ";" between the values of a field. "X value" stores value under
-''' X, "X?" answers it. Each command line received is echoed to the console.
+''' X, "X?" answers it (a milliohm meter a number in exponent form). Each command line received is
+''' echoed to the console.
 ''' </summary>
 Module Instrument
     ''' <summary>Field, byte offset and kind (b byte, f 4-byte float, t text) of FRCT3010.4.vb Auswerten2.</summary>
@@ -128,7 +129,7 @@ Module Instrument
             Case Frage
                 Return Zeile(Lesen(k))
             Case Wert <> ""
-                Werte(k) = New Queue(Of String)({Wert})
+                Werte(k) = New Queue(Of String)({If(Modell.StartsWith("MM"), Exponent(Wert), Wert)})
         End Select
         Return Nothing
     End Function
@@ -143,6 +144,16 @@ Module Instrument
             Return "MICROTEST," & Modell.Replace("MICROTEST", "") & "," & Seriennr & "," & Version
         End If
         Return "TALSAVEX," & Modell & "," & Version & "," & Seriennr
+    End Function
+
+    ''' <summary>
+    ''' A milliohm meter answers a number in exponent form, however it was set: "200" and "0.2k"
+    ''' give "2.00000E+2"; any other value ("ON", "10,-5") stays as it is.
+    ''' </summary>
+    Private Function Exponent(Wert As String) As String
+        Dim Zahl As Double, Faktor As Double = If(Wert.EndsWith("m"), 0.001, If(Wert.EndsWith("k"), 1000, 1))
+        If Not Double.TryParse(Wert.TrimEnd("m"c, "k"c), NumberStyles.Float, CultureInfo.InvariantCulture, Zahl) Then Return Wert
+        Return (Zahl * Faktor).ToString("0.00000E+0", CultureInfo.InvariantCulture)
     End Function
 
     Private Function Zeile(Text As String) As Byte()

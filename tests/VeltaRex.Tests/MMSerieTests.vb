@@ -121,6 +121,14 @@ Public Class MMSerieTests
     End Sub
 
     <Fact>
+    Sub Bereich_aus_der_Liste_kommt_beim_Lesen_zurueck()
+        Dim f = Fenster()
+        f.CBRange.SelectedItem = "2k"
+        f.TSBLesen.PerformClick()
+        Assert.Equal("2k", f.CBRange.Text)
+    End Sub
+
+    <Fact>
     Sub Einstellung_geht_einmal_ans_Geraet_und_kommt_beim_Lesen_zurueck()
         Dim f = Fenster()
         f.CBSpeed.SelectedItem = "MED"
