@@ -42,25 +42,26 @@ Public Class FrZweiInEins
 
         Cursor.Current = Cursors.Default
         ' Each list is copied until the first Nothing entry. An empty string is still added as an
-        ' item and then ends the copy, and at most 101 entries (0 to 100) are read.
+        ' item and then ends the copy, and at most 101 entries (0 to 100) are read. Each box shows
+        ' the first entry of its list, the preselection.
         For i = 0 To 100
             If IsNothing(BatchV(i)) Then Exit For
             CBBatch.Items.Add(BatchV(i))
             If BatchV(i) = "" Then Exit For
         Next
-        CBBatch.Text = Batch
+        CBBatch.Text = Split(Batch, ";")(0)
         For i = 0 To 100
             If IsNothing(OperatorV(i)) Then Exit For
             CBOperator.Items.Add(OperatorV(i))
             If OperatorV(i) = "" Then Exit For
         Next
-        CBOperator.Text = Prüfer
+        CBOperator.Text = Split(Prüfer, ";")(0)
         For i = 0 To 100
             If IsNothing(FixtureV(i)) Then Exit For
             CBFixture.Items.Add(FixtureV(i))
             If FixtureV(i) = "" Then Exit For
         Next
-        CBFixture.Text = Fixture
+        CBFixture.Text = Split(Fixture, ";")(0)
 
         g.AtUnitID = "MT2in1"
         g.UnitTyp = "6265"

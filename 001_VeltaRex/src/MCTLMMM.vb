@@ -22,8 +22,8 @@ Module MCTLMMM
     Public SerialPort2 As SerialPort
     Public SPScanner As SerialPort
     ''' <summary>
-    ''' Preselections of the recent lists; the whole lists stand split in MTrafo.BatchV, FixtureV
-    ''' and OperatorV.
+    ''' The recent lists, ";"-separated with the preselection first; they stand split in
+    ''' MTrafo.BatchV, FixtureV and OperatorV.
     ''' </summary>
     Public Part, Batch, Prüfer, Fixture As String
     Public DBDatei As String
@@ -125,14 +125,14 @@ Module MCTLMMM
     End Sub
 
     ''' <summary>
-    ''' Splits the ";"-separated list under Schlüssel into Liste and returns its first entry, the
-    ''' preselection.
+    ''' Splits the ";"-separated list under Schlüssel into Liste and returns the whole list, as the
+    ''' windows write it (the preselection first).
     ''' </summary>
     Private Function ListeLesen(Schlüssel As String, Liste() As String) As String
         Dim Einträge() As String = GetStringIni("Allgemein", Schlüssel, "", 255, A.IniDatei).Split(";"c)
         Array.Clear(Liste, 0, Liste.Length)
         Array.Copy(Einträge, Liste, Math.Min(Einträge.Length, Liste.Length))
-        Return Einträge(0)
+        Return String.Join(";", Einträge)
     End Function
 
     ''' <summary>

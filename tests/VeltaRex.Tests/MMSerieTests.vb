@@ -129,6 +129,14 @@ Public Class MMSerieTests
     End Sub
 
     <Fact>
+    Sub Auftragsliste_kommt_ganz_aus_der_INI()
+        WriteStringIni("Allgemein", "Auftrag", "AUF-31;AUF-32", A.IniDatei)
+        IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "TALSAVEX"))
+        Dim f = Fenster()
+        Assert.Equal({"AUF-31", "AUF-32"}, f.CBbatch.Items.Cast(Of String).ToArray())
+    End Sub
+
+    <Fact>
     Sub Einstellung_geht_einmal_ans_Geraet_und_kommt_beim_Lesen_zurueck()
         Dim f = Fenster()
         f.CBSpeed.SelectedItem = "MED"

@@ -28,7 +28,7 @@ Public Class StartTests
         Assert.Equal(38400, MCTLMMM.CP(2).Boud)
         Assert.Equal("Größe", MLMSerie.LMT.Fuss)
         Assert.True(A.DBAktiv)
-        Assert.Equal("B", MCTLMMM.Batch)
+        Assert.Equal("B;C;A;", MCTLMMM.Batch)
         Assert.Equal({"B", "C", "A", "", Nothing}, MTrafo.BatchV.Take(5).ToArray())
         Assert.Equal(1, g.SQL(2))
         Assert.Equal(2, g.AktKonf)
