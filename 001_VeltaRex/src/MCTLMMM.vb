@@ -22,8 +22,8 @@ Module MCTLMMM
     Public SerialPort2 As SerialPort
     Public SPScanner As SerialPort
     ''' <summary>
-    ''' Preselections of the recent lists; the whole lists stand split in MTrafo.BatchV, FixtureV
-    ''' and OperatorV.
+    ''' The recent lists, ";"-separated with the preselection first; they stand split in
+    ''' MTrafo.BatchV, FixtureV and OperatorV.
     ''' </summary>
     Public Part, Batch, Prüfer, Fixture As String
     Public DBDatei As String
@@ -36,10 +36,12 @@ Module MCTLMMM
 
     ''' <summary>
     ''' Sends T to the meter and returns its reply line. SerialPort2 goes over TCP when CP(1) is a
-    ''' LAN connection. A serial read that times out gives "Timeout".
+    ''' LAN connection. No reply gives "Timeout": a read that times out, a port that is not open, a
+    ''' TCP query that gets no answer.
     ''' </summary>
     Public Function Abfragen(port As SerialPort, T As String) As String
         If port Is SerialPort2 And CP(1).Lan Then Return MTrafo.TCPAbfragen(T, CP(1))
+        If Not port.IsOpen Then Return "Timeout"
         If port.BytesToRead > 0 Then port.ReadExisting()
         port.Write(T & vbLf)
         Try
@@ -123,14 +125,14 @@ Module MCTLMMM
     End Sub
 
     ''' <summary>
-    ''' Splits the ";"-separated list under Schlüssel into Liste and returns its first entry, the
-    ''' preselection.
+    ''' Splits the ";"-separated list under Schlüssel into Liste and returns the whole list, as the
+    ''' windows write it (the preselection first).
     ''' </summary>
     Private Function ListeLesen(Schlüssel As String, Liste() As String) As String
         Dim Einträge() As String = GetStringIni("Allgemein", Schlüssel, "", 255, A.IniDatei).Split(";"c)
         Array.Clear(Liste, 0, Liste.Length)
         Array.Copy(Einträge, Liste, Math.Min(Einträge.Length, Liste.Length))
-        Return Einträge(0)
+        Return String.Join(";", Einträge)
     End Function
 
     ''' <summary>

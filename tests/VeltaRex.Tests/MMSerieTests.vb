@@ -103,6 +103,40 @@ Public Class MMSerieTests
     End Sub
 
     <Fact>
+    Sub Ohne_Messgeraet_meldet_der_Start_kein_Geraet()
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        WriteStringIni("MM", "Anschluss", "LAN", A.IniDatei)
+        WriteStringIni("MM", "TCP", "127.0.0.1", A.IniDatei)
+        WriteStringIni("MM", "Port", CType(l.LocalEndpoint, IPEndPoint).Port, A.IniDatei)
+        l.Stop()
+        MCTLMMM.IniLesen()
+        MCTLMMM.CP(2).Writer = Nothing ' as at the program's start: no connection yet
+        A.Gerät = Nothing
+        f = New FrMMSerie
+        Dim Meldungen = Beantworten(Sub() f.Show())
+        ' "Connection refused" from Connect and from Load, the failed *IDN? query, and no more queries.
+        Assert.Equal(4, Meldungen.Count)
+        Assert.Equal("Kein Gerät gefunden", Meldungen.Last())
+    End Sub
+
+    <Fact>
+    Sub Bereich_aus_der_Liste_kommt_beim_Lesen_zurueck()
+        Dim f = Fenster()
+        f.CBRange.SelectedItem = "2k"
+        f.TSBLesen.PerformClick()
+        Assert.Equal("2k", f.CBRange.Text)
+    End Sub
+
+    <Fact>
+    Sub Auftragsliste_kommt_ganz_aus_der_INI()
+        WriteStringIni("Allgemein", "Auftrag", "AUF-31;AUF-32", A.IniDatei)
+        IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "TALSAVEX"))
+        Dim f = Fenster()
+        Assert.Equal({"AUF-31", "AUF-32"}, f.CBbatch.Items.Cast(Of String).ToArray())
+    End Sub
+
+    <Fact>
     Sub Einstellung_geht_einmal_ans_Geraet_und_kommt_beim_Lesen_zurueck()
         Dim f = Fenster()
         f.CBSpeed.SelectedItem = "MED"
