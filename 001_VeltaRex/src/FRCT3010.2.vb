@@ -404,6 +404,8 @@ Partial Public Class FRCT3010
 
     Private Sub TSBTrigger_Click(sender As Object, ex As EventArgs) Handles TSBTrigger.Click
         Schreiben("*TRG")
+        ' The result frame that comes in later keeps the serial number it was triggered with.
+        R.SerialNr = TBSerial.Text
 
         If MTrafo.A.AutoIncr Then
             ' The serial number is advanced only when the trigger is sent and auto-increment is

@@ -164,6 +164,9 @@ Partial Public Class FRCT3010
             End If
 
         End With
+        ' The steps are graded against their limits first; the tester's verdicts below then
+        ' decide each step's pass or fail.
+        AnzeigeResult()
         For Adss = 1 To Adresse2
             Select Case Adss
                 Case 1
@@ -207,9 +210,6 @@ Partial Public Class FRCT3010
             End With
         Next
 
-
-        AnzeigeResult()
-
         ' The count goes up before the percentages are worked out, so the division never uses
         ' zero. For example, 3 fails out of 8 shows 37.50 %.
         Anzahl += 1 : LBAnz.Text = Anzahl
@@ -227,7 +227,7 @@ Partial Public Class FRCT3010
 
         ' With AutoSave off, nothing goes to the database, but the file below is still written.
         If A.AutoSave Then
-            R.SerialNr = TBSerial.Text
+            If Not A.AutoIncr Then R.SerialNr = TBSerial.Text
             g.FixtureID = CBFixture.Text
             g.maxtest = DGLim.Rows.Count
             R.Time = Date.Now
@@ -261,15 +261,23 @@ Partial Public Class FRCT3010
         ' result.
         If Standard = 0 Then Exit Sub
         d.Item(S, Z).Value = Wert
+        ' The verdict goes to the step of this side, pin and test in DGLim (Takt(0) when the test
+        ' has no step: Q, Cx, polarity).
+        Dim Funk() As String = {"", "Lx", "", "ACR", "Turn", "Zx", "DCR", "", "Lk", ""}
+        Dim Seite As Integer = If(d Is DG3, 2, Array.IndexOf({DG1, DG2, DG3A, DG4}, d))
+        AktTaktNr = 0
+        For Zeile = 0 To DGLim.RowCount - 1
+            If DGLim.Item(0, Zeile).Value = (Seite + 1) & "|" & (Z + 1) And DGLim.Item(2, Zeile).Value = Funk(S) Then AktTaktNr = Zeile + 1
+        Next
         ' Only "1" or "+" count as pass. Any other verdict marks the cell red and makes the whole
         ' part fail.
         If X = "1" Or X = "+" Then
             d.Item(S, Z).Style.ForeColor = Drawing.Color.DarkGreen
-            Takt(AktTaktNr).PassFail = -1 : Takt(AktTaktNr).PIN = X
+            Takt(AktTaktNr).PassFail = -1 : Takt(AktTaktNr).SPass = "PASS"
 
         Else
             d.Item(S, Z).Style.ForeColor = Drawing.Color.DarkRed
-            A.OverallPassFail = 0 : Takt(AktTaktNr).PassFail = 0 : Takt(AktTaktNr).PIN = ""
+            A.OverallPassFail = 0 : Takt(AktTaktNr).PassFail = 0 : Takt(AktTaktNr).SPass = "FAIL"
         End If
     End Sub
 
@@ -349,6 +357,13 @@ Partial Public Class FRCT3010
                     .Lim = Abfragen("TRAN:" & x & ":Lim?")
                 End If
             End With
+            ' What was read is shown in DataGridView5, a row per function that is switched on.
+            Dim Namen() As String = {"Turn", "Lx", "Lk", "Zx", "Cx", "ACR", "DCR"}
+            Dim Werte() As Grenze = {Limit.Turn, Limit.Lx, Limit.Lk, Limit.Zx, Limit.Cx, Limit.ACR, Limit.DCR}
+            DataGridView5.Rows.Clear()
+            For i = 0 To 6
+                If Werte(i).Stat = "1" Then DataGridView5.Rows.Add(Namen(i), Werte(i).Stat, Werte(i).Freq, Werte(i).Level, Werte(i).Lim, Nothing, Nothing, Werte(i).Linsec)
+            Next
 
         End Sub
 

@@ -34,10 +34,10 @@ Public Class FRVerbindung
 
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' The designer sets a 1000 ms interval, so the window hides about one second after
+        ' The designer sets a 1000 ms interval, so the window closes about one second after
         ' loading. Disabling the timer first makes it fire once.
         Timer1.Enabled = False
-        Me.Hide()
+        Me.Close()
 
     End Sub
     ''' <summary>
@@ -410,7 +410,7 @@ err_:
             WriteStringIni("allg", "Aktuell", g.AktKonf, A.IniDatei)
         End If
 
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles TSBSQLErzeugen.Click

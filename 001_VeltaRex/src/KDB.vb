@@ -22,7 +22,8 @@ Namespace Global.TalsavexDBDll
 
         ''' <summary>
         ''' Writes the unit into TBLVoltechATUnitID when it is missing and returns its ATUnitID,
-        ''' at most 25 characters. Without g.AtUnitID the ID is UnitTyp followed by UnitID.
+        ''' at most 25 characters (UnitID at most the column's 10). Without g.AtUnitID the ID is UnitTyp
+        ''' followed by UnitID.
         ''' </summary>
         Public Function UnitSchreiben(con As OleDbConnection, g As MTrafodll.MTrafo.grunddaten) As String
             Dim id As String = g.AtUnitID
@@ -30,7 +31,7 @@ Namespace Global.TalsavexDBDll
             id = Left(id, 25)
             If Not Vorhanden(con, "SELECT COUNT(*) FROM TBLVoltechATUnitID WHERE ATUnitID = ?", id) Then
                 Ausführen(con, "INSERT INTO TBLVoltechATUnitID (ATUnitID, UnitType, UnitID, FirmwareID) VALUES (?, ?, ?, ?)",
-                          id, g.UnitTyp, g.UnitID, g.FirmwareID)
+                          id, g.UnitTyp, Left(g.UnitID, 10), g.FirmwareID)
             End If
             Return id
         End Function

@@ -28,7 +28,7 @@ Module MCTLMMM
     Public Part, Batch, Prüfer, Fixture As String
     Public DBDatei As String
     ''' <summary>
-    ''' Set by the start before FRVerbindung is shown, so the window hides itself once the tables
+    ''' Set by the start before FRVerbindung is shown, so the window closes itself once the tables
     ''' are found.
     ''' </summary>
     Public vbzkauto As Boolean

@@ -199,6 +199,51 @@ Public Class CT3010Tests
     End Sub
 
     <Fact>
+    Sub Ergebnis_behaelt_die_Seriennummer_mit_der_es_ausgeloest_wurde()
+        Fenster()
+        Laden_und_Starten()
+        A.AutoIncr = True : A.AutoSave = True
+        f.TBSerial.Text = "1000"
+        f.TSBTrigger.PerformClick()
+        Assert.True(Warten(Function() f.LBAnz.Text = "1"))
+        Assert.Equal("1001", f.TBSerial.Text)
+        Dim Felder = IO.File.ReadAllLines(IO.Path.Combine(Ordner, "K03" & Now.ToString("yyyyMMdd") & ".Ktr")).Last(Function(z) z <> "").Split(";"c)
+        Assert.Equal("1000", Felder(1))
+    End Sub
+
+    <Fact>
+    Sub Jeder_Schritt_bekommt_sein_Urteil_und_behaelt_seine_Pins()
+        Fenster(Eingabe.Replace("Ergebnis.PF.DCR=1;1", "Ergebnis.PF.DCR=1;0"))
+        Laden_und_Starten()
+        f.TSBTrigger.PerformClick()
+        Assert.True(Warten(Function() f.LBAnz.Text = "1"))
+        Assert.Equal({"1 - 2", "3 - 4", "1 - 2", "3 - 4"}, Enumerable.Range(1, 4).Select(Function(i) Takt(i).PIN))
+        Assert.Equal({"PASS", "FAIL", "PASS", "FAIL"}, Enumerable.Range(1, 4).Select(Function(i) Takt(i).SPass))
+    End Sub
+
+    ''' <summary>
+    ''' "Ende" of the database window ends its ShowDialog; a hidden window still in its modal loop
+    ''' is closed by the timer so that the test ends.
+    ''' </summary>
+    <Fact>
+    Sub Datenbank_Ende_gibt_das_Fenster_wieder_frei()
+        Fenster()
+        Dim Hängt As Boolean
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick,
+            Sub()
+                For Each d In Application.OpenForms.OfType(Of FRVerbindung).ToList()
+                    If d.Visible Then d.TSende.PerformClick() Else Hängt = True : d.Close()
+                Next
+            End Sub
+        Uhr.Start()
+        Beantworten(Sub() f.TSMDatabase.PerformClick())
+        Uhr.Stop()
+        Assert.False(Hängt)
+        Assert.True(f.Enabled)
+    End Sub
+
+    <Fact>
     Sub Einstellungen_und_Trafodaten_werden_gelesen()
         Fenster()
         f.TSBLesen.PerformClick()
@@ -212,6 +257,7 @@ Public Class CT3010Tests
         Assert.Equal({"1", "1.00000E+3", "1.00000E+0", "5"}, {Limit.Lx.Stat, Limit.Lx.Freq, Limit.Lx.Level, Limit.Lx.Lim})
         Assert.Equal("0", Limit.DCR.Stat)
         Assert.Null(Limit.DCR.Freq)
+        Assert.Equal({"Lx", "1", "1.00000E+3", "1.00000E+0", "5"}, f.DataGridView5.Rows.Cast(Of DataGridViewRow).Single().Cells.Cast(Of DataGridViewCell).Take(5).Select(Function(c) CStr(c.Value)))
     End Sub
 
     <Fact>

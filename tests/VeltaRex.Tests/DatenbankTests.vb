@@ -159,7 +159,7 @@ Public Class DatenbankTests
         Else
             ConStr(1) = Access("erg.mdb")
         End If
-        g.AtUnitID = "" : g.UnitTyp = "T100" : g.UnitID = "7" : g.FirmwareID = "1.0" : g.Benutzer = "Max" : g.Batch = "B1"
+        g.AtUnitID = "" : g.UnitTyp = "T100" : g.UnitID = "AB12345CDEFGH" : g.FirmwareID = "1.0" : g.Benutzer = "Max" : g.Batch = "B1"
         g.maxtest = 2
         R = New MTrafodll.MTrafo.run With {.Part = "P1", .Fixtur = "F1", .SerialNr = "S1", .Pass = "PASS"}
         Takt(1) = New MTrafodll.MTrafo.Test With {.Mnemonic = "RDC", .Eh = "Ohm", .MinLimit = 1, .MaxLimit = 2, .Result = 1.5, .SPass = "PASS"}
@@ -175,9 +175,9 @@ Public Class DatenbankTests
         Dim ds As New DataSet
         Call New OleDbDataAdapter("SELECT RunID, ATUnitID, OverallResult FROM TBLVoltechRunID", ConStr(1)).Fill(ds, "Lauf")
         Call New OleDbDataAdapter("SELECT RunID, TestID, TestNo, Result, PassFail FROM TBLVoltechResults ORDER BY TestNo", ConStr(1)).Fill(ds, "Erg")
-        Assert.Equal({R.RunID, "T1007", "PASS"}, ds.Tables("Lauf").Rows.Cast(Of DataRow).Single().ItemArray)
-        Assert.Equal({R.RunID, "T1007-1", 1L, 1.5, "PASS"}, ds.Tables("Erg").Rows(0).ItemArray.Select(AddressOf Einheitlich))
-        Assert.Equal({R.RunID, "T1007-2", 2L, 12.0, "FAIL"}, ds.Tables("Erg").Rows(1).ItemArray.Select(AddressOf Einheitlich))
+        Assert.Equal({R.RunID, "T100AB12345CDEFGH", "PASS"}, ds.Tables("Lauf").Rows.Cast(Of DataRow).Single().ItemArray)
+        Assert.Equal({R.RunID, "T100AB12345CDEFGH-1", 1L, 1.5, "PASS"}, ds.Tables("Erg").Rows(0).ItemArray.Select(AddressOf Einheitlich))
+        Assert.Equal({R.RunID, "T100AB12345CDEFGH-2", 2L, 12.0, "FAIL"}, ds.Tables("Erg").Rows(1).ItemArray.Select(AddressOf Einheitlich))
         If AufServer Then Löschen(g.dbname)
     End Sub
 
