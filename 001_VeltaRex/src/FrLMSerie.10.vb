@@ -114,8 +114,7 @@ Partial Public Class FrLMSerie
     End Function
 
     ''' <summary>
-    ''' Enter in a bin limit sends that bin; in a low limit from bin 3 on also the bin below, whose
-    ''' high limit follows it.
+    ''' Enter in a bin limit sends that bin.
     ''' </summary>
     Private Sub TBBin_KeyDown(sender As Object, e As KeyEventArgs) Handles TBBIN1Low.KeyDown, TBBIN2Low.KeyDown, TBBIN3Low.KeyDown,
             TBBin4Low.KeyDown, TBBin5Low.KeyDown, TBBin6Low.KeyDown, TBBin7Low.KeyDown, TBBin8Low.KeyDown, TBBin9Low.KeyDown,
@@ -123,7 +122,6 @@ Partial Public Class FrLMSerie
             TBBIn7hi.KeyDown, TBBIn8hi.KeyDown, TBBIn9hi.KeyDown
         If Not Gestartet Or e.KeyCode <> Keys.Enter Then Exit Sub
         Dim n As Integer = Array.IndexOf(BinLow(), sender) + 1
-        If n >= 3 Then BinSenden(n - 1)
         If n = 0 Then n = Array.IndexOf(BinHigh(), sender) + 1
         BinSenden(n)
     End Sub
@@ -142,14 +140,6 @@ Partial Public Class FrLMSerie
             Case 8 : LMT.B8 = Bin
             Case 9 : LMT.B9 = Bin
         End Select
-    End Sub
-
-    ''' <summary>
-    ''' The bins from 3 on follow each other: a low limit is the high limit of the bin below.
-    ''' </summary>
-    Private Sub TBBinLow_TextChanged(sender As Object, e As EventArgs) Handles TBBIN3Low.TextChanged, TBBin4Low.TextChanged,
-            TBBin5Low.TextChanged, TBBin6Low.TextChanged, TBBin7Low.TextChanged, TBBin8Low.TextChanged, TBBin9Low.TextChanged
-        If Gestartet Then BinHigh()(Array.IndexOf(BinLow(), sender) - 1).Text = sender.Text
     End Sub
 
     ''' <summary>

@@ -270,13 +270,15 @@ Public Class LMSerieTests
         f.TBSecHi.Text = "5"
         Taste(f.TBSecHi, Keys.Enter)
 
-        ' The low limit of bin 3 is the high limit of bin 2
-        Assert.Equal("1.1 m", f.TBBIN2hi.Text)
-        For Each b In {"COMP:BIN1 0.001005,0.00101", "COMP:BIN2 0.00095,0.0011", "COMP:BIN3 0.0011,0.0012", "COMP:NOM 0.001", "COMP:SLIM 0,5"}
+        For Each b In {"COMP:BIN1 0.001005,0.00101", "COMP:BIN3 0.0011,0.0012", "COMP:NOM 0.001", "COMP:SLIM 0,5"}
             Assert.True(Gesendet(b), b)
         Next
+        ' Each bin keeps its own limits
+        SyncLock Befehle
+            Assert.DoesNotContain(Befehle, Function(b) b.StartsWith("COMP:BIN2 "))
+        End SyncLock
         f.TSBLesen.PerformClick()
-        Assert.Equal({"1.005 m", "1.100 m"}, {f.TBBIN1Low.Text, f.TBBIN2hi.Text})
+        Assert.Equal({"1.005 m", "1.050 m", "1.100 m"}, {f.TBBIN1Low.Text, f.TBBIN2hi.Text, f.TBBIN3Low.Text})
         ' 1.00213 mH is below bin 1 now, in bin 2; 2.5 Ohm is within the secondary limits
         f.TSBTrigger.PerformClick()
         Assert.Equal("BIN 2", f.LBBin.Text)
