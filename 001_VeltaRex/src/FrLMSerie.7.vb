@@ -46,6 +46,7 @@ Partial Public Class FrLMSerie
         LMT.Freq = inidatei.GetStringIni("Level", "Freq", "", 50, Datei_Name)
         CBfreq.Text = LMT.Freq
         LMT.Level = inidatei.GetStringIni("Level", "Volt", "", 50, Datei_Name)
+        LMT.LevelVal = MT.StringToSingle(LMT.Level)
         CBLevel.Text = LMT.Level
         LMT.Range = inidatei.GetStringIni("MEAS", "Range", "", 50, Datei_Name)
         CBRange.Text = LMT.Range

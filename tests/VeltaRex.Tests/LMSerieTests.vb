@@ -328,6 +328,21 @@ Public Class LMSerieTests
         Assert.True(Gesendet("BIAS:STAT ON"))
     End Sub
 
+    <Fact>
+    Sub Laden_zeigt_den_Level_aus_der_Datei()
+        Fenster("LM1020A")
+        Dim Datei As String = IO.Path.Combine(Ordner, "Setup.LMx")
+        Beantworten(Sub() f.TSBSDatei.PerformClick(), Datei)
+        f.CBLevelEH.SelectedItem = "mV"
+        f.CBLevel.Text = "500"
+        Taste(f.CBLevel, Keys.Enter)
+
+        Beantworten(Sub() f.TSBLdatei.PerformClick(), Datei)
+        Assert.Equal({"1", "V"}, {f.CBLevel.Text, f.CBLevelEH.Text})
+        Taste(f.CBLevel, Keys.Enter)
+        Assert.True(Gesendet("VOLT 1"))
+    End Sub
+
     ''' <summary>
     ''' The sweep page sits behind the licence gate; it is switched on here directly. The LM1030
     ''' takes any start, end and level (for the LM1010 and LM1020 only listed ones).
