@@ -1351,17 +1351,17 @@ Partial Public Class FrLMSerie
         Me.TSLfilename.Text = ""
         Me.TSLfilename.Name = "TSLfilename"
         '
-        'MenuStrip1
-        '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MTrigger})
-        Me.MenuStrip1.Name = "MenuStrip1"
-        Me.MenuStrip1.TabIndex = 43
-        '
         'MTrigger
         '
         Me.MTrigger.Text = "Trigger"
         Me.MTrigger.ShortcutKeys = System.Windows.Forms.Keys.F5
         Me.MTrigger.Name = "MTrigger"
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MTrigger})
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.TabIndex = 43
         '
         'TPMT
         '

@@ -147,6 +147,15 @@ Public Class LMSerieTests
         Assert.Equal(Drawing.Color.Red, f.LBhigh.ForeColor)
     End Sub
 
+    ''' <summary>F5, as the key press reaches the window (PreProcessMessage), measures through MTrigger.</summary>
+    <Fact>
+    Sub F5_misst()
+        Fenster("LM1020A")
+        Dim Nachricht As Message = Message.Create(f.TBSerno.Handle, &H100, New IntPtr(Keys.F5), IntPtr.Zero)
+        Assert.True(f.TBSerno.PreProcessMessage(Nachricht))
+        Assert.Equal("1.002 ", f.LBPrim.Text)
+    End Sub
+
     ''' <summary>
     ''' A device code that EineMessung doesn't know gives a message and no measurement, rather than
     ''' splitting an answer that never came.
