@@ -147,6 +147,15 @@ Public Class LMSerieTests
         Assert.Equal(Drawing.Color.Red, f.LBhigh.ForeColor)
     End Sub
 
+    ''' <summary>F5, as the key press reaches the window (PreProcessMessage), measures through MTrigger.</summary>
+    <Fact>
+    Sub F5_misst()
+        Fenster("LM1020A")
+        Dim Nachricht As Message = Message.Create(f.TBSerno.Handle, &H100, New IntPtr(Keys.F5), IntPtr.Zero)
+        Assert.True(f.TBSerno.PreProcessMessage(Nachricht))
+        Assert.Equal("1.002 ", f.LBPrim.Text)
+    End Sub
+
     ''' <summary>
     ''' A device code that EineMessung doesn't know gives a message and no measurement, rather than
     ''' splitting an answer that never came.
@@ -270,13 +279,15 @@ Public Class LMSerieTests
         f.TBSecHi.Text = "5"
         Taste(f.TBSecHi, Keys.Enter)
 
-        ' The low limit of bin 3 is the high limit of bin 2
-        Assert.Equal("1.1 m", f.TBBIN2hi.Text)
-        For Each b In {"COMP:BIN1 0.001005,0.00101", "COMP:BIN2 0.00095,0.0011", "COMP:BIN3 0.0011,0.0012", "COMP:NOM 0.001", "COMP:SLIM 0,5"}
+        For Each b In {"COMP:BIN1 0.001005,0.00101", "COMP:BIN3 0.0011,0.0012", "COMP:NOM 0.001", "COMP:SLIM 0,5"}
             Assert.True(Gesendet(b), b)
         Next
+        ' Each bin keeps its own limits
+        SyncLock Befehle
+            Assert.DoesNotContain(Befehle, Function(b) b.StartsWith("COMP:BIN2 "))
+        End SyncLock
         f.TSBLesen.PerformClick()
-        Assert.Equal({"1.005 m", "1.100 m"}, {f.TBBIN1Low.Text, f.TBBIN2hi.Text})
+        Assert.Equal({"1.005 m", "1.050 m", "1.100 m"}, {f.TBBIN1Low.Text, f.TBBIN2hi.Text, f.TBBIN3Low.Text})
         ' 1.00213 mH is below bin 1 now, in bin 2; 2.5 Ohm is within the secondary limits
         f.TSBTrigger.PerformClick()
         Assert.Equal("BIN 2", f.LBBin.Text)
@@ -324,6 +335,21 @@ Public Class LMSerieTests
         ' The handlers send again after loading
         f.CBBias.SelectedItem = "ON"
         Assert.True(Gesendet("BIAS:STAT ON"))
+    End Sub
+
+    <Fact>
+    Sub Laden_zeigt_den_Level_aus_der_Datei()
+        Fenster("LM1020A")
+        Dim Datei As String = IO.Path.Combine(Ordner, "Setup.LMx")
+        Beantworten(Sub() f.TSBSDatei.PerformClick(), Datei)
+        f.CBLevelEH.SelectedItem = "mV"
+        f.CBLevel.Text = "500"
+        Taste(f.CBLevel, Keys.Enter)
+
+        Beantworten(Sub() f.TSBLdatei.PerformClick(), Datei)
+        Assert.Equal({"1", "V"}, {f.CBLevel.Text, f.CBLevelEH.Text})
+        Taste(f.CBLevel, Keys.Enter)
+        Assert.True(Gesendet("VOLT 1"))
     End Sub
 
     ''' <summary>
