@@ -52,7 +52,9 @@ Namespace Global.TalsavexDBDll
 
         ''' <summary>
         ''' Writes one run into TBLVoltechRunID and returns its new RunID. The time is R.Time, or
-        ''' now when R.Time is unset; Date holds its day and Time the full time stamp.
+        ''' now when R.Time is unset; Date holds its day and Time the full time stamp. Part, fixture
+        ''' and batch are g.PartID, g.FixtureID and g.BatchID where the window set them (CT, MM, LM),
+        ''' else R.Part, R.Fixtur and g.Batch (FrZweiInEins).
         ''' </summary>
         Public Function RunSchreiben(con As OleDbConnection, g As MTrafodll.MTrafo.grunddaten, R As MTrafodll.MTrafo.run) As String
             Dim id As String = NeueID("R")
@@ -61,7 +63,7 @@ Namespace Global.TalsavexDBDll
             zeit = zeit.AddTicks(-(zeit.Ticks Mod TimeSpan.TicksPerSecond))
             Ausführen(con, "INSERT INTO TBLVoltechRunID (RunID, " & Spalte(con, "Date") & ", " & Spalte(con, "Time") &
                       ", ATUnitID, PartID, FixtureID, OperatorID, TransformerSerialNo, BatchID, OverallResult) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
-                      id, zeit.Date, zeit, g.AtUnitID, R.Part, R.Fixtur, g.Benutzer, R.SerialNr, g.Batch, R.Pass)
+                      id, zeit.Date, zeit, g.AtUnitID, If(g.PartID, R.Part), If(g.FixtureID, R.Fixtur), g.Benutzer, R.SerialNr, If(g.BatchID, g.Batch), R.Pass)
             Return id
         End Function
 

@@ -153,6 +153,7 @@ Public Class CT3010Tests
         ConStr(1) = "PROVIDER=Microsoft.ace.oledb.12.0;Data Source=" & IO.Path.Combine(Ordner, "ct.mdb")
         DatenBank.DateiAnlegen(ConStr(1))
         g.AktKonf = 1 : A.DBAktiv = True
+        f.CBFixture.Text = "FX-B2" : f.CBBatch.Text = "LOS-0815"
         Try
             Laden_und_Starten()
             f.TSBTrigger.PerformClick()
@@ -164,10 +165,10 @@ Public Class CT3010Tests
 
         Dim ds As New DataSet
         Call New OleDbDataAdapter("SELECT testID, testMnemonic, CheckType FROM TBLVoltechTestID ORDER BY testID", ConStr(1)).Fill(ds, "Test")
-        Call New OleDbDataAdapter("SELECT ATUnitID, TransformerSerialNo, OverallResult FROM TBLVoltechRunID", ConStr(1)).Fill(ds, "Lauf")
+        Call New OleDbDataAdapter("SELECT ATUnitID, TransformerSerialNo, OverallResult, PartID, FixtureID, BatchID FROM TBLVoltechRunID", ConStr(1)).Fill(ds, "Lauf")
         Call New OleDbDataAdapter("SELECT TestID, Result, PassFail FROM TBLVoltechResults ORDER BY TestNo", ConStr(1)).Fill(ds, "Erg")
         Assert.Equal({"CT3010CT0815-1", "Lx", "DIFF"}, ds.Tables("Test").Rows(0).ItemArray)
-        Assert.Equal({"CT3010CT0815", "S1", "FAIL"}, ds.Tables("Lauf").Rows.Cast(Of DataRow).Single().ItemArray)
+        Assert.Equal({"CT3010CT0815", "S1", "FAIL", "T100", "FX-B2", "LOS-0815"}, ds.Tables("Lauf").Rows.Cast(Of DataRow).Single().ItemArray)
         Assert.Equal({"PASS", "FAIL", "PASS", "PASS"}, ds.Tables("Erg").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(2))).ToArray())
         Assert.Equal(0.0025, CDbl(ds.Tables("Erg").Rows(1)(1)), 6)
     End Sub
