@@ -28,8 +28,8 @@ Module MCTLMMM
     Public Part, Batch, Prüfer, Fixture As String
     Public DBDatei As String
     ''' <summary>
-    ''' Set by the start before FRVerbindung is shown, so the window closes itself once the tables
-    ''' are found.
+    ''' Set by the start while its FRVerbindung is shown, so only that window closes itself once the
+    ''' tables are found.
     ''' </summary>
     Public vbzkauto As Boolean
     Public DB As New TalsavexDBDll.KDB
@@ -157,7 +157,7 @@ Module MCTLMMM
             frmRegister.ShowDialog()
             LizenzPrüfen()
         End If
-        If A.DBAktiv Then vbzkauto = True : FRVerbindung.ShowDialog()
+        If A.DBAktiv Then vbzkauto = True : FRVerbindung.ShowDialog() : vbzkauto = False
 
         Select Case If(Args.Length > 0, Args(0), "")
             Case "2in1", ""

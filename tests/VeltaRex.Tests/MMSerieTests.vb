@@ -255,16 +255,50 @@ Public Class MMSerieTests
         Assert.Equal("B42", Global.VeltaRex.My.Settings.Auftrag)
     End Sub
 
+    ''' <summary>
+    ''' After a start with DBAktiv, whose own database window closes itself once the tables are
+    ''' found, the window from the menu stays open until its Ende.
+    ''' </summary>
     <Fact>
     Sub Datenbankmenue_oeffnet_FRVerbindung_und_Ende_schliesst()
+        Dim Verbindung As String = "PROVIDER=Microsoft.ace.oledb.12.0;Data Source=" & IO.Path.Combine(Ordner, "da.mdb")
+        DatenBank.DateiAnlegen(Verbindung)
+        Dim Test As String = A.IniDatei
+        Dim Start As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "Talsavex", "VeltaRex.ini")
+        ' The INI stand-in opens the path as spelled; under MONO_IOMAP a managed CreateDirectory may
+        ' take the lists' TALSAVEX instead.
+        Process.Start("mkdir", "-p " & IO.Path.GetDirectoryName(Start)).WaitForExit()
+        WriteStringIni("Allgemein", "DBAktiv", "True", Start)
+        WriteStringIni("allg", "constr1", Verbindung, Start)
+        Dim Offen As New List(Of String)
+        Dim Schließen As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Schließen.Tick,
+            Sub()
+                For Each w As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    Offen.Add(w.Name)
+                    If TypeOf w IsNot FRVerbindung Then w.Close()
+                Next
+            End Sub
+        Schließen.Start()
+        Try
+            MCTLMMM.Main({})
+        Finally
+            Schließen.Stop()
+            WriteStringIni("Allgemein", "DBAktiv", "False", Start)
+            A.IniDatei = Test
+        End Try
+        Assert.Contains("FRVerbindung", Offen)
+
+        WriteStringIni("allg", "constr1", Verbindung, A.IniDatei)
         Dim f = Fenster()
         Dim Gesehen As Boolean
-        Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}
+        Dim Uhr As New Windows.Forms.Timer With {.Interval = 2500}
         AddHandler Uhr.Tick,
             Sub()
+                Uhr.Stop()
                 For Each v In Application.OpenForms.OfType(Of FRVerbindung)().Where(Function(w) w.Visible).ToList()
                     Gesehen = True
-                    v.Close()
+                    v.TSende.PerformClick()
                 Next
             End Sub
         Uhr.Start()
