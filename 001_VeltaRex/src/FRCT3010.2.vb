@@ -65,12 +65,11 @@ Partial Public Class FRCT3010
             SerialPort1.BaudRate = MCTLMMM.CP(3).Boud
             SerialPort1.DataBits = MCTLMMM.CP(3).DataBit
             SerialPort1.StopBits = MCTLMMM.CP(3).StopBit
-            ' Any parity text other than "none" in any casing selects Even; Odd, Mark and Space
-            ' are never set.
+            ' "none" and "odd" in any casing select None and Odd; any other text selects Even.
             If MCTLMMM.CP(3).Parity.ToLower = "none" Then
                 SerialPort1.Parity = IO.Ports.Parity.None
             Else
-                SerialPort1.Parity = IO.Ports.Parity.Even
+                SerialPort1.Parity = If(MCTLMMM.CP(3).Parity.ToLower = "odd", IO.Ports.Parity.Odd, IO.Ports.Parity.Even)
             End If
 
             ' SerialPort rejects a buffer size change while the port is open, so this must stay
@@ -141,7 +140,8 @@ Partial Public Class FRCT3010
         End If
         Ob = 0
         tmpBuffer = ""
-        If SerialPort1.IsOpen Then
+        ladeellen = {}
+        If SerialPort1.IsOpen Or MCTLMMM.CP(3).Lan Then
             Schreiben("MMEM:file:TRS:")
             ' The fixed one-second pause lets the reply arrive before reading. Only what is
             ' buffered at that moment is read, so a longer reply is cut off.
@@ -193,7 +193,7 @@ Partial Public Class FRCT3010
         Dim Ob As Integer
         Dim A As Integer
         Dim X As Byte()
-        If SerialPort1.IsOpen Then
+        If SerialPort1.IsOpen Or MCTLMMM.CP(3).Lan Then
             ' The *IDN? reply is read as maker, model, version, serial. Gerät, VersNr and SerNr
             ' are set only when it has at least four fields.
             HS = Abfragen("*IDN?")
@@ -246,14 +246,13 @@ Partial Public Class FRCT3010
             Schreiben("MMEM:file:TRS:")
 
             System.Threading.Thread.Sleep(1000)
-            Ob = SerialPort1.BytesToRead
+            If MCTLMMM.CP(3).Lan Then Ob = SerialPort1.ReadBufferSize Else Ob = SerialPort1.BytesToRead
             ReDim X(Ob)
 
             Dim CR() As Char
             ReDim CR(Ob)
             If MCTLMMM.CP(3).Lan Then
-                MCTLMMM.CP(3).Reader.Read(CR, 0, Ob)
-                HS = New String(CR)
+                HS = New String(CR, 0, MCTLMMM.CP(3).Reader.Read(CR, 0, Ob))
             Else
                 SerialPort1.Read(X, 0, Ob)
                 HS = System.Text.Encoding.UTF8.GetString(X, 0, Ob)

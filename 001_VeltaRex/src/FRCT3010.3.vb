@@ -410,12 +410,15 @@ Partial Public Class FRCT3010
             ' The instrument needs this time to load the file before it starts sending.
             Threading.Thread.Sleep(2000)
             If CP(3).Lan Then
-                CP(3).Stream.Read(bt, 0, 11264)
+                ' ReadBytes waits for every packet until the whole dump is in.
+                Call New IO.BinaryReader(CP(3).Stream).ReadBytes(11264).CopyTo(bt, 0)
             Else
                 ' This waits until the whole 11264-byte dump is in the buffer. The progress value
-                ' reaches 1000 when it is complete.
+                ' reaches 1000 when it is complete; after ten seconds without it the load stops.
+                Dim Beginn As Date = Now
                 While SerialPort1.BytesToRead <= 11263
                     TSPLesen.Value = CInt((SerialPort1.BytesToRead / 11263) * 1000)
+                    If (Now - Beginn).TotalSeconds > 10 Then TSLStatus.Text = "Timeout" : TSPLesen.Value = 0 : Exit Sub
                 End While
                 SerialPort1.Read(bt, 0, 11264)
             End If

@@ -583,7 +583,7 @@ naechsteDC:
             br.Close()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -257,15 +257,15 @@ Public Class FREinstell
 
     ''' <summary>
     ''' Serves both path buttons and tells them apart by the late-bound sender name. The chosen
-    ''' folder is written to the INI file at once, so a later cancel does not undo it. The dialog
-    ''' result is not checked: the old value is preset, so cancelling leaves it unchanged.
+    ''' folder is written to the INI file at once, so a later cancel does not undo it. Cancelling
+    ''' the dialog leaves the path and the INI file unchanged.
     ''' </summary>
     Private Sub BTProgs_Click(sender As System.Object, e As System.EventArgs) Handles BTProgs.Click, BTMK3.Click
         Dim Dialog As New FolderBrowserDialog
         Dim OFD As New OpenFileDialog
         If sender.name = "BTProgs" Then
             Dialog.SelectedPath = A.ProgPfad
-            Dialog.ShowDialog()
+            If Dialog.ShowDialog() <> DialogResult.OK Then Exit Sub
             A.ProgPfad = Dialog.SelectedPath
             WriteStringIni("allgemein", "ProgPfad", A.ProgPfad, A.IniDatei)
 
@@ -274,7 +274,7 @@ Public Class FREinstell
         Else
             Dialog.SelectedPath = A.MK3Path
 
-            Dialog.ShowDialog()
+            If Dialog.ShowDialog() <> DialogResult.OK Then Exit Sub
 
 
             A.MK3Path = Dialog.SelectedPath
@@ -359,6 +359,9 @@ Public Class FREinstell
         CBCTCom.Items.Clear()
         CBLMCom.Items.Clear()
         CBMMCom.Items.Clear()
+        CBLMCom.Items.Add("--")
+        CBMMCom.Items.Add("--")
+        CBCTCom.Items.Add("--")
         For i = 0 To ports.Count - 1
             CBLMCom.Items.Add(ports(i))
             CBMMCom.Items.Add(ports(i))
@@ -464,13 +467,13 @@ Public Class FREinstell
 
     ''' <summary>
     ''' The chosen folder goes to A.Datapath and the INI file immediately, without waiting for
-    ''' apply. The old folder is preset, so cancelling leaves it unchanged.
+    ''' apply. Cancelling leaves the folder unchanged.
     ''' </summary>
     Private Sub BTDatapath_Click(sender As System.Object, e As System.EventArgs) Handles BTDatapath.Click
         Dim DBd As New FolderBrowserDialog
         DBd.SelectedPath = A.Datapath
 
-        DBd.ShowDialog()
+        If DBd.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         A.Datapath = DBd.SelectedPath
         WriteStringIni("allgemein", "Datapath", A.Datapath, A.IniDatei)

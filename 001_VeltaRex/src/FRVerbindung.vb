@@ -13,7 +13,7 @@ Public Class FRVerbindung
 
     ''' <summary>
     ''' Bit sum of the tables found by Tabelleanzeigen: results 1, atunitid 2, runid 4, testid 8,
-    ''' progid 16, so all five give 31. It is only ever added to, so it grows with each call.
+    ''' progid 16, so all five give 31. Each check counts afresh.
     ''' </summary>
     Dim gefunden As Integer
     Public ADOcon As New ADODB.Connection
@@ -21,10 +21,10 @@ Public Class FRVerbindung
 
     Private Sub FRVerbindung_Load(sender As Object, e As EventArgs) Handles Me.Load
         VerbZeiKetAnzeigen()
-        ' The window hides itself only when vbzkauto is set and gefunden is at least 15. For
-        ' example, results, runid and testid give 1+4+8 = 13, so the window stays open.
+        ' The window hides itself only when vbzkauto is set and the first four tables (15) are
+        ' found. For example, results, runid and testid give 1+4+8 = 13, so the window stays open.
         If vbzkauto Then
-            If gefunden < 15 Then
+            If (gefunden And 15) < 15 Then
             Else
                 Timer1.Enabled = True
 
@@ -215,6 +215,7 @@ Public Class FRVerbindung
             DG1.Item(1, i).Value = "--"
         Next
         tabelle = ""
+        gefunden = 0
         For k = 0 To odt.Rows.Count - 1
             tabelle = odt.Rows(k).Item("Table_Name")
             Select Case tabelle.ToLower
@@ -236,6 +237,7 @@ Public Class FRVerbindung
 
             End Select
         Next
+        mycon.Close()
         ' All three setups and their types are saved after each successful check, not just the
         ' active one.
         WriteStringIni("allg", "constr1", ConStr(1), A.IniDatei)
@@ -305,9 +307,9 @@ err_:
     Private Sub ServerAuswählenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ServerAuswählenToolStripMenuItem.Click
         Dim odl As New DataLinks
         Dim rs As New ADODB.Connection
-        ' The data link dialog edits rs. Whatever connection string it holds afterwards becomes
-        ' the active setup.
-        odl.PromptEdit(rs)
+        ' The data link dialog edits rs. On OK its connection string becomes the active setup;
+        ' cancelling changes nothing.
+        If Not odl.PromptEdit(rs) Then Exit Sub
         ConStr(g.AktKonf) = rs.ConnectionString
         g.SQL(g.AktKonf) = 1
         ' The INI writes below run even when Tabelleanzeigen fails to connect and skips its own
@@ -320,10 +322,10 @@ err_:
     Private Sub NeueMysqlDatenbankToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NeueMysqlDatenbankToolStripMenuItem.Click
         Dim neuDatenbankname As String
         neuDatenbankname = InputBox("Name der Datenbank")
-        ' The success message shows even if ErstelleMysqlDB stopped early, because it catches
-        ' every error.
+        ' The success message shows only when ErstelleMysqlDB got through and set g.dbname; it
+        ' shows any error itself.
         ErstelleMysqlDB(neuDatenbankname)
-        MsgBox("Datenbank " & neuDatenbankname & " erzeugt")
+        If g.dbname = neuDatenbankname Then MsgBox("Datenbank " & neuDatenbankname & " erzeugt")
         VerbZeiKetAnzeigen()
     End Sub
 
@@ -348,15 +350,17 @@ err_:
             ADOcon.Execute("CREATE TABLE TBLVoltechRunID(RunID nvarChar(25), Date datetime, Time datetime, ATUnitID nvarchar(25), PartID nvarchar(25), FixtureID varchar(25), OperatorID varchar(25), TransformerSerialNo nvarchar(25), BatchID nvarchar(25), OverallResult nvarchar(10), ProgID int);")
             ADOcon.Execute("CREATE TABLE TBLVoltechResults(ResultID nvarChar(25),  RunID nvarchar(25), TestID nvarchar(25), TestNo int, OC_Comp nvarchar(5), SC_Comp nvarchar(5), Load_Comp nvarchar(5), Result float, TestStatus nvarchar(5), PassFail nvarchar(5));")
             ADOcon.Execute("CREATE TABLE TBLVoltechATUnitID(ATUnitID nvarChar(25), UnitType nvarchar(10), UnitID nvarchar(10), FirmwareID nvarchar(10));")
-            ' An error at any step ends the method silently. Later tables are then missing, and
-            ' ConStr and g.dbname stay unchanged.
+            ' An error at any step ends the method with its message. Later tables are then
+            ' missing, and ConStr and g.dbname stay unchanged.
             ADOcon.Execute("CREATE TABLE TblProgID(ID INT NOT NULL AUTO_INCREMENT , ProgName nvarchar(50), Datum datetime, PBin text, ProgPfad nvarchar(255), PRIMARY KEY (ID));")
             ADOcon.Execute("USE " & dbnameSql & "; ")
-            ConStr(g.AktKonf) = ADOcon.ConnectionString
+            Dim Verbindung As New System.Data.Common.DbConnectionStringBuilder With {.ConnectionString = ADOcon.ConnectionString}
+            Verbindung("Initial Catalog") = dbname
+            ConStr(g.AktKonf) = Verbindung.ConnectionString
             g.dbname = dbname
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 
@@ -396,7 +400,9 @@ err_:
         ADOcon.Execute("CREATE TABLE TblProgID(ID INT PRIMARY KEY IDENTITY);")
         ADOcon.Execute("ALTER Table TblProgID add ProgName nvarchar(50), Datum datetime, PBin ntext, ProgPfad nvarchar(255);")
         ADOcon.Execute("USE " & dbnameSql & "; ")
-        ConStr(g.AktKonf) = ADOcon.ConnectionString
+        Dim Verbindung As New System.Data.Common.DbConnectionStringBuilder With {.ConnectionString = ADOcon.ConnectionString}
+        Verbindung("Initial Catalog") = dbname
+        ConStr(g.AktKonf) = Verbindung.ConnectionString
         g.dbname = dbname
 
     End Sub
@@ -440,10 +446,10 @@ err_:
                 strcon = strcon & "UID=" & TBLogin1.Text & ";"
                 strcon = strcon & "Pwd=" & TBPassword1.Text & ";"
 
-                ' Access setups (g.SQL = 0) get the key "myDatabase", and server setups get
+                ' Access setups (g.SQL = 0) get the file as "Data Source", and server setups get
                 ' "Initial Catalog".
                 If g.SQL(g.AktKonf) = 0 Then
-                    strcon = strcon & "myDatabase=" & TBDatabase1.Text
+                    strcon = strcon & "Data Source=" & TBServer1.Text
                 Else
                     strcon = strcon & "Initial Catalog =" & TBDatabase1.Text
 
@@ -469,7 +475,7 @@ err_:
                 End If
 
                 If g.SQL(g.AktKonf) = 0 Then
-                    strcon = strcon & "myDatabase=" & TBDatabase2.Text
+                    strcon = strcon & "Data Source=" & TBServer2.Text
                 Else
                     strcon = strcon & "Initial Catalog =" & TBDatabase2.Text
 
@@ -495,7 +501,7 @@ err_:
                 End If
 
                 If g.SQL(g.AktKonf) = 0 Then
-                    strcon = strcon & "myDatabase=" & TBDatabase3.Text
+                    strcon = strcon & "Data Source=" & TBServer3.Text
                 Else
                     strcon = strcon & "Initial Catalog =" & TBDatabase3.Text
 

@@ -68,11 +68,11 @@ Partial Public Class FrLMSerie
             SerialPort2.BaudRate = CP(1).Boud
             SerialPort2.DataBits = CP(1).DataBit
             SerialPort2.StopBits = CP(1).StopBit
-            ' The comparison ignores case, and any value other than "none" is treated as odd
-            ' parity.
+            ' The comparison ignores case; "even" gives even parity and any value other than
+            ' "none" odd parity.
             If CP(1).Parity.ToLower = "none" Then
                 SerialPort2.Parity = Parity.None
-                Else : SerialPort2.Parity = Parity.Odd
+                Else : SerialPort2.Parity = If(CP(1).Parity.ToLower = "even", Parity.Even, Parity.Odd)
             End If
             SerialPort2.ReadTimeout = 1000
             Try
@@ -212,7 +212,7 @@ Partial Public Class FrLMSerie
             SNUmer = Abfragen("UCid:Prod SnUm?")
             spl = Antwort.Split(","c)
 
-            If spl.Length > 1 Then
+            If spl.Length > 2 Then
                 MTrafo.A.Gerät = spl(1)
                 MTrafo.A.VersNr = spl(2)
             End If

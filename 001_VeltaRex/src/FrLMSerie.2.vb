@@ -104,8 +104,8 @@ Partial Public Class FrLMSerie
 
         CBFixture.Text = MCTLMMM.Fixture
 
-        ' Only the text "none", in any letter case, gives Parity.None; any other text, Even
-        ' included, selects Odd.
+        ' The texts "none" and "even", in any letter case, give Parity.None and Parity.Even; any
+        ' other text selects Odd.
         If MCTLMMM.CP(1).Lan = False Then
 
 
@@ -118,7 +118,7 @@ Partial Public Class FrLMSerie
             If MCTLMMM.CP(1).Parity.ToLower = "none" Then
                 MCTLMMM.SerialPort2.Parity = IO.Ports.Parity.None
             Else
-                MCTLMMM.SerialPort2.Parity = IO.Ports.Parity.Odd
+                MCTLMMM.SerialPort2.Parity = If(MCTLMMM.CP(1).Parity.ToLower = "even", IO.Ports.Parity.Even, IO.Ports.Parity.Odd)
             End If
             ' A read that waits longer than 1000 ms throws a TimeoutException.
             MCTLMMM.SerialPort2.ReadTimeout = 1000

@@ -26,19 +26,19 @@ Partial Public Class FrLMSerie
         serial = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "*IDN?")
 
         ' On this branch the model comes from the second reply field and the version from the
-        ' third. The version is tested later only for LM1010A. Because se(2) is read, a reply with
-        ' exactly two fields throws.
+        ' third. The version is tested later only for LM1010A. A reply with fewer than three
+        ' fields leaves both unchanged.
         If MTrafo.A.Gerät.Contains("TALSAVEX") Then
             Dim serial2 = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "UCid:Prod SnUm?")
             se = serial.Split(",")
-            If se.Length > 1 Then
+            If se.Length > 2 Then
                 MTrafo.A.Gerät = se(1)
                 MTrafo.A.VersNr = se(2)
             End If
         Else
             ' Otherwise the first two reply fields are joined without a separator, e.g.
-            ' "AB,CD,..." gives "ABCD". A reply with no comma throws here.
-            se = serial.Split(",")
+            ' "AB,CD,..." gives "ABCD". A reply with no comma, such as "Timeout", is taken whole.
+            se = (serial & ",").Split(",")
             MTrafo.A.Gerät = se(0) + se(1)
         End If
 
@@ -301,9 +301,9 @@ Partial Public Class FrLMSerie
             Next
         End If
 
-        ' The end-of-sweep box shows the last descriptor field, which for a "B" descriptor is the
-        ' unused fourth field.
-        CBsEnde.Text = Fr(Fr.Length - 1)
+        ' The end-of-sweep box shows the highest frequency: the upper bound of a "B" descriptor,
+        ' otherwise the last field.
+        CBsEnde.Text = If(Fr(0) = "B", Fr(2), Fr(Fr.Length - 1))
 
         Di = Disp.Split(";")
         CBDisp.Items.Clear()
@@ -313,12 +313,12 @@ Partial Public Class FrLMSerie
             CB2disp.Items.Add(Di(dsp2))
         Next
 
-        ' Each function entry is "name,unit1,unit2"; an entry with fewer than three comma parts
-        ' throws at ra(2). An empty Funkt gives one empty entry.
+        ' Each function entry is "name,unit1,unit2"; missing units stay empty. An empty Funkt
+        ' gives one empty entry.
         Fu = Funkt.Split(";")
         CBFunk.Items.Clear()
         For fun2 = 0 To Fu.Length - 1
-            ra = Fu(fun2).Split(",")
+            ra = (Fu(fun2) & ",,").Split(",")
             CBFunk.Items.Add(ra(0))
             CB3Funk1.Items.Add(ra(0))
             Einheiten(1, fun2) = ra(1)

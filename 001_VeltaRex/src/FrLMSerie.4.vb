@@ -78,8 +78,12 @@ Partial Public Class FrLMSerie
         Thread.Sleep(50)
 
         ' The answer must hold at least as many comma-separated fields as there are enabled slots,
-        ' because each enabled slot reads Teile(y).
+        ' because each enabled slot reads Teile(y). No answer, or a timeout, is returned as it is.
         EW = Abfragen(SerialPort2, ":FETC?")
+        If EW = "" Or EW = "Timeout" Then
+            If CP(1).Lan = False Then SerialPort2.ReadTimeout = timeout
+            Return EW
+        End If
 
         Teile = EW.Split(",")
         y = 0   'Index in MT bezieht sich übertragen Werte
@@ -415,6 +419,9 @@ Partial Public Class FrLMSerie
             Case 1010, 1011
                 EW = Abfragen(SerialPort2, "VOLT:SRES?")
                 MLMSerie.LMT.CorrDCR = EW
+            ' Other codes have no such setting; Ores keeps its value.
+            Case Else
+                EW = MLMSerie.LMT.Ores
         End Select
 
         MLMSerie.LMT.Ores = EW

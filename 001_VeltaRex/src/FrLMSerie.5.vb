@@ -31,7 +31,7 @@ Partial Public Class FrLMSerie
 
         a = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, ":MEAS:AVER? ")
 
-        MLMSerie.LMT.Range = a
+        MLMSerie.LMT.Aver = CInt(Val(a))
         CBMTRange.Text = a
 
         '********************************************************

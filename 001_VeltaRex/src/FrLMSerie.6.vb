@@ -332,7 +332,7 @@ Partial Public Class FrLMSerie
         ' answer rather than from the check state.
         If CB2Alc.Checked Then MCTLMMM.Schreiben("AMPL:ALC 1") Else MCTLMMM.Schreiben("AMPL:ALC 0")
         Dim ant As String = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "AMPL:ALC?")
-        If ant = "0" Then CB2Alc.Text = "ON" Else CB2Alc.Text = "OFF"
+        If ant = "1" Then CB2Alc.Text = "ON" Else CB2Alc.Text = "OFF"
     End Sub
 
     Private Sub TB2Nom_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB2Nom.TextChanged

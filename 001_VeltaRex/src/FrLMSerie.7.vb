@@ -29,9 +29,8 @@ Partial Public Class FrLMSerie
         CBCorrShort.Text = LMT.CorrS
         LMT.Speed = inidatei.GetStringIni("Speed", "Speed", "", 50, Datei_Name)
         CBSpeed.Text = LMT.Speed
-        ' CInt turns the text into an integer. An absent or non-numeric Aver entry makes CInt
-        ' throw here, leaving the fields read above loaded and everything after unchanged.
-        LMT.Aver = CInt(inidatei.GetStringIni("Speed", "Aver", "", 50, Datei_Name))
+        ' Val turns the text into a number; an absent or non-numeric Aver entry gives 0.
+        LMT.Aver = CInt(Val(inidatei.GetStringIni("Speed", "Aver", "", 50, Datei_Name)))
         ' The box shows the converted integer, not the raw text, so an entry of "04" appears as
         ' "4".
         TB2AVG.Text = CStr(LMT.Aver)

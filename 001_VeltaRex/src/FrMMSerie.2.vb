@@ -103,8 +103,8 @@ Partial Public Class FrMMSerie
         If Antwort = "Timeout" Then Exit Sub
         Dim SN As String = Abfragen("UCID:Prod SnUm?")
         ' The unit ID is built from characters 0–1 and 7–11 of the serial-number reply, e.g.
-        ' "AB12345CDEFGH" gives "ABCDEFG". A reply shorter than 12 characters throws here.
-        MTrafo.g.UnitID = SN.Substring(0, 2) & SN.Substring(7, 5)
+        ' "AB12345CDEFGH" gives "ABCDEFG". A shorter reply gives what it has of them.
+        MTrafo.g.UnitID = Mid(SN, 1, 2) & Mid(SN, 8, 5)
         TSSL3.Text = SN
         ' The identification reply is comma separated: field 1 is the model and field 2 the
         ' firmware version.
@@ -114,7 +114,7 @@ Partial Public Class FrMMSerie
             MTrafo.A.VersNr = Teile(2)
         End If
         If MTrafo.A.Gerät = Nothing Then Exit Sub
-        MTrafo.g.FirmwareID = Teile(2)
+        MTrafo.g.FirmwareID = MTrafo.A.VersNr
         TSSl1.Text = Antwort
         Dim Bereich As String
         Dim Disp As String
@@ -528,8 +528,7 @@ Partial Public Class FrMMSerie
 
     ''' <summary>
     ''' Range, speed and delay handlers send nothing while this runs. The MAX, MIN and DEV replies
-    ''' must have two comma fields and LIM four; a shorter reply throws and leaves gestartet False,
-    ''' so those handlers stay silent.
+    ''' have two comma fields and LIM four; fields a shorter reply lacks stay empty.
     ''' </summary>
     Private Sub TSB2Lesen_Click(sender As Object, e As EventArgs) Handles TSB2lesen.Click
         gestartet = False
@@ -540,21 +539,21 @@ Partial Public Class FrMMSerie
         Antwort = Abfragen(":CALC:STAT:MEAN?")
         TBCalMean.Text = Antwort
         Antwort = Abfragen(":CALC:STAT:MAX?")
-        Teile = Antwort.Split(","c)
+        Teile = (Antwort & ",").Split(","c)
         TBCalMax1.Text = Teile(0)
         TBCalMax2.Text = Teile(1)
         Antwort = Abfragen(":CALC:STAT:MIN?")
-        Teile = Antwort.Split(","c)
+        Teile = (Antwort & ",").Split(","c)
         TBCAlMin1.Text = Teile(0)
         TBCalMin2.Text = Teile(1)
         Antwort = Abfragen(":CALC:STAT:LIM?")
-        Teile = Antwort.Split(","c)
+        Teile = (Antwort & ",,,").Split(","c)
         TBCalLim1.Text = Teile(0)
         TBCalLim2.Text = Teile(1)
         TBCalLim3.Text = Teile(2)
         TBCalLim4.Text = Teile(3)
         Antwort = Abfragen(":CALC:STAT:DEV?")
-        Teile = Antwort.Split(","c)
+        Teile = (Antwort & ",").Split(","c)
         TBCalDev1.Text = Teile(0)
         TBCaldev2.Text = Teile(1)
         gestartet = True

@@ -189,7 +189,7 @@ Partial Public Class FrMMSerie
 
         End Select
     End Sub
-    Private Sub TBAver_Keydown(sender As Object, e As System.EventArgs) Handles TBAver.KeyDown
+    Private Sub TBAver_KeyUp(sender As Object, e As System.EventArgs) Handles TBAver.KeyUp
         If IsNumeric(sender.Text) Then Schreiben(":CALC:AVER " & sender.text)
 
     End Sub
@@ -199,7 +199,7 @@ Partial Public Class FrMMSerie
     Private Sub CBHAndler_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles CBHandler.SelectedIndexChanged
         Schreiben(":HAND:MODE " & sender.text)
     End Sub
-    Private Sub TBPulswidth_Keydown(sender As Object, e As System.EventArgs) Handles TBPulswidth.KeyDown
+    Private Sub TBPulswidth_KeyUp(sender As Object, e As System.EventArgs) Handles TBPulswidth.KeyUp
         If IsNumeric(sender.Text) Then Schreiben(":HAND:PULS " & sender.text)
 
     End Sub
@@ -290,7 +290,7 @@ Partial Public Class FrMMSerie
             If A.Aktiv Then ' Archivierung 
                 LResistor.Add(Date.Now.ToOADate(), MMT.R)
                 If teile.Length > 1 Then
-                    Ltemp.Add(Date.Now.ToOADate(), CDbl(teile(1)))
+                    Ltemp.Add(Date.Now.ToOADate(), CDbl(SelRepl(teile(1))))
                 End If
                 ' The axis is padded 10 % on each side of series 0. For example min 95 and max 105
                 ' give 85.5 to 115.5.

@@ -115,12 +115,12 @@ Public Class FrMulti
             End If
         MLMSerie.Mu.Maxeh = CBMaxeh.Text
         sfak = CSng(MLMSerie.EH_to_Faktor(MLMSerie.Mu.Maxeh))
-        MLMSerie.Mu.Max = CSng(CDbl(TBMax.Text) * sfak)
+        MLMSerie.Mu.Max = CSng(If(IsNumeric(TBMax.Text), CDbl(TBMax.Text), 0) * sfak)
         MLMSerie.Mu.Maxfak = sfak
         MLMSerie.Mu.MinEh = CBMinEh.Text
         sfak = CSng(MLMSerie.EH_to_Faktor(MLMSerie.Mu.MinEh))
         MLMSerie.Mu.MinFak = sfak
-        MLMSerie.Mu.Min = CSng(CDbl(TBMin.Text) * sfak)
+        MLMSerie.Mu.Min = CSng(If(IsNumeric(TBMin.Text), CDbl(TBMin.Text), 0) * sfak)
 
         ' LBEinheit holds the base unit chosen in CBfunk_SelectedIndexChanged, or "-" for
         ' functions not in any group.

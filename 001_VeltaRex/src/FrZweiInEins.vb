@@ -321,7 +321,7 @@ Public Class FrZweiInEins
         Dim sss As String()
         Dim ss As String()
 
-        For j = 1 To Anzbal - 1
+        For j = 1 To Anzbal
             i += 1
             s(i) = s(i).Replace(vbCr, "")
             DGVPara.RowCount += 1
@@ -719,14 +719,14 @@ Public Class FrZweiInEins
                     R.Time = zeit
                     ausw = -1
                     ' In each group, field w+1 is the main measurement; it goes to the grid and to
-                    ' Takt(ausw).Result, starting at Takt(0). Field w+2 goes to the paired second
-                    ' column.
+                    ' Takt(ausw + 1).Result, the step of that group. Field w+2 goes to the paired
+                    ' second column.
                     For w = 5 To speicher.Length - 2 Step 4
                         ausw += 1
                         DGErgeb.Item("CMW" & CStr(ausw), i - 1).Value = speicher(w + 1)
                         DGErgeb.Item("CMW2" & CStr(ausw), i - 1).Value = speicher(w + 2)
                         wert = MT.StringToSingle(speicher(w + 1))
-                        Takt(ausw).Result = wert
+                        Takt(ausw + 1).Result = wert
                     Next
             End Select
 
@@ -820,8 +820,9 @@ Public Class FrZweiInEins
                 E = "F"
             Case "ACW", "DCW", "ACW-P", "DCW-P", "IR-P"
                 E = "A"
+            Case Else
+                E = ""
         End Select
-        E = ""
         Return E
     End Function
 
@@ -858,7 +859,8 @@ Public Class FrZweiInEins
             Dim s As String() = T.Split(Chr(13))
             s(0) = s(0).Replace(vbLf, "")
             s(1) = s(1).Replace(vbLf, "")
-            If s(1).Substring(0, 3) = "Min" Then
+            s(9) = s(9).Replace(vbLf, "")
+            If s(9).Substring(0, 3) = "Min" Then
                 Ergebkopf2(s(0), s(1), s(2)) 'füll Seite mit Ergebnisse aufbau
                 Fileauswerten2(s) 'Fülle DataGrid 2 mit Messerte
             Else
@@ -1110,16 +1112,18 @@ Public Class FrZweiInEins
     End Sub
 
     ''' <summary>
-    ''' The port choice is saved to the INI file and applied at once. SerialPort raises
-    ''' InvalidOperationException when PortName is changed while the port is open.
+    ''' The port choice is saved to the INI file and applied at once. The port is closed first,
+    ''' as SerialPort refuses a new PortName while it is open; Connect opens it again.
     ''' </summary>
     Private Sub CB626X_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CB626X.SelectedIndexChanged
         IniDatei.WriteStringIni("2in1", "Com626X", CB626X.Text, A.IniDatei)
+        RS626x.Close()
         RS626x.PortName = CB626X.Text
     End Sub
 
     Private Sub CB7631_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CB7631.SelectedIndexChanged
         IniDatei.WriteStringIni("2in1", "Com7631", CB7631.Text, A.IniDatei)
+        RS7631.Close()
         RS7631.PortName = CB7631.Text
     End Sub
 
@@ -1145,12 +1149,14 @@ Public Class FrZweiInEins
     Private Sub BTConnect_Click(sender As Object, e As EventArgs) Handles BTConnect.Click
         Dim l As String
 
+        RS626x.Close()
         RS626x.PortName = CB626X.Text
         RS626x.BaudRate = CBBoud626x.Text
         RS626x.DataBits = 8
         RS626x.StopBits = StopBits.One
         RS626x.Parity = Parity.None
         RS626x.ReadTimeout = 1000
+        RS7631.Close()
         RS7631.PortName = CB7631.Text
         RS7631.BaudRate = CBBoud7631.Text
         RS7631.DataBits = 8

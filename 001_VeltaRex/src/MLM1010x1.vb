@@ -58,8 +58,8 @@ Module MLM1010x1
         If (MTrafo.A.Gerät.Contains("LM1050")) Then
             System.Threading.Thread.Sleep(50)               '  Nur Pause - kein *OPS ! da ältere Geräte Serie ML+M diese nicht unterstützen
         Else
-            ' This loop has no count or time limit. It leaves only when the reply is exactly "1".
-            Do Until Abfragen(SerialPort2, "*OPC?") = "1"
+            ' This loop leaves when the reply is exactly "1", or when the meter does not answer.
+            Do Until {"1", "Timeout"}.Contains(Abfragen(SerialPort2, "*OPC?"))
             Loop
         End If
 
@@ -69,7 +69,7 @@ Module MLM1010x1
         ' *TRG? returns the result line straight away, and only afterwards does the code wait for
         ' the meter to report completion.
         KW2 = Abfragen(SerialPort2, "*TRG?")
-        Do Until Abfragen(SerialPort2, "*OPC?") = "1"
+        Do Until {"1", "Timeout"}.Contains(Abfragen(SerialPort2, "*OPC?"))
 
         Loop
         t(5) = Now - old
@@ -114,7 +114,7 @@ Module MLM1010x1
             System.Threading.Thread.Sleep(50)
             '              Nur Pause - kein *OPS ! da ältere Geräte Serie ML+M diese nicht unterstützen
         Else
-            Do Until Abfragen(SerialPort2, "*OPC?") = "1"
+            Do Until {"1", "Timeout"}.Contains(Abfragen(SerialPort2, "*OPC?"))
             Loop
         End If
 
@@ -132,7 +132,7 @@ Module MLM1010x1
         If (MTrafo.A.Gerät.Contains("LM1050")) Then
             System.Threading.Thread.Sleep(50)
         Else
-            Do Until Abfragen(SerialPort2, "*OPC?") = "1"
+            Do Until {"1", "Timeout"}.Contains(Abfragen(SerialPort2, "*OPC?"))
             Loop
         End If
 
@@ -176,7 +176,7 @@ Module MLM1010x1
             System.Threading.Thread.Sleep(50)
             '              Nur Pause - kein *OPS ! da ältere Geräte Serie ML+M diese nicht unterstützen
         Else
-            Do Until Abfragen(SerialPort2, "*OPC?") = "1"
+            Do Until {"1", "Timeout"}.Contains(Abfragen(SerialPort2, "*OPC?"))
             Loop
         End If
 

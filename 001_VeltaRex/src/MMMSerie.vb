@@ -168,11 +168,11 @@ Module MMMSerie
         If Quelle = "S" Then
             ' Messgerät ist SLM
             MTrafo.A.Funktion = Func()
-            temp &= "Result#;Serial#;Time;Pass/Fail;;001 " & MTrafo.A.FM1 & ";;;002 " & MTrafo.A.FM2 & vbNewLine
+            temp &= "Result#;Serial#;Time;Pass/Fail;;001 " & MTrafo.A.FM1 & ";;;;002 " & MTrafo.A.FM2 & vbNewLine
             temp &= ";;;;;Minimum;Maximum;Reading;;Minimum;Maximum;Reading " & vbNewLine
             My.Computer.FileSystem.WriteAllText(MTrafo.A.FileName, temp, True)
         ElseIf Quelle = "MM" Then
-            temp &= "Result#;Serial#;Time;Pass/Fail;;001 R;;;002 T" & vbNewLine
+            temp &= "Result#;Serial#;Time;Pass/Fail;;001 R;;;;002 T" & vbNewLine
             temp &= ";;;;;Minimum;Maximum;Reading;;Minimum;Maximum;Reading " & vbNewLine
             My.Computer.FileSystem.WriteAllText(MTrafo.A.FileName, temp, True)
         ElseIf Quelle = "M" Then

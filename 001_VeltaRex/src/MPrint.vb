@@ -59,7 +59,7 @@ Module MPrint
             MsgBox("Datei " & filename & " existiert nicht")
             Exit Sub
         End If
-        Dim afile As New System.IO.FileStream(filename, IO.FileMode.Open)
+        Dim afile As New System.IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
         ' Encoding.Default is the system ANSI code page, so templates with umlauts have to be
         ' saved in that encoding.
         Dim asr As New System.IO.StreamReader(afile, System.Text.Encoding.Default)
@@ -154,10 +154,10 @@ Module MPrint
                             Dim z4 As String = zeile.Substring(befehl(0), zeile.Length - befehl(0) - 1)
                             variabel = z4.Split(",")
                             If variabel(0).Substring(0, 1) = ">" Then
-                                P.AX = CSng(Val(variabel(0).Substring(2)) + P.AX)
+                                P.AX = CSng(Val(variabel(0).Substring(1)) + P.AX)
                             Else
                                 If variabel(0).Substring(0, 1) = "<" Then
-                                    P.AX = CSng(P.AX - Val(variabel(0).Substring(2)))
+                                    P.AX = CSng(P.AX - Val(variabel(0).Substring(1)))
                                 Else
                                     P.AX = CSng(variabel(0))
                                 End If
@@ -185,10 +185,10 @@ Module MPrint
                             Dim z4 As String = zeile.Substring(befehl(0), zeile.Length - befehl(0) - 1)
                             variabel = z4.Split(",")
                             If variabel(0).Substring(0, 1) = ">" Then
-                                P.AX = CSng(Val(variabel(0).Substring(2)) + P.AX)
+                                P.AX = CSng(Val(variabel(0).Substring(1)) + P.AX)
                             Else
                                 If variabel(0).Substring(0, 1) = "<" Then
-                                    P.AX = CSng(P.AX - Val(variabel(0).Substring(2)))
+                                    P.AX = CSng(P.AX - Val(variabel(0).Substring(1)))
                                 Else
                                     ' Val reads leading digits and yields 0 for non-numeric text,
                                     ' unlike the CSng used by the rectangle command.
@@ -283,7 +283,7 @@ Module MPrint
                     P.Brush = New System.Drawing.SolidBrush(P.Color)
                     Select Case variabel(0).Substring(0, 1)
                         Case "<"
-                            P.AX = 10 - CSng(variabel(0).Substring(1))
+                            P.AX = P.AX - CSng(variabel(0).Substring(1))
                         Case ">"
                             P.AX = CSng(variabel(0).Substring(1)) + P.AX
                         ' R right-aligns the text so it ends at the given x. R500 with a 120-wide
@@ -307,6 +307,7 @@ Module MPrint
                     End Select
 
                     e.Graphics.DrawString(P.T, P.Font, P.Brush, P.AX, P.AY)
+                    lastrec = e.Graphics.MeasureString(P.T, P.Font)
                     P.AX += lastrec.Width
                 End If
             End If
@@ -324,7 +325,7 @@ Module MPrint
         If befehl.Substring(0, 1) = ">" Then
             Return CSng(befehl.Substring(1, befehl.Length - 1)) + CSng(xy)
         ElseIf befehl.Substring(0, 1) = "<" Then
-            Return CSng(xy) - CSng(befehl.Substring(2))
+            Return CSng(xy) - CSng(befehl.Substring(1))
         ElseIf befehl.Substring(0, 1) = "Z" Then
             lastrecwidth = CSng(PoX.MeasureString(Txt, P.Font).Width)
             Return CSng(befehl.Substring(1)) - (lastrecwidth / 2)

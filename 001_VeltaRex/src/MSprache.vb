@@ -53,8 +53,8 @@ Module MSprache
         If i < 0 Then
             Return Schluessel
         End If
-        ' German only when the setting is exactly "de"; GetLingu checks "de-DE".
-        If My.Settings.Sprache = "de" Then
+        ' German when the setting is "de-DE", as in GetLingu.
+        If My.Settings.Sprache = "de-DE" Then
             Return sp(1, i)
         Else
             Return sp(2, i)

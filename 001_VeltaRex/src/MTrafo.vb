@@ -111,6 +111,8 @@ Module MTrafo
             Vor = True
             X = Math.Abs(X)
         End If
+        ' Zero has no power of ten and stays zero.
+        If X = 0 Then Return 0
         Y = Int(Math.Log10(X) + 1)
         s = X * 10 ^ (st - Y)
         S1 = Int(s + 0.5) * 10 ^ (Y - st)

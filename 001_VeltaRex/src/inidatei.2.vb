@@ -27,7 +27,7 @@ Module inidatei
 
 
     Public Function GetStringIni(Section As String, Key As String, deflt As String, slen As Integer, inidatei As String) As String
-        Dim returnvalue As New StringBuilder(255)
+        Dim returnvalue As New StringBuilder(slen)
         Dim i As Integer
         ' A missing section or key yields deflt; slen caps the characters copied, including the
         ' terminator.

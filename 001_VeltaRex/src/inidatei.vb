@@ -18,8 +18,8 @@ Module inidatei
     End Sub
 
     Public Function GetStringIni(ByVal Section As String, ByVal Key As String, ByVal deflt As String, ByVal slen As Integer, ByVal inidatei As String) As String
-        ' The buffer holds 255 characters, and slen is passed to the API as the size it may fill.
-        Dim tmp As New System.Text.StringBuilder(255)
+        ' The buffer holds slen characters, and slen is passed to the API as the size it may fill.
+        Dim tmp As New System.Text.StringBuilder(slen)
         Dim Result As Integer
         Result = GetPrivateProfileString(Section, Key, deflt, tmp, slen, inidatei)
         ' The character count in Result is ignored. The text returned is whatever the API left in

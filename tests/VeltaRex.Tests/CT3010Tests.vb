@@ -101,6 +101,39 @@ Public Class CT3010Tests
         Assert.Equal({"B1", "B2"}, f.CBBatch.Items.Cast(Of String).ToArray())
     End Sub
 
+    ''' <summary>Without a connection the program list stays empty, with nothing left from the operator list.</summary>
+    <Fact>
+    Sub Start_ohne_Verbindung_listet_keine_Programme()
+        IO.Directory.CreateDirectory(Listen)
+        IO.File.WriteAllText(IO.Path.Combine(Listen, "Operator.txt"), "Max" & vbCr & "Eva")
+        IO.File.WriteAllText(IO.Path.Combine(Listen, "Fixture.txt"), "F1")
+        IO.File.WriteAllText(IO.Path.Combine(Listen, "batch.txt"), "B1")
+        WriteStringIni("CT", "COM", "/dev/ttyUSBct0", A.IniDatei)
+        MCTLMMM.IniLesen()
+        f = New FRCT3010
+        Assert.Equal({"No Connected"}, Beantworten(Sub() f.Show()))
+        Assert.Empty(f.TSCBLoad.Items)
+    End Sub
+
+    ''' <summary>Over the network the window identifies the tester, lists and loads its programs.</summary>
+    <Fact>
+    Sub Start_und_Programm_laden_ueber_LAN()
+        Dim Port As Integer = Messgerät("CT3010", Eingabe, Ordner, Befehle, Prozesse)
+        WriteStringIni("CT", "Anschluss", "LAN", A.IniDatei)
+        WriteStringIni("CT", "TCP", "127.0.0.1", A.IniDatei)
+        WriteStringIni("CT", "Port", Port, A.IniDatei)
+        MCTLMMM.IniLesen()
+        f = New FRCT3010
+        Assert.Empty(Beantworten(Sub() f.Show()))
+        Assert.Equal("TALSAVEX,CT3010,Ver 1.2.0,CT0815", f.TSSL1.Text)
+        Assert.Equal({"1   T100", "2   T200"}, f.TSCBLoad.Items.Cast(Of String).ToArray())
+        f.TSCBLoad.SelectedIndex = 0
+        f.TSBLadPr.PerformClick()
+        Assert.Equal({"T100", "OK"}, {f.TBTransid.Text, f.TSLStatus.Text})
+        Assert.Equal(4, f.DGLim.RowCount)
+        MCTLMMM.CP(3).TCPClient.Close()
+    End Sub
+
     <Fact>
     Sub Programm_laden_zeigt_Tests_Pins_und_Grenzen()
         Fenster()

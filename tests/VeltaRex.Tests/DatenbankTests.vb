@@ -98,11 +98,47 @@ Public Class DatenbankTests
         End While
         Assert.False(f.Visible)
         f.Close()
+
+        ' With the four result tables missing the window stays open
+        Dim Datei As String = IO.Path.Combine(Ordner, "nurprog.mdb")
+        Dim c As New OleDbConnection With {.ConnectionString = "PROVIDER=Microsoft.ace.oledb.12.0;Data Source=" & Datei}
+        c.Open()
+        Call New OleDbCommand("CREATE TABLE TblProgID(ID INT)", c).ExecuteNonQuery()
+        c.Close()
+        ConStr(1) = c.ConnectionString
+        f = Fenster()
+        Ende = Date.Now.AddSeconds(2.5)
+        While Date.Now < Ende
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(f.Visible)
+        f.Close()
     End Sub
 
     <Fact>
     Sub Server_waehlen_und_Verbindung_aus_den_Feldern_erzeugen()
+        ConStr(1) = Access("eins.mdb")
         Dim f = Fenster()
+        ' The file's connection rebuilt from the fields still opens it
+        f.TSBSQLErzeugen.PerformClick()
+        Assert.Contains("Data Source=" & IO.Path.Combine(Ordner, "eins.mdb"), ConStr(1))
+        Dim Datei As New OleDbConnection With {.ConnectionString = ConStr(1)}
+        Datei.Open()
+        Datei.Close()
+        ' Cancelling the data link dialog keeps the setup
+        Dim Vorher As String = ConStr(1)
+        Dim Uhr As New Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "Datenverknüpfung").ToList()
+                                     CType(d.CancelButton, Button).PerformClick()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        f.ServerAuswählenToolStripMenuItem.PerformClick()
+        Uhr.Stop()
+        Assert.Equal(Vorher, ConStr(1))
+
         Beantworten(Sub() f.ServerAuswählenToolStripMenuItem.PerformClick(), Server)
         Assert.Equal(Server, ConStr(1))
         Assert.Equal("1", GetStringIni("allg", "sql1", "", 10, A.IniDatei))
@@ -131,6 +167,11 @@ Public Class DatenbankTests
                      c.GetSchema("Tables").Rows.Cast(Of DataRow)().Select(Function(z) LCase(z("TABLE_NAME"))).OrderBy(Function(n) n))
         c.Close()
         Löschen(g.dbname)
+        ' A server that refuses the login gives its error and no success
+        ConStr(1) = Server.Replace("Pwd=veltarex", "Pwd=falsch")
+        Meldungen = Beantworten(Sub() f.NeueMysqlDatenbankToolStripMenuItem.PerformClick(), "vrfalsch")
+        Assert.Contains("denied", Meldungen.First())
+        Assert.DoesNotContain(Meldungen, Function(m) m.EndsWith("erzeugt"))
         f.Close()
     End Sub
 

@@ -65,6 +65,9 @@ Public Class EinstellTests
     <Fact>
     Sub Pfade_werden_gewaehlt_und_Abbrechen_laesst_sie()
         Dim f = Fenster()
+        A.ProgPfad = ""
+        Beantworten(Sub() f.BTProgs.PerformClick(), Nothing)
+        Assert.Equal("-", GetStringIni("allgemein", "ProgPfad", "-", 255, A.IniDatei))
         A.ProgPfad = Ordner
         Beantworten(Sub() f.BTProgs.PerformClick(), "")
         Assert.Equal(Ordner, GetStringIni("allgemein", "ProgPfad", "", 255, A.IniDatei))

@@ -87,6 +87,38 @@ Public Class LMSerieTests
         Assert.Equal(10, f.MTCBFunc1.Items.Count)
         Assert.Equal({"LS", "Q", "H"}, {f.MTCBFunc1.Text, f.MTCBFunc2.Text, f.MTLBE1.Text})
         Assert.Equal({"Δ%", "ON"}, {f.CBMode1.Text, f.CBComp1.Text})
+        Assert.Equal(1, MLMSerie.LMT.Aver)
+        ' No reading for the two channels switched on: the trigger shows none
+        f.TSBMTTRrigger.PerformClick()
+        Assert.Equal("--.---", f.MTLBPRIM.Text)
+    End Sub
+
+    <Fact>
+    Sub Start_mit_unbekanntem_Modell_meldet_es()
+        Assert.Equal({GetLingu("gerätnicht")}, Fenster("LM4711"))
+        Assert.Equal("LM4711", f.TBGerät.Text)
+    End Sub
+
+    <Fact>
+    Sub Start_ueber_die_serielle_Schnittstelle_mit_gerader_Paritaet()
+        Dim Port As Integer = Messgerät("LM1020A", Eingabe, Ordner, Befehle, Prozesse)
+        Dim Link As String = "/dev/ttyUSBlm8"
+        Starten("socat", $"pty,link={Link},raw,echo=0 tcp:127.0.0.1:{Port}", New List(Of String), Prozesse)
+        Assert.True(SpinWait.SpinUntil(Function() IO.File.Exists(Link), 5000))
+        Try
+            WriteStringIni("LM", "COM", Link, A.IniDatei)
+            WriteStringIni("LM", "Parity", "Even", A.IniDatei)
+            MCTLMMM.IniLesen()
+            A.Gerät = Nothing
+            MLMSerie.LMT = New MLMSerie.LMEinstellungen
+            f = New FrLMSerie
+            Assert.Empty(Beantworten(Sub() f.Show()))
+            Assert.Equal(Parity.Even, MCTLMMM.SerialPort2.Parity)
+            Assert.Equal("LM1020A", f.TBGerät.Text)
+            f.Close()
+        Finally
+            IO.File.Delete(Link)
+        End Try
     End Sub
 
     <Fact>
@@ -335,6 +367,11 @@ Public Class LMSerieTests
         ' The handlers send again after loading
         f.CBBias.SelectedItem = "ON"
         Assert.True(Gesendet("BIAS:STAT ON"))
+        ' A file without an averaging count loads with 0
+        WriteStringIni("Speed", "Aver", "", Datei)
+        f.TBPart.Text = ""
+        Beantworten(Sub() f.TSBLdatei.PerformClick(), Datei)
+        Assert.Equal({"T100", "LSRS", "0"}, {f.TBPart.Text, f.CBFunk.Text, f.TB2AVG.Text})
     End Sub
 
     <Fact>
@@ -453,6 +490,18 @@ Public Class LMSerieTests
                    d.TBMax.Text = Max : d.CBMaxeh.Text = "%"
                End Sub
     End Function
+
+    ''' <summary>An empty or non-numeric limit in a list step counts as 0, as the nominal value does.</summary>
+    <Fact>
+    Sub Listenschritt_mit_leerer_Grenze()
+        Using d As New FrMulti
+            LSRS("")(d)
+            d.TBMin.Text = "x"
+            MLMSerie.Mu.Max = 1 : MLMSerie.Mu.Min = 1
+            d.ToolStripButton2.PerformClick()
+            Assert.Equal({0F, 0F}, {MLMSerie.Mu.Max, MLMSerie.Mu.Min})
+        End Using
+    End Sub
 
     ''' <summary>The list page sits behind the licence gate; it is switched on here directly.</summary>
     Private Sub Listenseite()

@@ -29,8 +29,8 @@ Public Class MMSerieTests
     ''' <summary>
     ''' Starts the stand-in on a free loopback port, points [MM] at it and opens the window.
     ''' </summary>
-    Private Function Fenster() As FrMMSerie
-        Dim Port As Integer = Messgerät("MM2030", Eingabe, Ordner, Befehle, Prozesse)
+    Private Function Fenster(Optional Text As String = Eingabe) As FrMMSerie
+        Dim Port As Integer = Messgerät("MM2030", Text, Ordner, Befehle, Prozesse)
         WriteStringIni("MM", "Anschluss", "LAN", A.IniDatei)
         WriteStringIni("MM", "TCP", "127.0.0.1", A.IniDatei)
         WriteStringIni("MM", "Port", Port, A.IniDatei)
@@ -102,6 +102,14 @@ Public Class MMSerieTests
         Assert.Contains(f.TBTester.Text, Log)
     End Sub
 
+    ''' <summary>A serial number shorter than the unit ID's twelve characters gives what it has.</summary>
+    <Fact>
+    Sub Start_mit_kurzer_Seriennummer()
+        Dim f = Fenster(Eingabe.Replace("AB12345CDEFGH", "AB12"))
+        Assert.Equal("TALSAVEX,MM2030,Ver 2.1,AB12", f.TBTester.Text)
+        Assert.Equal("AB", g.UnitID)
+    End Sub
+
     <Fact>
     Sub Ohne_Messgeraet_meldet_der_Start_kein_Geraet()
         Dim l As New TcpListener(IPAddress.Loopback, 0)
@@ -149,6 +157,10 @@ Public Class MMSerieTests
         Assert.Equal({"MED", "MED", "ON", "ON", "ON"}, {f.CBSpeed.Text, f.CB4Speed.Text, f.CB4Stats.Text, f.CB2Short.Text, f.CBLoad.Text})
         f.CBRange.SelectedItem = "20"
         Assert.Equal(1, Anzahl(":SENS:RES:RANG 20"))
+        ' A typed average goes out once its last key is up.
+        f.TBAver.Text = "16"
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TBAver, {New KeyEventArgs(Keys.D6)})
+        Assert.Equal(1, Anzahl(":CALC:AVER 16"))
     End Sub
 
     <Fact>
@@ -227,6 +239,22 @@ Public Class MMSerieTests
         Assert.Equal({"12", "3", "1.0021E+0", "1.0100E+0", "7", "9.9000E-1", "2", "10", "1", "1", "0", "5.0E-3", "4.0E-3"},
                      {f.TBCalNum1.Text, f.TBCalNum2.Text, f.TBCalMean.Text, f.TBCalMax1.Text, f.TBCalMax2.Text, f.TBCAlMin1.Text, f.TBCalMin2.Text,
                       f.TBCalLim1.Text, f.TBCalLim2.Text, f.TBCalLim3.Text, f.TBCalLim4.Text, f.TBCalDev1.Text, f.TBCaldev2.Text})
+    End Sub
+
+    ''' <summary>The limits are rounded to significant digits; zero stays zero.</summary>
+    <Fact>
+    Sub Runden_auf_Stellen()
+        Assert.Equal({1230.0F, 0F}, {MTrafo.DRound(1234.5, 3), MTrafo.DRound(0, 5)})
+    End Sub
+
+    ''' <summary>A statistics reply with fewer fields leaves the missing ones empty; the settings still go out.</summary>
+    <Fact>
+    Sub Statistik_mit_kurzer_Antwort()
+        Dim f = Fenster(Eingabe.Replace(":CALC:STAT:MAX?=1.0100E+0,7", ":CALC:STAT:MAX?=1.0100E+0"))
+        f.TSB2lesen.PerformClick()
+        Assert.Equal({"1.0100E+0", ""}, {f.TBCalMax1.Text, f.TBCalMax2.Text})
+        f.CBRange.SelectedItem = "20"
+        Assert.Equal(1, Anzahl(":SENS:RES:RANG 20"))
     End Sub
 
     <Fact>

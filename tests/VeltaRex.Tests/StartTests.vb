@@ -67,6 +67,21 @@ Public Class StartTests
         Assert.NotEqual(-1, g.Registriert)
     End Sub
 
+    ''' <summary>MyRes answers in the language GetLingu answers in.</summary>
+    <Fact>
+    Sub Texte_in_der_gewaehlten_Sprache()
+        MSprache.SprachTxt(Global.VeltaRex.My.Resources.Sprache)
+        Dim Alt As String = Global.VeltaRex.My.Settings.Sprache
+        Try
+            For Each Sprache In {"de-DE", "en-GB"}
+                Global.VeltaRex.My.Settings.Sprache = Sprache
+                Assert.Equal(GetLingu("sorry"), MyRes("sorry"))
+            Next
+        Finally
+            Global.VeltaRex.My.Settings.Sprache = Alt
+        End Try
+    End Sub
+
     <Fact>
     Sub Registrierung_weist_einen_Schluessel_ab()
         MSprache.SprachTxt(Global.VeltaRex.My.Resources.Sprache)

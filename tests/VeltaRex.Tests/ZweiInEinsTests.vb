@@ -112,6 +112,17 @@ Public Class ZweiInEinsTests
     End Sub
 
     <Fact>
+    Sub Pruefprogramm_mit_Balance_Block()
+        IniDatei.WriteStringIni("2in1", "Testfile", Datei("T100.2i1", Programm.Replace("******", "BALtotal=2" & vbCrLf &
+            "P2,S2,BAL,1000,1,0.2,0.1;1;2" & vbCrLf & "P3,S3,BAL,1000,1,0.3,0.1;1;2" & vbCrLf & "******")), A.IniDatei)
+        Dim f = Fenster()
+        f.TSBPLaden.PerformClick()
+        Assert.Equal(4, f.DGVPara.RowCount)
+        Assert.Equal({"P2", "P3"}, {f.DGVPara("CPrim", 2).Value, f.DGVPara("CPrim", 3).Value})
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub Ergebnisdatei_zeigt_Pass_und_Fail()
         IniDatei.WriteStringIni("2in1", "Datafile", Datei("T100.csv", Ergebnisse), A.IniDatei)
         Dim f = Fenster()
@@ -132,6 +143,8 @@ Public Class ZweiInEinsTests
         Assert.Equal({"2", "1", "1"}, {f.LBAnz.Text, f.LBAnzPass.Text, f.LBAnzFail.Text})
         Assert.Equal({"P1 RDC", "P1 TURN"}, {f.DGErgeb.Columns("CMW0").HeaderText, f.DGErgeb.Columns("CMW1").HeaderText})
         Assert.Equal({"2.5", "Ohm", "10"}, {f.DGErgeb("CMW0", 11).Value, f.DGErgeb("CMW20", 11).Value, f.DGErgeb("CMW1", 11).Value})
+        ' Each group's value goes to its step, from Takt(1) on as the program's steps
+        Assert.Equal({2.5F, 10.0F}, {Takt(1).Result, Takt(2).Result})
         f.Close()
     End Sub
 
@@ -160,6 +173,30 @@ Public Class ZweiInEinsTests
                      {f.DGErgeb(0, 0).Value, f.DGErgeb("CWind", 0).Value, f.DGErgeb("CFunc", 0).Value,
                       f.DGErgeb("CValue", 0).Value, f.DGErgeb("CEH", 0).Value, f.DGErgeb("CPass", 0).Value})
         f.Close()
+    End Sub
+
+    ''' <summary>Connect again, after a port was opened, opens it anew.</summary>
+    <Fact>
+    Sub Verbinden_ein_zweites_Mal()
+        Dim Prozesse As New List(Of Process)
+        Dim Link As String = "/dev/ttyUSB2in1"
+        Try
+            Dim Port As Integer = Messgerät("6265", "Version=1.0", Ordner, New List(Of String), Prozesse)
+            Starten("socat", $"pty,link={Link},raw,echo=0 tcp:127.0.0.1:{Port}", New List(Of String), Prozesse)
+            Assert.True(Threading.SpinWait.SpinUntil(Function() IO.File.Exists(Link), 5000))
+            Dim f = Fenster()
+            f.CB626X.Text = Link : f.CB7631.Text = Link
+            f.CBBoud626x.Text = "9600" : f.CBBoud7631.Text = "9600"
+            Assert.Empty(Beantworten(Sub() f.BTConnect.PerformClick()))
+            Assert.Empty(Beantworten(Sub() f.BTConnect.PerformClick()))
+            f.Close()
+        Finally
+            For Each pr In Prozesse
+                If Not pr.HasExited Then pr.Kill()
+                pr.WaitForExit()
+            Next
+            IO.File.Delete(Link)
+        End Try
     End Sub
 
     <Fact>
