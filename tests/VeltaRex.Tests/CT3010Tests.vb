@@ -119,10 +119,7 @@ Public Class CT3010Tests
     <Fact>
     Sub Start_und_Programm_laden_ueber_LAN()
         Dim Port As Integer = Messgerät("CT3010", Eingabe, Ordner, Befehle, Prozesse)
-        WriteStringIni("CT", "Anschluss", "LAN", A.IniDatei)
-        WriteStringIni("CT", "TCP", "127.0.0.1", A.IniDatei)
-        WriteStringIni("CT", "Port", Port, A.IniDatei)
-        MCTLMMM.IniLesen()
+        ÜberLAN("CT", Port)
         f = New FRCT3010
         Assert.Empty(Beantworten(Sub() f.Show()))
         Assert.Equal("TALSAVEX,CT3010,Ver 1.2.0,CT0815", f.TSSL1.Text)

@@ -96,6 +96,17 @@ Module Dialoge
     End Function
 
     ''' <summary>
+    ''' Points the INI section Abschnitt (LM, MM or CT) over the network at the stand-in on Port
+    ''' and reads the INI, as the windows' Load finds it.
+    ''' </summary>
+    Sub ÜberLAN(Abschnitt As String, Port As Integer)
+        WriteStringIni(Abschnitt, "Anschluss", "LAN", A.IniDatei)
+        WriteStringIni(Abschnitt, "TCP", "127.0.0.1", A.IniDatei)
+        WriteStringIni(Abschnitt, "Port", Port, A.IniDatei)
+        MCTLMMM.IniLesen()
+    End Sub
+
+    ''' <summary>
     ''' Raises KeyDown on c as a key press k would.
     ''' </summary>
     Sub Taste(c As Control, k As Keys)

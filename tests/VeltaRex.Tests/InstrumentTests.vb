@@ -52,10 +52,7 @@ Public Class InstrumentTests
     <Fact>
     Sub Abfragen_ueber_TCP_liefert_den_Messwert_der_Eingabe()
         Dim Port As Integer = Messgerät("LM1030A")
-        WriteStringIni("LM", "Anschluss", "LAN", A.IniDatei)
-        WriteStringIni("LM", "TCP", "127.0.0.1", A.IniDatei)
-        WriteStringIni("LM", "Port", Port, A.IniDatei)
-        MCTLMMM.IniLesen()
+        ÜberLAN("LM", Port)
         Dim Fehler As String = ""
         MTrafo.Connect(MCTLMMM.CP(1), Fehler)
         Assert.Equal("OK", Fehler)

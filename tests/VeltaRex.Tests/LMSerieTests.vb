@@ -35,10 +35,7 @@ Public Class LMSerieTests
     ''' </summary>
     Private Function Fenster(Modell As String, Optional Text As String = Eingabe) As List(Of String)
         Dim Port As Integer = Messgerät(Modell, Text, Ordner, Befehle, Prozesse)
-        WriteStringIni("LM", "Anschluss", "LAN", A.IniDatei)
-        WriteStringIni("LM", "TCP", "127.0.0.1", A.IniDatei)
-        WriteStringIni("LM", "Port", Port, A.IniDatei)
-        MCTLMMM.IniLesen()
+        ÜberLAN("LM", Port)
         A.Gerät = Nothing
         MLMSerie.LMT = New MLMSerie.LMEinstellungen
         f = New FrLMSerie
@@ -647,10 +644,7 @@ Public Class LMSerieTests
         l.Start()
         Dim Port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
         l.Stop()
-        WriteStringIni("LM", "Anschluss", "LAN", A.IniDatei)
-        WriteStringIni("LM", "TCP", "127.0.0.1", A.IniDatei)
-        WriteStringIni("LM", "Port", Port, A.IniDatei)
-        MCTLMMM.IniLesen()
+        ÜberLAN("LM", Port)
         A.Gerät = Nothing
         Dim Geoeffnet As Boolean = False
         Dim Uhr As New Windows.Forms.Timer With {.Interval = 100}

@@ -31,10 +31,7 @@ Public Class MMSerieTests
     ''' </summary>
     Private Function Fenster(Optional Text As String = Eingabe) As FrMMSerie
         Dim Port As Integer = Messgerät("MM2030", Text, Ordner, Befehle, Prozesse)
-        WriteStringIni("MM", "Anschluss", "LAN", A.IniDatei)
-        WriteStringIni("MM", "TCP", "127.0.0.1", A.IniDatei)
-        WriteStringIni("MM", "Port", Port, A.IniDatei)
-        MCTLMMM.IniLesen()
+        ÜberLAN("MM", Port)
         f = New FrMMSerie
         Assert.Empty(Beantworten(Sub() f.Show()))
         Return f
@@ -114,11 +111,8 @@ Public Class MMSerieTests
     Sub Ohne_Messgeraet_meldet_der_Start_kein_Geraet()
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
-        WriteStringIni("MM", "Anschluss", "LAN", A.IniDatei)
-        WriteStringIni("MM", "TCP", "127.0.0.1", A.IniDatei)
-        WriteStringIni("MM", "Port", CType(l.LocalEndpoint, IPEndPoint).Port, A.IniDatei)
+        ÜberLAN("MM", CType(l.LocalEndpoint, IPEndPoint).Port)
         l.Stop()
-        MCTLMMM.IniLesen()
         MCTLMMM.CP(2).Writer = Nothing ' as at the program's start: no connection yet
         A.Gerät = Nothing
         f = New FrMMSerie
