@@ -295,10 +295,9 @@ namespace MTrafodll
         /// </summary>
         public string Wandlex(float T, string Eh, ref string WEh, ref double Faktor, bool NurMW = false)
         {
-            string functionReturnValue;
-            var X = T;
+            string Ergebnis;
             float Y;
-            Y = Math.Abs(X);
+            Y = Math.Abs(T);
 
             // Zero has no meaningful prefix, so it stays in the base unit with factor 1 rather
             // than falling into the pico branch.
@@ -308,37 +307,37 @@ namespace MTrafodll
                 WEh = Eh;
                 // The format always leaves a trailing space after the three decimals, so appending
                 // WEh yields "number unit".
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
             else if (Y < 0.000000001f)
             {
                 Faktor = 1000000000000.0;
                 WEh = "p" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
             else if (Y < 0.000001f)
             {
                 Faktor = 1000000000.0;
                 WEh = "n" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
             else if (Y < 0.001f)
             {
                 Faktor = 1000000.0;
                 WEh = "µ" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
             else if (Y < 1f)
             {
                 Faktor = 1000.0;
                 WEh = "m" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
             else if (Y < 1000f)
             {
                 Faktor = 1.0;
                 WEh = Eh;
-                functionReturnValue = Strings.Format(X, "###0.000 ");
+                Ergebnis = Strings.Format(T, "###0.000 ");
             }
             else if (Y < 1e6f)
             {
@@ -346,26 +345,26 @@ namespace MTrafodll
                 // factor that multiplies the raw value and never divides it.
                 Faktor = 1.0 / 1000.0;
                 WEh = "k" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
             else if (Y < 1e9f)
             {
                 Faktor = 1.0 / 1000000.0;
                 WEh = "M" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
             else
             {
                 Faktor = 1.0 / 1e9;
                 WEh = "G" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ");
+                Ergebnis = Strings.Format(T * Faktor, "###0.000 ");
             }
 
             // When NurMW is set, only the number and its trailing space are returned. Callers then
             // read the unit from WEh.
             if (!NurMW)
-                functionReturnValue = functionReturnValue + WEh;
-            return functionReturnValue;
+                Ergebnis = Ergebnis + WEh;
+            return Ergebnis;
         }
 
         /// <summary>
@@ -384,21 +383,16 @@ namespace MTrafodll
         /// </summary>
         public string Wandle(string t, string Eh, ref string WEh, ref double Faktor)
         {
-            string functionReturnValue;
-
             if (Information.IsNumeric(t))
             {
                 // The parse goes through single precision, so digits beyond float precision are
                 // lost before scaling.
-                var X = Conversions.ToSingle(t);
-                functionReturnValue = GetValueWithUnit(X, Eh, ref WEh, ref Faktor);
+                return GetValueWithUnit(Conversions.ToSingle(t), Eh, ref WEh, ref Faktor);
             }
             else
             {
-                functionReturnValue = t + " " + Eh;
+                return t + " " + Eh;
             }
-
-            return functionReturnValue;
         }
 
         /// <summary>
@@ -410,13 +404,13 @@ namespace MTrafodll
             float Y;
             Y = Math.Abs(X);
 
-            string functionReturnValue;
+            string Ergebnis;
 
             if (Y == 0)
             {
                 Faktor = 1.0;
                 WEh = Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 ") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 ") + Eh;
             }
             else if (Y < 0.000000001f)
             {
@@ -424,52 +418,52 @@ namespace MTrafodll
                 // returned text. Callers that scale other values the same way rely on them.
                 Faktor = 1000000000000.0;
                 WEh = "p" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 p") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 p") + Eh;
             }
             else if (Y < 0.000001f)
             {
                 Faktor = 1000000000.0;
                 WEh = "n" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 n") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 n") + Eh;
             }
             else if (Y < 0.001f)
             {
                 Faktor = 1000000.0;
                 WEh = "µ" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 µ") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 µ") + Eh;
             }
             else if (Y < 1f)
             {
                 Faktor = 1000.0;
                 WEh = "m" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 m") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 m") + Eh;
             }
             else if (Y < 1000f)
             {
                 Faktor = 1.0;
                 WEh = Eh;
-                functionReturnValue = Strings.Format(X, "###0.000 ") + Eh;
+                Ergebnis = Strings.Format(X, "###0.000 ") + Eh;
             }
             else if (Y < 1e6f)
             {
                 Faktor = 1.0 / 1000.0;
                 WEh = "k" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 k") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 k") + Eh;
             }
             else if (Y < 1e9f)
             {
                 Faktor = 1.0 / 1000000.0;
                 WEh = "M" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 M") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 M") + Eh;
             }
             else
             {
                 Faktor = 1.0 / 1e9;
                 WEh = "G" + Eh;
-                functionReturnValue = Strings.Format(X * Faktor, "###0.000 G") + Eh;
+                Ergebnis = Strings.Format(X * Faktor, "###0.000 G") + Eh;
             }
 
-            return functionReturnValue;
+            return Ergebnis;
         }
 
         /// <summary>
@@ -479,7 +473,7 @@ namespace MTrafodll
         /// </summary>
         public string Wandle2(string t, string Eh, string Fm)
         {
-            string functionReturnValue;
+            string Ergebnis;
 
             if (Information.IsNumeric(t))
             {
@@ -498,7 +492,7 @@ namespace MTrafodll
                     WEh = Eh;
                     // This result is replaced by the shared format after the branches, so for zero
                     // only WEh = Eh has any effect.
-                    functionReturnValue = Strings.Format(X * Faktor, Fm) + Eh;
+                    Ergebnis = Strings.Format(X * Faktor, Fm) + Eh;
                 }
                 else if (Y < 0.000000001f)
                 {
@@ -543,14 +537,14 @@ namespace MTrafodll
 
                 // Every numeric branch, zero included, ends here. For example, "0.022" with Eh "F"
                 // and Fm "0.0" gives "22.0 mF".
-                functionReturnValue = Strings.Format(X * Faktor, Fm) + " " + WEh;
+                Ergebnis = Strings.Format(X * Faktor, Fm) + " " + WEh;
             }
             else
             {
-                functionReturnValue = t + " " + Eh;
+                Ergebnis = t + " " + Eh;
             }
 
-            return functionReturnValue;
+            return Ergebnis;
         }
 
         /// <summary>
@@ -560,17 +554,13 @@ namespace MTrafodll
         /// </summary>
         public string GetEinheit(string Kurz)
         {
-            Kurz = Kurz.ToUpper();
-            string functionReturnValue;
-            string c = Kurz.Trim();
             // Ratio-type codes such as quality factor, dissipation, turns ratio and offset
             // deliberately return no unit.
-            switch (c)
+            switch (Kurz.ToUpper().Trim())
             {
                 case "RIES":
                     {
-                        functionReturnValue = "";
-                        break;
+                        return "";
                     }
                 case "R":
                 case "IR":
@@ -579,28 +569,24 @@ namespace MTrafodll
                 case "RS":
                 case "RP":
                     {
-                        functionReturnValue = "Ohm";
-                        break;
+                        return "Ohm";
                     }
                 case "C":
                 case "C2":
                 case "CS":
                 case "CP":
                     {
-                        functionReturnValue = "F";
-                        break;
+                        return "F";
                     }
                 case "HPAC":
                 case "HPDC":
                     {
-                        functionReturnValue = "A";
-                        break;
+                        return "A";
                     }
                 case "MAGI":
                 case "ILK":
                     {
-                        functionReturnValue = "A";
-                        break;
+                        return "A";
                     }
                 case "LL":
                 case "LS":
@@ -611,70 +597,58 @@ namespace MTrafodll
                 case "L2":
                 case "LX":
                     {
-                        functionReturnValue = "H";
-                        break;
+                        return "H";
                     }
                 case "PHAS":
                     {
-                        functionReturnValue = "°";
-                        break;
+                        return "°";
                     }
                 case "QL":
                 case "CTY":
                 case "Q":
                 case "D":
                     {
-                        functionReturnValue = "";
-                        break;
+                        return "";
                     }
                 case "TRL":
                 case "TR":
                 case "OFF":
                     {
-                        functionReturnValue = "";
-                        break;
+                        return "";
                     }
                 case "VOC":
                 case "LVOC":
                     {
-                        functionReturnValue = "V";
-                        break;
+                        return "V";
                     }
                 case "WATT":
                 case "STRW":
                     {
-                        functionReturnValue = "W";
-                        break;
+                        return "W";
                     }
                 case "SURG":
                     {
-                        functionReturnValue = "V/S";
-                        break;
+                        return "V/S";
                     }
                 // Impedance and reactance use the Ω symbol, while the resistance codes above
                 // return the text "Ohm". Both spellings can appear in output.
                 case "Z":
                 case "X":
                     {
-                        functionReturnValue = "Ω";
-                        break;
+                        return "Ω";
                     }
                 // Admittance, conductance and susceptance are expressed in siemens.
                 case "Y":
                 case "G":
                 case "B":
                     {
-                        functionReturnValue = "S";
-                        break;
+                        return "S";
                     }
                 default:
                     {
-                        functionReturnValue = "";
-                        break;
+                        return "";
                     }
             }
-
-            return functionReturnValue;
         }
 
         /// <summary>
@@ -686,9 +660,9 @@ namespace MTrafodll
             int Num1;
             int Num2;
             string Free;
-            bool Falg;
+            bool Flag;
             int Lt;
-            string AFalg;
+            string Zeichen;
             int AAsc;
 
             Free = "";
@@ -698,7 +672,7 @@ namespace MTrafodll
             // Num1 is the character code of 'Z'. Alternate characters are counted down from 'Z',
             // and the others are counted up from 'A' using the offset 65.
             Num1 = 90;
-            Falg = false;
+            Flag = false;
             if (Information.IsNumeric(t))
             {
                 // Substring is zero-based and the loop starts at 1, so the first digit never
@@ -706,21 +680,21 @@ namespace MTrafodll
                 Num2 = t.Length - 1;
                 // Positions alternate starting with the 'Z'-based mapping. For example, "01234"
                 // gives Z-1 = 'Y', A+2 = 'C', Z-3 = 'W', A+4 = 'E', which is "YCWE".
-                for (int i = 1, loopTo = Num2; i <= loopTo; i++)
+                for (int i = 1; i <= Num2; i++)
                 {
                     // A dash goes in before the character taken from position 7, which splits
                     // longer serials into two groups.
                     if (i == 7)
                         Free = Free + "-";
-                    if (Falg)
+                    if (Flag)
                     {
-                        Falg = false;
-                        Free += Conversions.ToString(Strings.Chr((int)Math.Round(65d + Conversion.Val(t.Substring(i, 1)))));
+                        Flag = false;
+                        Free += Strings.Chr((int)Math.Round(65d + Conversion.Val(t.Substring(i, 1))));
                     }
                     else
                     {
-                        Falg = true;
-                        Free += Conversions.ToString(Strings.Chr((int)Math.Round(Num1 - Conversion.Val(t.Substring(i, 1)))));
+                        Flag = true;
+                        Free += Strings.Chr((int)Math.Round(Num1 - Conversion.Val(t.Substring(i, 1))));
                     }
                 }
             }
@@ -729,17 +703,17 @@ namespace MTrafodll
                 // This branch uses the 1-based Mid, so every character is read. However, the
                 // character at position 7 is skipped.
                 Lt = Strings.Len(t);
-                for (int i = 1, loopTo1 = Lt; i <= loopTo1; i++)
+                for (int i = 1; i <= Lt; i++)
                 {
-                    AFalg = Strings.Mid(t, i, 1);
-                    AAsc = Strings.Asc(AFalg);
+                    Zeichen = Strings.Mid(t, i, 1);
+                    AAsc = Strings.Asc(Zeichen);
                     // Position 7 is skipped before the alternation flag toggles, so the parity of
                     // the characters that follow is unchanged.
                     if (i == 7)
                         continue;
-                    if (Falg)
+                    if (Flag)
                     {
-                        Falg = false;
+                        Flag = false;
                         // The differences are appended as decimal text and can be negative or
                         // several digits long. Because of that, the output length does not map
                         // one-to-one onto input characters.
@@ -747,7 +721,7 @@ namespace MTrafodll
                     }
                     else
                     {
-                        Falg = true;
+                        Flag = true;
                         Free = Free + Strings.Format(Num1 - AAsc, "");
                     }
                 }
