@@ -23,7 +23,7 @@ Partial Class FRCT3010
     Friend WithEvents DataGridViewTextBoxColumn53 As DataGridViewTextBoxColumn
     Friend WithEvents TSCBLoad As ToolStripComboBox
     Friend WithEvents TSBEnglisch As ToolStripButton
-    Friend WithEvents TSBDeutesch As ToolStripButton
+    Friend WithEvents TSBDeutsch As ToolStripButton
     Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
     Friend WithEvents Label7 As Label
     Friend WithEvents Label8 As Label

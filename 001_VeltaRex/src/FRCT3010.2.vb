@@ -21,10 +21,9 @@ Partial Public Class FRCT3010
     End Sub
 
     Private Sub FRCT3010_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim Fehler As Exception
         Dim ret As String = ""
-        Dim ladezellen As String
-        Dim ladeellen As String() = {}
+        Dim ladetext As String
+        Dim ladezeilen As String() = {}
         Dim Ob As Integer
         Dim A As Integer
 
@@ -78,7 +77,6 @@ Partial Public Class FRCT3010
             Try
                 SerialPort1.Open()
             Catch ex As Exception
-                Fehler = ex
                 MsgBox("No Connected")
             End Try
         End If
@@ -95,35 +93,35 @@ Partial Public Class FRCT3010
             ' Any read failure stops the remaining lists from loading, and the exception is
             ' discarded.
             Try
-                ladezellen = My.Computer.FileSystem.ReadAllText(Folder + "\batch.txt")
+                ladetext = My.Computer.FileSystem.ReadAllText(Folder + "\batch.txt")
                 ' Lines are split on carriage return only; empty pieces are skipped below.
-                ladeellen = ladezellen.Split(Chr(13))
+                ladezeilen = ladetext.Split(Chr(13))
                 CBBatch.Items.Clear()
                 Dim ik As Integer
-                For ik = 0 To ladeellen.Length - 1
-                    If ladeellen(ik) > "" Then
-                        CBBatch.Items.Add(ladeellen(ik))
+                For ik = 0 To ladezeilen.Length - 1
+                    If ladezeilen(ik) > "" Then
+                        CBBatch.Items.Add(ladezeilen(ik))
                     End If
                 Next
                 CBBatch.Text = My.Settings.LastAuftrag
 
 
-                ladezellen = My.Computer.FileSystem.ReadAllText(Folder + "\Fixture.txt")
-                ladeellen = ladezellen.Split(Chr(13))
+                ladetext = My.Computer.FileSystem.ReadAllText(Folder + "\Fixture.txt")
+                ladezeilen = ladetext.Split(Chr(13))
                 CBFixture.Items.Clear()
-                For ik = 0 To ladeellen.Length - 1
-                    If ladeellen(ik) > "" Then
-                        CBFixture.Items.Add(ladeellen(ik))
+                For ik = 0 To ladezeilen.Length - 1
+                    If ladezeilen(ik) > "" Then
+                        CBFixture.Items.Add(ladezeilen(ik))
                     End If
                 Next
                 CBFixture.Text = My.Settings.LastFixture
 
-                ladezellen = My.Computer.FileSystem.ReadAllText(Folder + "\Operator.txt")
-                ladeellen = ladezellen.Split(Chr(13))
+                ladetext = My.Computer.FileSystem.ReadAllText(Folder + "\Operator.txt")
+                ladezeilen = ladetext.Split(Chr(13))
                 CBOper.Items.Clear()
-                For ik = 0 To ladeellen.Length - 1
-                    If ladeellen(ik) > "" Then
-                        CBOper.Items.Add(ladeellen(ik))
+                For ik = 0 To ladezeilen.Length - 1
+                    If ladezeilen(ik) > "" Then
+                        CBOper.Items.Add(ladezeilen(ik))
                     End If
                 Next
                 CBOper.Text = My.Settings.LastPrüfer
@@ -140,7 +138,7 @@ Partial Public Class FRCT3010
         End If
         Ob = 0
         tmpBuffer = ""
-        ladeellen = {}
+        ladezeilen = {}
         If SerialPort1.IsOpen Or MCTLMMM.CP(3).Lan Then
             Schreiben("MMEM:file:TRS:")
             ' The fixed one-second pause lets the reply arrive before reading. Only what is
@@ -163,15 +161,15 @@ Partial Public Class FRCT3010
                 Loop Until Chr(i) = "$"
                 ProgVersion = tmpBuffer
             End If
-            ladeellen = ProgVersion.Split(",")
+            ladezeilen = ProgVersion.Split(",")
 
         End If
         TSCBLoad.Items.Clear()
-        For A = 0 To ladeellen.Length - 1
+        For A = 0 To ladezeilen.Length - 1
             ' The numbers come from position, not from the entries kept. For example, "A,,B" lists
             ' "1   A" and "3   B", so the numbers stay matched to device slots.
-            If ladeellen(A).Length > 1 Then
-                TSCBLoad.Items.Add(CStr(A + 1) & "   " & ladeellen(A))
+            If ladezeilen(A).Length > 1 Then
+                TSCBLoad.Items.Add(CStr(A + 1) & "   " & ladezeilen(A))
             End If
         Next A
 
@@ -258,12 +256,12 @@ Partial Public Class FRCT3010
                 HS = System.Text.Encoding.UTF8.GetString(X, 0, Ob)
             End If
 
-            Dim ladeellen As String()
-            ladeellen = HS.Split(",")
+            Dim ladezeilen As String()
+            ladezeilen = HS.Split(",")
             TSCBLoad.Items.Clear()
-            For A = 0 To ladeellen.Length - 1
-                If ladeellen(A).Length > 1 Then
-                    TSCBLoad.Items.Add(CStr(A + 1) & "   " & ladeellen(A))
+            For A = 0 To ladezeilen.Length - 1
+                If ladezeilen(A).Length > 1 Then
+                    TSCBLoad.Items.Add(CStr(A + 1) & "   " & ladezeilen(A))
                 End If
             Next A
 
@@ -393,7 +391,7 @@ Partial Public Class FRCT3010
         r = r + 1
     End Sub
 
-    Private Sub TBSEnde_Click(sender As Object, e As EventArgs) Handles TBSEnde.Click, TSMEnde.Click
+    Private Sub TSBEnde_Click(sender As Object, e As EventArgs) Handles TSBEnde.Click, TSMEnde.Click
         Me.Close()
     End Sub
 

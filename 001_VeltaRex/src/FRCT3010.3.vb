@@ -25,7 +25,6 @@ Partial Public Class FRCT3010
             End If
 
 
-            Dim Datum As String = Date.Now.Year.ToString("0000") & Date.Now.Month.ToString("00") & Date.Now.Day.ToString("00")
             Dim Standard As Single = 0
             Dim x As Int32
             For k = 0 To DGLim.RowCount - 1
@@ -86,8 +85,7 @@ Partial Public Class FRCT3010
             TSBStatus.Image = My.Resources.grün
             A.Schreiben = True 'Schalter Schreiben per MenüCheck
             If A.Schreiben Then 'Resultate in Dat
-                Dim Pname As String = SerialPort1.PortName
-                SchreibenVorbereiten("M", DGLim.RowCount, Pname)
+                SchreibenVorbereiten("M", DGLim.RowCount, SerialPort1.PortName)
             End If
             ' Yield counters and labels start from zero on every Start.
             AFail = 0 : APass = 0 : Anzahl = 0 : LBAnzFail.Text = 0 : LBAnzPass.Text = 0 : LBAnzFailP.Text = 0 : LBAnzPassP.Text = 0 : LBAnz.Text = 0
@@ -108,40 +106,39 @@ Partial Public Class FRCT3010
         End If
     End Sub
     Private Sub auswerten(cf() As Byte)
-        Dim TmStr As String, Adresszeiger As Int32
-        Dim Adresse As Int32, Adresse2 As Int32
-        TmStr = Chr(cf(0))
+        Dim Adresszeiger As Int32
+        Dim Adresse As Int32, AnzahlSeiten As Int32
         ' The frame begins with a '+' (byte 43) at position 0 or 1. Every following offset is
         ' taken from that position.
         If cf(0) = 43 Then Adresszeiger = 0 Else If cf(1) = 43 Then Adresszeiger = 1
         Adresse = Adresszeiger
         ' This byte gives the number of sides. A value of 4 switches to the four-grid layout, and
         ' it also sets how many grids are filled below.
-        Adresse2 = cf(Adresszeiger + 1) ' Anzahl Seiten
+        AnzahlSeiten = cf(Adresszeiger + 1) ' Anzahl Seiten
         Dim Grid As DataGridView
         AktTaktNr = 1
         A.OverallPassFail = 1
         For k = 0 To 4
             For y = 0 To 9
-                xx(k, y).Turn = BitConverter.ToSingle(cf, Adresszeiger + 10)
-                xx(k, y).Lxs = BitConverter.ToSingle(cf, Adresszeiger + 170)
-                xx(k, y).Lks = BitConverter.ToSingle(cf, Adresszeiger + 330)
-                xx(k, y).Cxs = BitConverter.ToSingle(cf, Adresszeiger + 490)
-                xx(k, y).DCRs = BitConverter.ToSingle(cf, Adresszeiger + 650)
-                xx(k, y).LxQs = BitConverter.ToSingle(cf, Adresszeiger + 810)
-                xx(k, y).Rs = BitConverter.ToSingle(cf, Adresszeiger + 970)
-                xx(k, y).Zxs = BitConverter.ToSingle(cf, Adresszeiger + 1130)
+                Messwerte(k, y).Turn = BitConverter.ToSingle(cf, Adresszeiger + 10)
+                Messwerte(k, y).Lxs = BitConverter.ToSingle(cf, Adresszeiger + 170)
+                Messwerte(k, y).Lks = BitConverter.ToSingle(cf, Adresszeiger + 330)
+                Messwerte(k, y).Cxs = BitConverter.ToSingle(cf, Adresszeiger + 490)
+                Messwerte(k, y).DCRs = BitConverter.ToSingle(cf, Adresszeiger + 650)
+                Messwerte(k, y).LxQs = BitConverter.ToSingle(cf, Adresszeiger + 810)
+                Messwerte(k, y).Rs = BitConverter.ToSingle(cf, Adresszeiger + 970)
+                Messwerte(k, y).Zxs = BitConverter.ToSingle(cf, Adresszeiger + 1130)
                 'PF - Pass, Fail 
-                xx(k, y).PFPol = Chr(cf(Adresse + 1290))
+                Messwerte(k, y).PFPol = Chr(cf(Adresse + 1290))
                 ' The first pin has no turns verdict, so it always counts as pass.
-                If y = 0 Then xx(k, y).PFTurn = 1 Else xx(k, y).PFTurn = cf(Adresse + 1330)
-                xx(k, y).PFLx = cf(Adresse + 1370)
-                xx(k, y).PFLk = cf(Adresse + 1410)
-                xx(k, y).PFCx = cf(Adresse + 1450)
-                xx(k, y).PFDCR = cf(Adresse + 1490)
-                xx(k, y).PFXQ = cf(Adresse + 1530)
-                xx(k, y).PFRs = cf(Adresse + 1570)
-                xx(k, y).PFZx = cf(Adresse + 1610)
+                If y = 0 Then Messwerte(k, y).PFTurn = 1 Else Messwerte(k, y).PFTurn = cf(Adresse + 1330)
+                Messwerte(k, y).PFLx = cf(Adresse + 1370)
+                Messwerte(k, y).PFLk = cf(Adresse + 1410)
+                Messwerte(k, y).PFCx = cf(Adresse + 1450)
+                Messwerte(k, y).PFDCR = cf(Adresse + 1490)
+                Messwerte(k, y).PFXQ = cf(Adresse + 1530)
+                Messwerte(k, y).PFRs = cf(Adresse + 1570)
+                Messwerte(k, y).PFZx = cf(Adresse + 1610)
                 Adresszeiger = Adresszeiger + 4
                 Adresse = Adresse + 1
             Next
@@ -150,7 +147,7 @@ Partial Public Class FRCT3010
 
         With TLP1
 
-            If Adresse2 = 4 Then
+            If AnzahlSeiten = 4 Then
                 DG3A.Visible = True : DG4.Visible = True
                 .ColumnStyles(0).Width = 50 : .ColumnStyles(1).Width = 50
                 .RowStyles(2).Height = 4
@@ -167,8 +164,8 @@ Partial Public Class FRCT3010
         ' The steps are graded against their limits first; the tester's verdicts below then
         ' decide each step's pass or fail.
         AnzeigeResult()
-        For Adss = 1 To Adresse2
-            Select Case Adss
+        For Seite = 1 To AnzahlSeiten
+            Select Case Seite
                 Case 1
                     Grid = DG1
                     Adresse = 0
@@ -176,7 +173,7 @@ Partial Public Class FRCT3010
                     Grid = DG2
                     Adresse = 1
                 Case 3
-                    If Adresse2 = 4 Then Grid = DG3A Else Grid = DG3
+                    If AnzahlSeiten = 4 Then Grid = DG3A Else Grid = DG3
                     Adresse = 2
                 Case 4
                     Grid = DG4
@@ -189,22 +186,22 @@ Partial Public Class FRCT3010
                 For y = 0 To 9
                     ' A row ends the grid at the first pin whose side-0 Lx value is zero, so the
                     ' grid shows only the rows before it.
-                    If xx(0, y).Lxs = 0 Then .RowCount = y : Exit For
+                    If Messwerte(0, y).Lxs = 0 Then .RowCount = y : Exit For
                     .Item(0, y).Value = TrPin(0, y)
-                    If Lxs.testOn = 1 Then CZuweis(Grid, xx(Adresse, y).Lxs, xx(Adresse, y).PFLx, 1, y, Lxs.std(Adresse, y))
+                    If Lxs.testOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).Lxs, Messwerte(Adresse, y).PFLx, 1, y, Lxs.std(Adresse, y))
 
-                    If Lxs.qOn = 1 Then CZuweis(Grid, xx(Adresse, y).LxQs, xx(Adresse, y).PFXQ, 2, y, Lxs.qstd(Adresse, y))
+                    If Lxs.qOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).LxQs, Messwerte(Adresse, y).PFXQ, 2, y, Lxs.qstd(Adresse, y))
 
-                    If ACRxs.testOn = 1 Then CZuweis(Grid, xx(Adresse, y).Rs, xx(Adresse, y).PFRs, 3, y, ACRxs.std(Adresse, y))
-                    If Turns.testOn = 1 Then CZuweis(Grid, xx(Adresse, y).Turn, xx(Adresse, y).PFTurn, 4, y, Turns.std(Adresse, y))
-                    If Zxs.testOn = 1 Then CZuweis(Grid, xx(Adresse, y).Zxs, xx(Adresse, y).PFZx, 5, y, Zxs.std(Adresse, y))
-                    If DCRxs.testOn = 1 Then CZuweis(Grid, xx(Adresse, y).DCRs, xx(Adresse, y).PFDCR.ToString, 6, y, DCRxs.std(Adresse, y))
-                    If Cxs.testOn = 1 Then CZuweis(Grid, xx(Adresse, y).Cxs, xx(Adresse, y).PFCx, 7, y, Cxs.std(Adresse, y))
-                    If Lks.testOn = 1 Then CZuweis(Grid, xx(Adresse, y).Lks, xx(Adresse, y).PFLk, 8, y, Lks.std(Adresse, y))
+                    If ACRxs.testOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).Rs, Messwerte(Adresse, y).PFRs, 3, y, ACRxs.std(Adresse, y))
+                    If Turns.testOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).Turn, Messwerte(Adresse, y).PFTurn, 4, y, Turns.std(Adresse, y))
+                    If Zxs.testOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).Zxs, Messwerte(Adresse, y).PFZx, 5, y, Zxs.std(Adresse, y))
+                    If DCRxs.testOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).DCRs, Messwerte(Adresse, y).PFDCR, 6, y, DCRxs.std(Adresse, y))
+                    If Cxs.testOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).Cxs, Messwerte(Adresse, y).PFCx, 7, y, Cxs.std(Adresse, y))
+                    If Lks.testOn = 1 Then CZuweis(Grid, Messwerte(Adresse, y).Lks, Messwerte(Adresse, y).PFLk, 8, y, Lks.std(Adresse, y))
                     ' The polarity verdict is coloured in the grid but must not change the overall
                     ' result. The flag is saved here and restored after the call.
                     Dim apf As Int32 = A.OverallPassFail
-                    CZuweis(Grid, xx(Adresse, y).PFPol, 1, 9, y, 1)
+                    CZuweis(Grid, Messwerte(Adresse, y).PFPol, 1, 9, y, 1)
                     A.OverallPassFail = apf
                 Next
             End With
@@ -281,7 +278,7 @@ Partial Public Class FRCT3010
         End If
     End Sub
 
-        Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles TSBStop.Click 'Stop
+        Private Sub TSBStop_Click(sender As Object, e As EventArgs) Handles TSBStop.Click 'Stop
             ' The instrument is told to stop sending first, and then polling stops.
             Schreiben("RS232:PRINT OFF")
             TSBStatus.Image = My.Resources.rot
@@ -299,7 +296,7 @@ Partial Public Class FRCT3010
                     .Freq = Abfragen("TRAN:" & x & ":FREQ?")
                     .Level = Abfragen("TRAN:" & x & ":LEVEL?")
                     .Lim = Abfragen("TRAN:" & x & ":Lim?")
-                    .Linsec = Abfragen("TRAN:" & x & ":Lim?")
+                    .LimSec = Abfragen("TRAN:" & x & ":Lim?")
                 End If
             End With
             With Limit.Lx
@@ -362,7 +359,7 @@ Partial Public Class FRCT3010
             Dim Werte() As Grenze = {Limit.Turn, Limit.Lx, Limit.Lk, Limit.Zx, Limit.Cx, Limit.ACR, Limit.DCR}
             DataGridView5.Rows.Clear()
             For i = 0 To 6
-                If Werte(i).Stat = "1" Then DataGridView5.Rows.Add(Namen(i), Werte(i).Stat, Werte(i).Freq, Werte(i).Level, Werte(i).Lim, Nothing, Nothing, Werte(i).Linsec)
+                If Werte(i).Stat = "1" Then DataGridView5.Rows.Add(Namen(i), Werte(i).Stat, Werte(i).Freq, Werte(i).Level, Werte(i).Lim, Nothing, Nothing, Werte(i).LimSec)
             Next
 
         End Sub
@@ -393,7 +390,7 @@ Partial Public Class FRCT3010
             End Try
         End Sub
         Private Sub TSBLadPr_Click(sender As Object, e As EventArgs) Handles TSBLadPr.Click
-            Dim bt(12000) As Byte, x(11264) As Char
+            Dim bt(12000) As Byte
 
             Cursor.Current = Cursors.WaitCursor
 
@@ -405,8 +402,8 @@ Partial Public Class FRCT3010
             If CP(3).Lan = False Then SerialPort1.DiscardInBuffer()
             ' The file number sent to the instrument is the text before the first space.
             Dim Datnr() = TSCBLoad.Text.Split(New Char() {" "c})
-            Dim x2 As Int32 = Datnr(0)
-            Schreiben("MMEM:load:TRS " & x2)
+            Dim Dateinummer As Int32 = Datnr(0)
+            Schreiben("MMEM:load:TRS " & Dateinummer)
             ' The instrument needs this time to load the file before it starts sending.
             Threading.Thread.Sleep(2000)
             If CP(3).Lan Then

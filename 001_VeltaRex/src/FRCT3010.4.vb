@@ -12,9 +12,6 @@ Partial Public Class FRCT3010
     ''' </summary>
     Private Sub Auswerten2(ByVal Cx() As Byte)
 
-        Dim CxS = Cx.ToString
-        Dim CxC() As Char
-        CxC = Cx.ToString.ToCharArray
         Dim Index As Integer
         Dim TrId(17) As Byte
 
@@ -28,7 +25,7 @@ Partial Public Class FRCT3010
         CT.FileVers = Chr(Cx(18)) & Chr(Cx(19))
         CT.PriSet = Cx(26)
         CT.Secset = Cx(27)
-        TBTransid.Text = CT.TrId.ToString.Trim
+        TBTransid.Text = CT.TrId.Trim
         TBPrim.Text = CT.PriSet
         TBSec.Text = CT.Secset
         For i = 0 To CT.PriSet - 1
@@ -60,7 +57,7 @@ Partial Public Class FRCT3010
             ReDim Lxs.qstd(4, 10), Lxs.qdev(4, 10), Lxs.qlo(4, 10)
             Lxs.qOn = Cx(1665)
             Lxs.equMode = Cx(1666)
-            Lxs.mukliFreq = Cx(1667)
+            Lxs.multiFreq = Cx(1667)
             Lxs.ImtMode = Cx(1668)
             Lxs.Volt = BitConverter.ToSingle(Cx, 1670)
             Lxs.freq = BitConverter.ToSingle(Cx, 1674)
@@ -211,8 +208,6 @@ Partial Public Class FRCT3010
                     End If
                     DGLim.Item(5, i).Value = Turns.lo(j, k)
                     DGLim.Item(6, i).Value = Turns.hi(j, k)
-                    DGLim.Item(5, i).Value = Turns.lo(j, k)
-                    DGLim.Item(6, i).Value = Turns.hi(j, k)
                     DGLim.Item(8, i).Value = Turns.dev(j, k)
                     i = i + 1
                 End If
@@ -335,26 +330,26 @@ naechsteDC:
             For k = 0 To CT.Secset
                 If Turns.testOn = 1 Then
                     If Turns.std(j, k) = 0 Then GoTo naechste
-                    DGLim.Item(3, i).Value = xx(j, k).Turn
+                    DGLim.Item(3, i).Value = Messwerte(j, k).Turn
                     ' i is raised before Takt is touched, so Takt is 1-based: grid row 0 pairs
                     ' with Takt(1).
                     i = i + 1
                     ' A weight factor of 0 is treated as unset and replaced by 1.
                     If Takt(i).WFaktor = 0 Then Takt(i).WFaktor = 1
-                    Takt(i).Result = xx(j, k).Turn
+                    Takt(i).Result = Messwerte(j, k).Turn
 
                     Takt(i).SPass = PassTest(i)
-                    Takt(i).SollPol = xx(j, k).PFPol
+                    Takt(i).SollPol = Messwerte(j, k).PFPol
                 End If
 naechste:
             Next
             For k = 0 To CT.Secset
                 If Lxs.testOn = 1 Then
                     If Lxs.std(j, k) = 0 Then GoTo naechstels
-                    DGLim.Item(3, i).Value = xx(j, k).Lxs
+                    DGLim.Item(3, i).Value = Messwerte(j, k).Lxs
                     i = i + 1
                     If Takt(i).WFaktor = 0 Then Takt(i).WFaktor = 1
-                    Takt(i).Result = xx(j, k).Lxs
+                    Takt(i).Result = Messwerte(j, k).Lxs
                     Takt(i).Eh = "H"
                     Takt(i).SPass = PassTest(i)
                 End If
@@ -363,10 +358,10 @@ naechstels:
             For k = 0 To CT.Secset
                 If Lks.testOn = 1 Then
                     If Lks.std(j, k) = 0 Then GoTo naechstelcs
-                    DGLim.Item(3, i).Value = xx(j, k).Lks
+                    DGLim.Item(3, i).Value = Messwerte(j, k).Lks
                     i = i + 1
                     If Takt(i).WFaktor = 0 Then Takt(i).WFaktor = 1
-                    Takt(i).Result = xx(j, k).Lks
+                    Takt(i).Result = Messwerte(j, k).Lks
                     Takt(i).Eh = "H"
                     Takt(i).SPass = PassTest(i)
                 End If
@@ -375,10 +370,10 @@ naechstelcs:
             For k = 0 To CT.Secset
                 If Zxs.testOn = 1 Then
                     If Zxs.std(j, k) = 0 Then GoTo naechsteZ
-                    DGLim.Item(3, i).Value = xx(j, k).Zxs
+                    DGLim.Item(3, i).Value = Messwerte(j, k).Zxs
                     i = i + 1
                     If Takt(i).WFaktor = 0 Then Takt(i).WFaktor = 1
-                    Takt(i).Result = xx(j, k).Zxs
+                    Takt(i).Result = Messwerte(j, k).Zxs
                     Takt(i).Eh = "Ω"
                     Takt(i).SPass = PassTest(i)
                 End If
@@ -387,10 +382,10 @@ naechsteZ:
             For k = 0 To CT.Secset
                 If ACRxs.testOn = 1 Then
                     If ACRxs.std(j, k) = 0 Then GoTo naechsteRac
-                    DGLim.Item(3, i).Value = xx(j, k).Rs
+                    DGLim.Item(3, i).Value = Messwerte(j, k).Rs
                     i = i + 1
                     If Takt(i).WFaktor = 0 Then Takt(i).WFaktor = 1
-                    Takt(i).Result = xx(j, k).Rs
+                    Takt(i).Result = Messwerte(j, k).Rs
                     Takt(i).Eh = "Ω"
                     Takt(i).SPass = PassTest(i)
                 End If
@@ -399,10 +394,10 @@ naechsteRac:
             For k = 0 To CT.Secset
                 If DCRxs.testOn = 1 Then
                     If DCRxs.std(j, k) = 0 Then GoTo naechsteDC
-                    DGLim.Item(3, i).Value = xx(j, k).DCRs
+                    DGLim.Item(3, i).Value = Messwerte(j, k).DCRs
                     i = i + 1
                     If Takt(i).WFaktor = 0 Then Takt(i).WFaktor = 1
-                    Takt(i).Result = xx(j, k).DCRs
+                    Takt(i).Result = Messwerte(j, k).DCRs
                     Takt(i).Eh = "Ω"
                     Takt(i).SPass = PassTest(i)
                 End If
@@ -527,12 +522,7 @@ naechsteDC:
     Private Sub printDoc_PrintPage(ByVal sender As Object, ByVal e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' All drawing on this page, including by Lesmaske, is in millimetres.
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
-        Dim meinfont As New Font("Arial", 10)
-        Dim mauftragfont As New Font("Arial", 18)
-        Dim KundenyPos As Integer = 150
         Dim MaskenName As String
-        Dim drawFormat As New StringFormat()
-        drawFormat.Alignment = StringAlignment.Far
         MaskenName = A.MK3Path & "\" & g.PartID & ".MK3"
         Lesmaske(MaskenName, e)
         ErgebnisseDrucken(e)
@@ -610,9 +600,7 @@ naechsteDC:
         SerialPort1.Read(test, 0, 200)
         Dim decode As System.Text.Encoding
         Dim decodeS As String
-        ' UTF8Encoding.Default is the shared Encoding.Default, which is the system ANSI code page,
-        ' not UTF-8.
-        decode = System.Text.UTF8Encoding.Default
+        decode = System.Text.Encoding.Default
         decodeS = decode.GetString(test)
         Dim dsplit As String()
         dsplit = decodeS.Split(",")
@@ -620,7 +608,7 @@ naechsteDC:
     End Sub
 
 
-    Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles TSBEnglisch.Click
+    Private Sub TSBEnglisch_Click(sender As Object, e As EventArgs) Handles TSBEnglisch.Click
 
         ' The setting is saved before Application.Restart so that the new process starts with the
         ' chosen language.
@@ -631,7 +619,7 @@ naechsteDC:
 
     End Sub
 
-    Private Sub TSBDeutesch_Click(sender As Object, e As EventArgs) Handles TSBDeutesch.Click
+    Private Sub TSBDeutsch_Click(sender As Object, e As EventArgs) Handles TSBDeutsch.Click
 
         My.Settings.Sprache = "de-DE"
         My.Settings.Save()

@@ -29,14 +29,14 @@ Partial Class FRCT3010
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TSMDatabase = New System.Windows.Forms.ToolStripMenuItem()
-        Me.TBSEnde = New System.Windows.Forms.ToolStripButton()
+        Me.TSBEnde = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.TSBLadPr = New System.Windows.Forms.ToolStripButton()
         Me.TSCBLoad = New System.Windows.Forms.ToolStripComboBox()
         Me.TSLStatus = New System.Windows.Forms.ToolStripLabel()
         Me.TSPLesen = New System.Windows.Forms.ToolStripProgressBar()
         Me.TSBEnglisch = New System.Windows.Forms.ToolStripButton()
-        Me.TSBDeutesch = New System.Windows.Forms.ToolStripButton()
+        Me.TSBDeutsch = New System.Windows.Forms.ToolStripButton()
         Me.TSBStart = New System.Windows.Forms.ToolStripButton()
         Me.TSBStop = New System.Windows.Forms.ToolStripButton()
         Me.TSBTrigger = New System.Windows.Forms.ToolStripButton()
@@ -243,15 +243,15 @@ Partial Class FRCT3010
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TBSEnde, Me.ToolStripSeparator1, Me.TSBLadPr, Me.TSCBLoad, Me.TSLStatus, Me.TSPLesen, Me.TSBEnglisch, Me.TSBDeutesch})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBEnde, Me.ToolStripSeparator1, Me.TSBLadPr, Me.TSCBLoad, Me.TSLStatus, Me.TSPLesen, Me.TSBEnglisch, Me.TSBDeutsch})
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.TabIndex = 1
         '
-        'TBSEnde
+        'TSBEnde
         '
-        Me.TBSEnde.Name = "TBSEnde"
-        Me.TBSEnde.Text = "Ende"
-        Me.TBSEnde.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.TSBEnde.Name = "TSBEnde"
+        Me.TSBEnde.Text = "Ende"
+        Me.TSBEnde.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         '
         'ToolStripSeparator1
         '
@@ -284,11 +284,11 @@ Partial Class FRCT3010
         Me.TSBEnglisch.Text = "English"
         Me.TSBEnglisch.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         '
-        'TSBDeutesch
+        'TSBDeutsch
         '
-        Me.TSBDeutesch.Name = "TSBDeutesch"
-        Me.TSBDeutesch.Text = "Deutsch"
-        Me.TSBDeutesch.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.TSBDeutsch.Name = "TSBDeutsch"
+        Me.TSBDeutsch.Text = "Deutsch"
+        Me.TSBDeutsch.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         '
         'ToolStrip2
         '
@@ -1215,7 +1215,7 @@ Partial Class FRCT3010
 
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
-    Friend WithEvents TBSEnde As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBEnde As System.Windows.Forms.ToolStripButton
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents TSSL1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar

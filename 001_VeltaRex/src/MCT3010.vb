@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Data of the CT3010 transformer tester: the settings read into DGE (e), the loaded test program
-''' (CT, TrPin and the test tables), the last result frame (xx) and the transformer limits (Limit).
+''' (CT, TrPin and the test tables), the last result frame (Messwerte) and the transformer limits (Limit).
 ''' </summary>
 Module MCT3010
     Public Structure Einstellungen
@@ -30,13 +30,13 @@ Module MCT3010
     ''' One test of the program; the tables are indexed (primary, secondary).
     ''' </summary>
     Public Structure Prüfung
-        Dim testOn, mode, ImtMode, qOn, equMode, mukliFreq As Integer
+        Dim testOn, mode, ImtMode, qOn, equMode, multiFreq As Integer
         Dim freq, volt As Single
         Dim std, dev, lo, hi, bias, mfreq, qstd, qdev, qlo As Single(,)
     End Structure
 
     Public Structure Grenze
-        Dim Stat, Freq, Level, Lim, Linsec As String
+        Dim Stat, Freq, Level, Lim, LimSec As String
     End Structure
 
     Public Structure Grenzen
@@ -45,7 +45,7 @@ Module MCT3010
 
     Public e As Einstellungen
     Public CT As Programmkopf
-    Public xx(4, 10) As Messung
+    Public Messwerte(4, 10) As Messung
     Public TrPin(4, 10) As String
     Public Turns, Lxs, Lks, Zxs, ACRxs, DCRxs, Cxs As Prüfung
     Public Limit As Grenzen

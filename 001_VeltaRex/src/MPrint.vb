@@ -34,11 +34,11 @@ Module MPrint
         Dim T1, T2, T3, S1, S2 As String
     End Structure
 
-    Public Ku As drukunde
+    Public Ku As druckkunde
     ''' <summary>
     ''' Customer address read by the address placeholders in Feld.
     ''' </summary>
-    Public Structure drukunde
+    Public Structure druckkunde
         Dim Anr, Abt, Titel, Vorname, Nachname, Stra, Plz, Plzpf, Ort, Postf, Land As String
         Dim Nummer As Integer
         Dim Zeichen, Mail As String
@@ -64,7 +64,6 @@ Module MPrint
         ' saved in that encoding.
         Dim asr As New System.IO.StreamReader(afile, System.Text.Encoding.Default)
         Dim font As New Font("Arial", 10)
-        Dim font18 As New Font("Arial", 18)
         Dim variabel() As String
         Dim zeile As String
         Dim befehl(8) As Integer
@@ -151,8 +150,7 @@ Module MPrint
                         Case "drawwidth"
                             P.DrawWidth = CSng(zeile.Substring(befehl(0), zeile.Length - befehl(0) - 1))
                         Case "rechteck", "recktangle"
-                            Dim z4 As String = zeile.Substring(befehl(0), zeile.Length - befehl(0) - 1)
-                            variabel = z4.Split(",")
+                            variabel = zeile.Substring(befehl(0), zeile.Length - befehl(0) - 1).Split(",")
                             If variabel(0).Substring(0, 1) = ">" Then
                                 P.AX = CSng(Val(variabel(0).Substring(1)) + P.AX)
                             Else
@@ -182,8 +180,7 @@ Module MPrint
                             P.AX += P.w
                             P.AY += P.H
                         Case "linie"
-                            Dim z4 As String = zeile.Substring(befehl(0), zeile.Length - befehl(0) - 1)
-                            variabel = z4.Split(",")
+                            variabel = zeile.Substring(befehl(0), zeile.Length - befehl(0) - 1).Split(",")
                             If variabel(0).Substring(0, 1) = ">" Then
                                 P.AX = CSng(Val(variabel(0).Substring(1)) + P.AX)
                             Else
@@ -232,7 +229,7 @@ Module MPrint
                             P.AY = P.AY2
                         Case "endtext"
                             Dim T As String
-                            T = zeile.Substring(11).ToString
+                            T = zeile.Substring(11)
                             e.Graphics.DrawString(T, font, Brushes.Brown, x, y)
 
                         Case "format"
@@ -291,7 +288,7 @@ Module MPrint
                         Case "R"
                             Dim lastrecwidth As Double
                             Dim AX2 As Single
-                            lastrecwidth = CSng(e.Graphics.MeasureString(P.T, P.Font).Width)
+                            lastrecwidth = e.Graphics.MeasureString(P.T, P.Font).Width
                             AX2 = CSng(variabel(0).Substring(1))
                             P.AX = AX2 - lastrecwidth
                         ' Z centers the text on the given x. Z300 with a 120-wide text starts at
@@ -299,7 +296,7 @@ Module MPrint
                         Case "Z"
                             Dim lastrecwidth As Double
                             Dim AX2 As Single
-                            lastrecwidth = CSng(e.Graphics.MeasureString(P.T, P.Font).Width)
+                            lastrecwidth = e.Graphics.MeasureString(P.T, P.Font).Width
                             AX2 = CSng(variabel(0).Substring(1))
                             P.AX = AX2 - (lastrecwidth / 2)
                         Case Else
@@ -358,11 +355,10 @@ Module MPrint
     End Function
 
     Public Function Feld(Text As String) As String
-        Dim Ret As String = ""
         ' Every test-step placeholder reads Takt at the index stored by a [#1=...] line, so #1
         ' must select the step before step fields are printed.
         Dim v As Integer = P.v(1)
-        Feld = Ret
+        Feld = ""
         ' Placeholder names match regardless of case. Unknown placeholders fall through to Case
         ' Else and print as written.
         Select Case UCase(Text)
@@ -381,8 +377,7 @@ Module MPrint
                 ' locale.
                 Feld = Feld.Replace(",", ".")
             Case "<<EINHEIT>>"
-                Feld = Takt(v).WEh
-                Return Feld
+                Return Takt(v).WEh
             Case "<<POLARITAET>>"
                 Return Takt(v).Pol
             Case "<<PASS>>"
@@ -419,7 +414,7 @@ Module MPrint
                 ' returned.
                 If Val(Ku.Plz) > 0 Then
                     If Ku.Land > "" Then
-                        Return Ku.Land.ToString.Trim & " - " & Ku.Plz
+                        Return Ku.Land.Trim & " - " & Ku.Plz
                     Else
                         Return Ku.Plz
                     End If
