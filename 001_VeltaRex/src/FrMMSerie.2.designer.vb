@@ -19,7 +19,7 @@ Partial Class FrMMSerie
     Friend WithEvents MenuStrip1 As Windows.Forms.MenuStrip
     Friend WithEvents AnzeigeToolStripMenuItem As Windows.Forms.ToolStripMenuItem
     Friend WithEvents MMEAS As Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MSATS As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MSTAT As Windows.Forms.ToolStripMenuItem
     Friend WithEvents MMSET As Windows.Forms.ToolStripMenuItem
     Friend WithEvents MUCORR As Windows.Forms.ToolStripMenuItem
     Friend WithEvents MSYST As Windows.Forms.ToolStripMenuItem

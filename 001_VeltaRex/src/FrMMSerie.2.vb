@@ -18,8 +18,8 @@ Partial Public Class FrMMSerie
     ''' Sets only the UI culture from the saved language.
     ''' </summary>
     Public Sub LadeAusgewählteSprach()
-        Dim lcoldcult As New Globalization.CultureInfo(My.Settings.Sprache)
-        System.Threading.Thread.CurrentThread.CurrentUICulture = lcoldcult
+        Dim culture As New Globalization.CultureInfo(My.Settings.Sprache)
+        System.Threading.Thread.CurrentThread.CurrentUICulture = culture
     End Sub
 
     Private Sub FrMMSerie_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -38,7 +38,7 @@ Partial Public Class FrMMSerie
             Else
                 MsgBox(Antwort)
             End If
-            Geaetabfragen()
+            Geraetabfragen()
         Else
             PortOeffnen()
         End If
@@ -97,7 +97,7 @@ Partial Public Class FrMMSerie
         End If
     End Sub
 
-    Private Sub Geaetabfragen()
+    Private Sub Geraetabfragen()
         ' On "Timeout" the model stays unset, so Load reports that no device was found.
         Dim Antwort As String = Abfragen("*IDN?")
         If Antwort = "Timeout" Then Exit Sub
@@ -260,12 +260,12 @@ Partial Public Class FrMMSerie
         My.Forms.FrList.ListBox1.Items.Clear()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles TSBEnde.Click
+    Private Sub TSBEnde_Click(sender As Object, e As EventArgs) Handles TSBEnde.Click
         SerialPort1.Close()
         Close()
     End Sub
 
-    Private Sub cb4Speed_selectedindexchange(sender As Object, e As EventArgs) Handles CBSpeed.SelectedIndexChanged, CB4Speed.SelectedIndexChanged
+    Private Sub CBSpeed_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBSpeed.SelectedIndexChanged, CB4Speed.SelectedIndexChanged
         If Not gestartet Then Exit Sub
         Dim Befehl As String = ":SAMP:RATE  " & sender.text
         Schreiben(Befehl)
@@ -273,7 +273,7 @@ Partial Public Class FrMMSerie
         MMMSerie.MMT.Speed = sender.text
     End Sub
 
-    Private Sub Form1_Closing(sender As Object, e As EventArgs) Handles Me.FormClosing
+    Private Sub FrMMSerie_FormClosing(sender As Object, e As EventArgs) Handles Me.FormClosing
         SerialPort1.Close()
     End Sub
 
@@ -297,13 +297,13 @@ Partial Public Class FrMMSerie
                 End Select
                 SerialPort1.Handshake = IO.Ports.Handshake.None
                 SerialPort1.Open()
-                Geaetabfragen()
+                Geraetabfragen()
             Catch ex As Exception
                 ' On failure identification is skipped, so the model stays unset.
                 MsgBox(ex.Message)
             End Try
         Else
-            Geaetabfragen()
+            Geraetabfragen()
         End If
     End Sub
 
@@ -366,10 +366,10 @@ Partial Public Class FrMMSerie
         MTrafo.g.UnitTyp = MTrafo.A.Gerät
         MTrafo.g.FirmwareID = MTrafo.A.VersNr
         MTrafo.g.ATFirmware = MTrafo.A.VersNr
-        MTrafo.g.PartID = TBPart.Text.ToString()
-        MTrafo.g.BatchID = CBbatch.Text.ToString()
-        MTrafo.g.Benutzer = CBOper.Text.ToString()
-        MTrafo.g.FixtureID = CBFixture.Text.ToString()
+        MTrafo.g.PartID = TBPart.Text
+        MTrafo.g.BatchID = CBbatch.Text
+        MTrafo.g.Benutzer = CBOper.Text
+        MTrafo.g.FixtureID = CBFixture.Text
         MTrafo.g.Datum = DateTime.Now
         MTrafo.g.Zeit = DateTime.Now
         MTrafo.Takt(1).TestID = "DCR"
@@ -559,7 +559,7 @@ Partial Public Class FrMMSerie
         gestartet = True
     End Sub
 
-    Private Sub TSBLesen_Click_1(sender As Object, e As EventArgs) Handles TSBLesen.Click
+    Private Sub TSBLesen_Click(sender As Object, e As EventArgs) Handles TSBLesen.Click
         lesen()
     End Sub
 

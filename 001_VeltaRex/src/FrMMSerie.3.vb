@@ -17,8 +17,7 @@ Partial Public Class FrMMSerie
         ' The meter must answer within 500 ms. Only the first query's "Timeout" is checked here.
         SerialPort1.ReadTimeout = 500
         Dim werte As String
-        Dim Helma() As String
-        Dim h As String = ""
+        Dim Teile() As String
         werte = Abfragen("CALC:LIM:STAT?")
         If werte = "Timeout" Then Exit Sub
         ' The limit-state reply is numeric, and 1 means ON.
@@ -55,10 +54,10 @@ Partial Public Class FrMMSerie
             MMT.Range = Abfragen(":SENS:RES:RANG?")
             ' The range reply is in exponent form. For example "1.00000E+3" splits into 1 and "+3"
             ' and becomes "1k". An exponent not listed below leaves MMT.Range as the raw reply. A
-            ' reply without "E" has no Helma(1) and throws.
-            Helma = MMT.Range.Split("E")
-            Dim zahl As Single = SelRepl(Helma(0))
-            Dim potenz As String = Helma(1)
+            ' reply without "E" has no Teile(1) and throws.
+            Teile = MMT.Range.Split("E")
+            Dim zahl As Single = SelRepl(Teile(0))
+            Dim potenz As String = Teile(1)
             Select Case potenz
                 Case "-3"
                     MMT.Range = Format(zahl, "##0") & "m"
@@ -84,20 +83,20 @@ Partial Public Class FrMMSerie
     End Sub
     Private Sub LimitLesen()
         Dim Ohmwert As Single
-        Dim hhh As String = ""
+        Dim Antwort As String = ""
         Dim einheit As String = ""
-        Dim halbierung() As String
+        Dim Prozente() As String
 
         MMT.High = SelRepl(Abfragen(":CALC:LIM:UPP?"))
         MMT.Nom = SelRepl(Abfragen(":CALC:LIM:NOM?"))
         MMT.Low = SelRepl(Abfragen(":CALC:LIM:LOW?"))
         MMT.Mode = Abfragen("CALC:LIM:MODE?")
         MMT.NomWert = MMT.Nom
-        hhh = Abfragen(":CALC:LIM:PERC?")
+        Antwort = Abfragen(":CALC:LIM:PERC?")
         ' The reply is "high,low", so element 0 is the upper and element 1 the lower percentage.
-        halbierung = hhh.Split(",")
-        MMT.LowPerc = SelRepl(halbierung(1))
-        MMT.HighPerc = SelRepl(halbierung(0))
+        Prozente = Antwort.Split(",")
+        MMT.LowPerc = SelRepl(Prozente(1))
+        MMT.HighPerc = SelRepl(Prozente(0))
         If MMT.Mode = "%" Then
             MMT.HighWert = MMT.NomWert + (MMT.NomWert * MMT.HighPerc / 100)
         Else
@@ -196,7 +195,7 @@ Partial Public Class FrMMSerie
     Private Sub CBTrigEdge_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles CBTrigEdge.SelectedIndexChanged
         Schreiben(":HAND:EDGE " & sender.text)
     End Sub
-    Private Sub CBHAndler_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles CBHandler.SelectedIndexChanged
+    Private Sub CBHandler_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles CBHandler.SelectedIndexChanged
         Schreiben(":HAND:MODE " & sender.text)
     End Sub
     Private Sub TBPulswidth_KeyUp(sender As Object, e As System.EventArgs) Handles TBPulswidth.KeyUp
@@ -302,7 +301,6 @@ Partial Public Class FrMMSerie
                 Rd.Reading = messwert
                 Takt(1).Load_Comp = ""
                 Takt(1).OC_Comp = ""
-                Takt(1).SPass = Takt(1).SPass
                 Takt(1).Pol = ""
                 Takt(1).SPolPass = ""
                 Takt(1).SC_Comp = ""
@@ -333,7 +331,7 @@ Partial Public Class FrMMSerie
     ''' The menu item's text is sent as the page name, so each item's text must be the meter's page
     ''' keyword.
     ''' </summary>
-    Private Sub MX_Click(sender As Object, e As EventArgs) Handles MMEAS.Click, MSATS.Click, MMSET.Click, MUCORR.Click, MSYST.Click
+    Private Sub MX_Click(sender As Object, e As EventArgs) Handles MMEAS.Click, MSTAT.Click, MMSET.Click, MUCORR.Click, MSYST.Click
         If Not gestartet Then Exit Sub
         Schreiben("DISP:PAGE " & sender.text)
     End Sub
@@ -348,7 +346,7 @@ Partial Public Class FrMMSerie
         MMT.AdjShort = sender.text
     End Sub
 
-    Private Sub TBFixture_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TBPart.KeyDown, CBbatch.KeyDown, CBOper.KeyDown, CBFixture.KeyDown
+    Private Sub TBPart_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TBPart.KeyDown, CBbatch.KeyDown, CBOper.KeyDown, CBFixture.KeyDown
         If Not gestartet Then Exit Sub
         ' Settings are stored only on Enter and saved to disk at once.
         If e.KeyCode = Keys.Enter Then

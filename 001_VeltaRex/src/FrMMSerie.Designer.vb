@@ -49,7 +49,7 @@ Partial Class FrMMSerie
         Me.DToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AnzeigeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MMEAS = New System.Windows.Forms.ToolStripMenuItem()
-        Me.MSATS = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MSTAT = New System.Windows.Forms.ToolStripMenuItem()
         Me.MMSET = New System.Windows.Forms.ToolStripMenuItem()
         Me.MUCORR = New System.Windows.Forms.ToolStripMenuItem()
         Me.MSYST = New System.Windows.Forms.ToolStripMenuItem()
@@ -1056,7 +1056,7 @@ Partial Class FrMMSerie
         '
         'AnzeigeToolStripMenuItem
         '
-        Me.AnzeigeToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MMEAS, Me.MSATS, Me.MMSET, Me.MUCORR, Me.MSYST})
+        Me.AnzeigeToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MMEAS, Me.MSTAT, Me.MMSET, Me.MUCORR, Me.MSYST})
         Me.AnzeigeToolStripMenuItem.Name = "AnzeigeToolStripMenuItem"
         resources.ApplyResources(Me.AnzeigeToolStripMenuItem, "AnzeigeToolStripMenuItem")
         '
@@ -1065,10 +1065,10 @@ Partial Class FrMMSerie
         Me.MMEAS.Name = "MMEAS"
         resources.ApplyResources(Me.MMEAS, "MMEAS")
         '
-        'MSATS
+        'MSTAT
         '
-        Me.MSATS.Name = "MSATS"
-        resources.ApplyResources(Me.MSATS, "MSATS")
+        Me.MSTAT.Name = "MSTAT"
+        resources.ApplyResources(Me.MSTAT, "MSTAT")
         '
         'MMSET
         '

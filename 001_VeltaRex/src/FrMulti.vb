@@ -17,28 +17,28 @@ Public Class FrMulti
         If MLMSerie.LMT.Gerät = 6366 Then
             TBPin1.Visible = False
             TBPin2.Visible = False
-            Dim int As Integer
+            Dim i As Integer
             Dim ss() As String
             Dim sp() As String
             CBfunk.Items.Clear()
             ' Splitting on vbCr leaves the vbLf of a CRLF pair at the start of the next entry, so
             ' it is stripped from the name below.
             ss = MLMSerie.Mu.Funktionen.Split(CType(vbCr, Char))
-            For int = 0 To ss.Length - 1
-                sp = ss(int).Split(CType(",", Char))
+            For i = 0 To ss.Length - 1
+                sp = ss(i).Split(","c)
                 CBfunk.Items.Add(sp(0).Replace(vbLf, ""))
-                Einheiten(int) = sp(1)
+                Einheiten(i) = sp(1)
             Next
         Else
-            Dim int As Integer
+            Dim i As Integer
             Dim ss() As String
             Dim sp() As String
-            ss = MLMSerie.Mu.Funktionen.Split(CType(";", Char))
+            ss = MLMSerie.Mu.Funktionen.Split(";"c)
             CBfunk.Items.Clear()
-            For int = 0 To ss.Length - 1
-                sp = ss(int).Split(CType(",", Char))
+            For i = 0 To ss.Length - 1
+                sp = ss(i).Split(","c)
                 CBfunk.Items.Add(sp(0))
-                Einheiten(int) = sp(1)
+                Einheiten(i) = sp(1)
             Next
         End If
 
@@ -105,7 +105,7 @@ Public Class FrMulti
         MLMSerie.Mu.LevelEh = CBLevelEH.Text
 
         MLMSerie.Mu.Stdeh = CBStdeh.Text
-        Dim sfak As Single = CSng(MLMSerie.EH_to_Faktor(MLMSerie.Mu.Stdeh))
+        Dim sfak As Single = MLMSerie.EH_to_Faktor(MLMSerie.Mu.Stdeh)
         MLMSerie.Mu.StdFak = sfak
         ' A non-numeric nominal value is stored as 0 instead of being converted.
         If IsNumeric(TBStd.Text) Then
@@ -114,11 +114,11 @@ Public Class FrMulti
                 MLMSerie.Mu.Std = 0
             End If
         MLMSerie.Mu.Maxeh = CBMaxeh.Text
-        sfak = CSng(MLMSerie.EH_to_Faktor(MLMSerie.Mu.Maxeh))
+        sfak = MLMSerie.EH_to_Faktor(MLMSerie.Mu.Maxeh)
         MLMSerie.Mu.Max = CSng(If(IsNumeric(TBMax.Text), CDbl(TBMax.Text), 0) * sfak)
         MLMSerie.Mu.Maxfak = sfak
         MLMSerie.Mu.MinEh = CBMinEh.Text
-        sfak = CSng(MLMSerie.EH_to_Faktor(MLMSerie.Mu.MinEh))
+        sfak = MLMSerie.EH_to_Faktor(MLMSerie.Mu.MinEh)
         MLMSerie.Mu.MinFak = sfak
         MLMSerie.Mu.Min = CSng(If(IsNumeric(TBMin.Text), CDbl(TBMin.Text), 0) * sfak)
 
@@ -212,15 +212,15 @@ Public Class FrMulti
                 antw = MLM1010x1.MessenX(ueinheit, ueinheit1, MLMSerie.Mu.Result)
                 ' Only the first space-separated token is kept, so an answer of "12.5 nF" puts
                 ' "12.5" into TBStd.
-                erg = antw.Split(CType(" ", Char))
+                erg = antw.Split(" "c)
                 TBStd.Text = erg(0)
                 CBStdeh.Text = ueinheit
             Case 6366
-                erg = MLMSerie.MessenMT(ueinheit, ueinheit1, MLMSerie.Mu.Result).Split(CType(" ", Char))
+                erg = MLMSerie.MessenMT(ueinheit, ueinheit1, MLMSerie.Mu.Result).Split(" "c)
                 TBStd.Text = erg(0)
                 CBStdeh.Text = ueinheit
             Case Else
-                erg = MLMSerie.Messen(ueinheit, ueinheit1, MLMSerie.Mu.Result).Split(CType(" ", Char))
+                erg = MLMSerie.Messen(ueinheit, ueinheit1, MLMSerie.Mu.Result).Split(" "c)
                 TBStd.Text = erg(0)
                 CBStdeh.Text = ueinheit
         End Select

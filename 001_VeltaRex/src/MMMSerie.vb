@@ -134,7 +134,7 @@ Module MMMSerie
         ' the culture.
         Return Wert.ToString().Replace(",", ".")
     End Function
-#Region "Daeten schreiben"
+#Region "Daten schreiben"
     Public Sub SchreibenVorbereiten(Quelle As String, AnzRow As Integer, Kom As String)
         Dim temp As String
         ' Keeps everything after the first three characters, so Kom must be at least three long.
