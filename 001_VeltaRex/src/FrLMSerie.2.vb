@@ -188,8 +188,8 @@ Partial Public Class FrLMSerie
             ' bias controls are hidden for this model.
             If res(1).Contains("LM101") Then
                 System.Threading.Thread.Sleep(50)
-                Dim Vg As String = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "UCid:Prod SnUm?")
-                MTrafo.g.UnitID = Vg.Substring(0, 2) & Vg.Substring(7, 5)
+                Dim SnAntwort As String = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "UCid:Prod SnUm?")
+                MTrafo.g.UnitID = SnAntwort.Substring(0, 2) & SnAntwort.Substring(7, 5)
                 TB2REFA.Visible = False
                 TB2REFB.Visible = False
                 CB2Deva.Visible = False

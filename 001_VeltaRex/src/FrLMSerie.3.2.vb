@@ -139,7 +139,7 @@ Partial Public Class FrLMSerie
         DGMT1.Rows.Clear()
 
 
-        TSBMTSTAtus.Image = My.Resources.grün
+        TSBMTStatus.Image = My.Resources.grün
         TSBMTStart.Enabled = False
         TSBMTStop.Enabled = True
 
@@ -221,7 +221,7 @@ Partial Public Class FrLMSerie
     ''' stay as they are.
     ''' </summary>
     Private Sub TSBMTStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBMTStop.Click
-        TSBMTSTAtus.Image = My.Resources.rot
+        TSBMTStatus.Image = My.Resources.rot
         TSBMTStart.Enabled = True
         TSBMTStop.Enabled = False
         MTrafo.A.Aktiv = False

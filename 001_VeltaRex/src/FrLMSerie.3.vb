@@ -8,38 +8,36 @@ Partial Public Class FrLMSerie
     ''' fields 1 and 2 are a lower and upper bound from which the list is generated.
     ''' </summary>
     Private Sub Geraetabfragen()
-        Dim serial As String
-        Dim se() As String
+        Dim Antwort As String
+        Dim Teile() As String
         Dim f, d, e As String
-        Dim Ex As Exception
         Cursor.Current = Cursors.WaitCursor
-        ' If setting the 600 ms timeout throws, the exception is only stored in Ex and the
-        ' identity query still runs.
+        ' If setting the 600 ms timeout throws, the exception is ignored and the identity query
+        ' still runs.
         Try
             MCTLMMM.SerialPort2.ReadTimeout = 600
         Catch exc As Exception
-            Ex = exc
         End Try
 
         ' *IDN? is the standard identification query; the reply is a comma-separated list of
         ' fields.
-        serial = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "*IDN?")
+        Antwort = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "*IDN?")
 
         ' On this branch the model comes from the second reply field and the version from the
         ' third. The version is tested later only for LM1010A. A reply with fewer than three
         ' fields leaves both unchanged.
         If MTrafo.A.Gerät.Contains("TALSAVEX") Then
-            Dim serial2 = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "UCid:Prod SnUm?")
-            se = serial.Split(",")
-            If se.Length > 2 Then
-                MTrafo.A.Gerät = se(1)
-                MTrafo.A.VersNr = se(2)
+            MCTLMMM.Abfragen(MCTLMMM.SerialPort2, "UCid:Prod SnUm?")
+            Teile = Antwort.Split(",")
+            If Teile.Length > 2 Then
+                MTrafo.A.Gerät = Teile(1)
+                MTrafo.A.VersNr = Teile(2)
             End If
         Else
             ' Otherwise the first two reply fields are joined without a separator, e.g.
             ' "AB,CD,..." gives "ABCD". A reply with no comma, such as "Timeout", is taken whole.
-            se = (serial & ",").Split(",")
-            MTrafo.A.Gerät = se(0) + se(1)
+            Teile = (Antwort & ",").Split(",")
+            MTrafo.A.Gerät = Teile(0) + Teile(1)
         End If
 
         f = ""
@@ -374,7 +372,6 @@ Partial Public Class FrLMSerie
         Dim Fa As Single = 0
 
         Dim Fr() As String, Di() As String, Fu() As String, ra() As String, sp() As String
-        Dim L1 As String
         Dim F1 As Single
         Dim Func() As String
 
@@ -389,8 +386,7 @@ Partial Public Class FrLMSerie
             ' the text returned by Wandlex with the unit Hz.
             While F1 <= LMT.Maxfreq
 
-                L1 = MTrafo.MT.Wandlex(F1, "Hz", Einh, Fa, False)
-                L = L1
+                L = MTrafo.MT.Wandlex(F1, "Hz", Einh, Fa, False)
                 CBMTFREQ.Items.Add(L)
                 CBsEnde.Items.Add(L)
                 CBSAnfang.Items.Add(L)

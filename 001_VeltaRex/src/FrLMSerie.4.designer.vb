@@ -53,11 +53,11 @@ Partial Class FrLMSerie
     Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
     Friend WithEvents TSBMTStart As System.Windows.Forms.ToolStripButton
     Friend WithEvents TSBMTStop As System.Windows.Forms.ToolStripButton
-    Friend WithEvents TSBMTSTAtus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBMTStatus As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents TSBMTTRrigger As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBMTTrigger As System.Windows.Forms.ToolStripButton
     Friend WithEvents LPrim As Steema.TeeChart.Styles.Line
     Friend WithEvents LSec As Steema.TeeChart.Styles.Line
     Friend WithEvents LW3 As Steema.TeeChart.Styles.Line

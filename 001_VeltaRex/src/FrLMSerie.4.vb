@@ -14,16 +14,8 @@ Partial Public Class FrLMSerie
     ''' gives T1.MK3 in that folder.
     ''' </summary>
     Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim yPos, LeftMargin, TopMargin As Integer
-        Dim line As String
-        Dim printFont As New System.Drawing.Font("Arial", 10)    'as an example
-        Dim fHead As New System.Drawing.Font("Arial", 18)    'as an example
         ' Adjust the units of measurement for the graphics object to millimeters.
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
-        ' Set up the layout of text.
-        YPos = 150
-        Dim sf As New StringFormat
-        sf.Alignment = StringAlignment.Far
         Dim Pfad As String
         Pfad = MTrafo.A.MK3Path & "\" & MTrafo.g.PartID & ".MK3"
         ' Without a mask file for the part nothing is drawn and the page stays blank.
@@ -46,17 +38,10 @@ Partial Public Class FrLMSerie
         Dim Teile() As String
         Dim y As Integer
         Dim timeout As Integer
-        Dim PRIM As String
-        Dim SEC As String
-        Dim z3 As String
-        Dim z4 As String
-        Dim Tk As Single
         Dim d As Single
         Dim e1 As String = ""
         Dim e2 As String = ""
-        Dim e3 As String = ""
-        Dim e4 As String = ""
-        Tk = 0 : d = 0
+        d = 0
         ' Only in serial mode: the port must be open, stale bytes are drained so the next read
         ' gets the new answer, and the read timeout is raised to 2000 ms and restored at the end.
         If CP(1).Lan = False Then
@@ -68,8 +53,7 @@ Partial Public Class FrLMSerie
             If SerialPort2.BytesToRead > 0 Then W = SerialPort2.ReadExisting()
             ' Timeout auf 2 Sekunden setzen, speichern
             timeout = SerialPort2.ReadTimeout
-            ' The string is converted implicitly to the integer 2000 milliseconds.
-            SerialPort2.ReadTimeout = "2000"
+            SerialPort2.ReadTimeout = 2000
             'eS Muss ein trigger vorgeschatet werden;
         End If
 
@@ -159,16 +143,10 @@ Partial Public Class FrLMSerie
         Dim Teile() As String
         Dim y As Integer
         Dim timeout As Integer 'speichert aktuellen Wert für timeout
-        Dim PRIM As String
-        Dim SEC As String
-        Dim z3 As String
-        Dim z4 As String
         Dim Tk As Single
         Dim d As Single
         Dim e1 As String = ""
         Dim e2 As String = ""
-        Dim e3 As String = ""
-        Dim e4 As String = ""
         Tk = 0 : d = 0
         If CP(1).Lan = False Then
             If SerialPort2.IsOpen = False Then
@@ -180,7 +158,7 @@ Partial Public Class FrLMSerie
             If SerialPort2.BytesToRead > 0 Then W = SerialPort2.ReadExisting()
             ' Timeout auf 2 Sekunden setzen, speichern
             timeout = SerialPort2.ReadTimeout
-            SerialPort2.ReadTimeout = "2000"
+            SerialPort2.ReadTimeout = 2000
         End If
         ' Each family of device codes needs its own trigger and fetch sequence; all of them leave
         ' the answer in EW.

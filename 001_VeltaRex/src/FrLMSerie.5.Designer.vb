@@ -39,7 +39,7 @@ Partial Class FrLMSerie
     Friend WithEvents MTLBSEC As Label
     Friend WithEvents MTLBZ3 As Label
     Friend WithEvents MTLBZ4 As Label
-    Friend WithEvents MTLBHigth As Label
+    Friend WithEvents MTLBHigh As Label
     Friend WithEvents MTLBPass As Label
     Friend WithEvents MTLBLow As Label
     Friend WithEvents Label103 As Label

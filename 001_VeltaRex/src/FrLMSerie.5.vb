@@ -32,7 +32,7 @@ Partial Public Class FrLMSerie
         a = MCTLMMM.Abfragen(MCTLMMM.SerialPort2, ":MEAS:AVER? ")
 
         MLMSerie.LMT.Aver = CInt(Val(a))
-        CBMTRange.Text = a
+        CBMTAver.Text = a
 
         '********************************************************
         '********************************************************

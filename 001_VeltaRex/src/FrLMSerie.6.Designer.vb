@@ -22,7 +22,7 @@ Partial Class FrLMSerie
     Friend WithEvents Label109 As System.Windows.Forms.Label
     Friend WithEvents CBMTSpeed As System.Windows.Forms.ComboBox
     Friend WithEvents Label98 As System.Windows.Forms.Label
-    Friend WithEvents CBMTRange As System.Windows.Forms.ComboBox
+    Friend WithEvents CBMTAver As System.Windows.Forms.ComboBox
     Friend WithEvents Label93 As System.Windows.Forms.Label
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents Label94 As System.Windows.Forms.Label
@@ -53,10 +53,10 @@ Partial Class FrLMSerie
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents Label85 As System.Windows.Forms.Label
     Friend WithEvents TSBZtrigger As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tstbtcylus As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tstbtcyclus As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents TSBMTZtrigger As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tstbMTtcylus As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tstbMTtcyclus As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument

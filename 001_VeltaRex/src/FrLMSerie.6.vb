@@ -82,7 +82,7 @@ Partial Public Class FrLMSerie
                     ' bin holds the channel's comparator as it is before conversion. BINUMrech
                     ' gets the new mode text plus the old mode still stored in LMT.B1.Mode.
                     bin = LMT.B1
-                    myCB = DirectCast(CBMode1, ComboBox)
+                    myCB = CBMode1
                     LMT.B1 = BINUMrech(1, bin, myCB.Text, LMT.B1.Mode)
                     ' The boxes show the formatted Low and High strings that BINUMrech built, not
                     ' the raw numbers.
@@ -96,21 +96,21 @@ Partial Public Class FrLMSerie
                     LMT.B1.Mode = myCB.Text
                 Case "CBMode2"
                     bin = LMT.B2
-                    myCB = DirectCast(CBMode2, ComboBox)
+                    myCB = CBMode2
                     LMT.B2 = BINUMrech(2, bin, myCB.Text, LMT.B2.Mode)
                     TBHi2.Text = LMT.B2.High : TBLo2.Text = LMT.B2.Low
                     SetComp(2, bin, myCB.Text, LMT.B2.StdWert, LMT.B2.LowWert, LMT.B2.HighWert, LMT.B2.Comp)
                     LMT.B2.Mode = myCB.Text
                 Case "CBMode3"
                     bin = LMT.B3
-                    myCB = DirectCast(CBMode3, ComboBox)
+                    myCB = CBMode3
                     LMT.B3 = BINUMrech(3, bin, myCB.Text, LMT.B3.Mode)
                     TBHi3.Text = LMT.B3.High : TBLo3.Text = LMT.B3.Low
                     SetComp(3, bin, myCB.Text, LMT.B3.StdWert, LMT.B3.LowWert, LMT.B3.HighWert, LMT.B3.Comp)
                     LMT.B3.Mode = myCB.Text
                 Case "CBMode4"
                     bin = LMT.B4
-                    myCB = DirectCast(CBMode4, ComboBox)
+                    myCB = CBMode4
                     LMT.B4 = BINUMrech(4, bin, myCB.Text, LMT.B4.Mode)
                     TBHi4.Text = LMT.B4.High : TBLo4.Text = LMT.B4.Low
                     SetComp(4, bin, myCB.Text, LMT.B4.StdWert, LMT.B4.LowWert, LMT.B4.HighWert, LMT.B4.Comp)
@@ -237,14 +237,14 @@ Partial Public Class FrLMSerie
         TCHMT1.Series(2).Clear() : TCHMT1.Series(3).Clear()
 
         DGMT1.Rows.Clear()
-        TSBMTSTAtus.Image = My.Resources.grün
+        TSBMTStatus.Image = My.Resources.grün
         ' Start stays disabled until Stop is pressed, which prevents a second start over a running
         ' one.
         TSBMTStart.Enabled = False : TSBMTStop.Enabled = True
         g.UnitID = g.AtUnitID : g.ATFirmware = A.VersNr
         ' Part, batch, operator and fixture are copied as plain strings into g for the database
         ' writes below.
-        g.PartID = TBMTPart.Text.ToString : g.BatchID = CBMTBatch.Text.ToString : g.Benutzer = CBMTOPer.Text.ToString : g.FixtureID = CBMTFixture.Text.ToString
+        g.PartID = TBMTPart.Text : g.BatchID = CBMTBatch.Text : g.Benutzer = CBMTOPer.Text : g.FixtureID = CBMTFixture.Text
 
         ' Takt slots 1 to 4 match channels 1 to 4, and each takes the function text as its
         ' mnemonic.
@@ -290,7 +290,7 @@ Partial Public Class FrLMSerie
         ' Cyclic triggering starts only when TSBMTZtrigger is green and the cycle text is numeric.
         ' The text is used as the timer interval in milliseconds.
         If TSBMTZtrigger.BackColor = Color.LightGreen Then
-            If IsNumeric(tstbMTtcylus.Text) Then Timer2.Interval = CType(tstbMTtcylus.Text, Integer) : Timer2.Start()
+            If IsNumeric(tstbMTtcyclus.Text) Then Timer2.Interval = CType(tstbMTtcyclus.Text, Integer) : Timer2.Start()
         End If
         ' Date and time are both taken from the same moment, so a unit's date and time fields
         ' agree.
@@ -312,14 +312,13 @@ Partial Public Class FrLMSerie
         ' point is reached. It uses mode "M", count 4 and the name of SerialPort2.
         A.Schreiben = True
         If A.Schreiben Then
-            Dim port As String = MCTLMMM.SerialPort2.PortName
-            SchreibenVorbereiten("M", 4, port)
+            SchreibenVorbereiten("M", 4, MCTLMMM.SerialPort2.PortName)
         End If
     End Sub
     Private Sub TSBMTStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBMTStop.Click
         ' Stop switches the status image and the buttons, ends the cyclic trigger and clears A.Aktiv.
         Timer2.Enabled = False
-        TSBMTSTAtus.Image = My.Resources.rot
+        TSBMTStatus.Image = My.Resources.rot
         TSBMTStart.Enabled = True : TSBMTStop.Enabled = False
         A.Aktiv = False
     End Sub
@@ -393,7 +392,7 @@ Partial Public Class FrLMSerie
         ' The timer is paused while the trigger handler runs, so ticks do not pile up during a
         ' slow measurement. If the handler throws, the timer stays disabled.
         Timer2.Enabled = False
-        TSBMTTRrigger_Click(sender, e)
+        TSBMTTrigger_Click(sender, e)
         Timer2.Enabled = True
     End Sub
 

@@ -211,11 +211,11 @@ Partial Public Class FrLMSerie
         Me.ToolStrip3 = New System.Windows.Forms.ToolStrip()
         Me.TSBMTStart = New System.Windows.Forms.ToolStripButton()
         Me.TSBMTStop = New System.Windows.Forms.ToolStripButton()
-        Me.TSBMTSTAtus = New System.Windows.Forms.ToolStripButton()
+        Me.TSBMTStatus = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
-        Me.TSBMTTRrigger = New System.Windows.Forms.ToolStripButton()
+        Me.TSBMTTrigger = New System.Windows.Forms.ToolStripButton()
         Me.LPrim = New Steema.TeeChart.Styles.Line()
         Me.LSec = New Steema.TeeChart.Styles.Line()
         Me.LW3 = New Steema.TeeChart.Styles.Line()
@@ -257,7 +257,7 @@ Partial Public Class FrLMSerie
         Me.MTLBSEC = New System.Windows.Forms.Label()
         Me.MTLBZ3 = New System.Windows.Forms.Label()
         Me.MTLBZ4 = New System.Windows.Forms.Label()
-        Me.MTLBHigth = New System.Windows.Forms.Label()
+        Me.MTLBHigh = New System.Windows.Forms.Label()
         Me.MTLBPass = New System.Windows.Forms.Label()
         Me.MTLBLow = New System.Windows.Forms.Label()
         Me.Label103 = New System.Windows.Forms.Label()
@@ -303,7 +303,7 @@ Partial Public Class FrLMSerie
         Me.Label109 = New System.Windows.Forms.Label()
         Me.CBMTSpeed = New System.Windows.Forms.ComboBox()
         Me.Label98 = New System.Windows.Forms.Label()
-        Me.CBMTRange = New System.Windows.Forms.ComboBox()
+        Me.CBMTAver = New System.Windows.Forms.ComboBox()
         Me.Label93 = New System.Windows.Forms.Label()
         Me.ComboBox3 = New System.Windows.Forms.ComboBox()
         Me.Label94 = New System.Windows.Forms.Label()
@@ -334,10 +334,10 @@ Partial Public Class FrLMSerie
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.Label85 = New System.Windows.Forms.Label()
         Me.TSBZtrigger = New System.Windows.Forms.ToolStripButton()
-        Me.tstbtcylus = New System.Windows.Forms.ToolStripTextBox()
+        Me.tstbtcyclus = New System.Windows.Forms.ToolStripTextBox()
         Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
         Me.TSBMTZtrigger = New System.Windows.Forms.ToolStripButton()
-        Me.tstbMTtcylus = New System.Windows.Forms.ToolStripTextBox()
+        Me.tstbMTtcyclus = New System.Windows.Forms.ToolStripTextBox()
         Me.ToolStripLabel5 = New System.Windows.Forms.ToolStripLabel()
         Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
@@ -1292,7 +1292,7 @@ Partial Public Class FrLMSerie
         '
         'TSBTabelle
         '
-        Me.TSBTabelle.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBStart, Me.TSBStop, Me.TSBStatus, Me.ToolStripSeparator1, Me.TSBTrigger, Me.TSBZtrigger, Me.ToolStripLabel4, Me.tstbtcylus, Me.TSBschreiben, Me.TSLfilename})
+        Me.TSBTabelle.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBStart, Me.TSBStop, Me.TSBStatus, Me.ToolStripSeparator1, Me.TSBTrigger, Me.TSBZtrigger, Me.ToolStripLabel4, Me.tstbtcyclus, Me.TSBschreiben, Me.TSLfilename})
         Me.TSBTabelle.Name = "TSBTabelle"
         Me.TSBTabelle.TabIndex = 42
         '
@@ -1335,10 +1335,10 @@ Partial Public Class FrLMSerie
         Me.ToolStripLabel4.Text = "Zyklus ms"
         Me.ToolStripLabel4.Name = "ToolStripLabel4"
         '
-        'tstbtcylus
+        'tstbtcyclus
         '
-        Me.tstbtcylus.Text = "1000"
-        Me.tstbtcylus.Name = "tstbtcylus"
+        Me.tstbtcyclus.Text = "1000"
+        Me.tstbtcyclus.Name = "tstbtcyclus"
         '
         'TSBschreiben
         '
@@ -1373,7 +1373,7 @@ Partial Public Class FrLMSerie
         Me.TPMT.Controls.Add(Me.Label109)
         Me.TPMT.Controls.Add(Me.CBMTSpeed)
         Me.TPMT.Controls.Add(Me.Label98)
-        Me.TPMT.Controls.Add(Me.CBMTRange)
+        Me.TPMT.Controls.Add(Me.CBMTAver)
         Me.TPMT.Controls.Add(Me.Label88)
         Me.TPMT.Controls.Add(Me.CBMTDisp)
         Me.TPMT.Controls.Add(Me.Label93)
@@ -1451,7 +1451,7 @@ Partial Public Class FrLMSerie
         Me.TableLayoutPanel1.Controls.Add(Me.CBComp4, 7, 4)
         Me.TableLayoutPanel1.Controls.Add(Me.MTLBLow, 0, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.MTLBPass, 1, 5)
-        Me.TableLayoutPanel1.Controls.Add(Me.MTLBHigth, 2, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.MTLBHigh, 2, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.MTLBBin, 3, 5)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(6, 56)
         Me.TableLayoutPanel1.Size = New System.Drawing.Size(600, 190)
@@ -1754,12 +1754,12 @@ Partial Public Class FrLMSerie
         Me.MTLBPass.Name = "MTLBPass"
         Me.MTLBPass.TabIndex = 40
         '
-        'MTLBHigth
+        'MTLBHigh
         '
-        Me.MTLBHigth.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MTLBHigth.Text = "HIGH"
-        Me.MTLBHigth.Name = "MTLBHigth"
-        Me.MTLBHigth.TabIndex = 41
+        Me.MTLBHigh.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MTLBHigh.Text = "HIGH"
+        Me.MTLBHigh.Name = "MTLBHigh"
+        Me.MTLBHigh.TabIndex = 41
         '
         'MTLBBin
         '
@@ -1822,12 +1822,12 @@ Partial Public Class FrLMSerie
         Me.Label98.Name = "Label98"
         Me.Label98.TabIndex = 7
         '
-        'CBMTRange
+        'CBMTAver
         '
-        Me.CBMTRange.Location = New System.Drawing.Point(106, 338)
-        Me.CBMTRange.Size = New System.Drawing.Size(130, 22)
-        Me.CBMTRange.Name = "CBMTRange"
-        Me.CBMTRange.TabIndex = 8
+        Me.CBMTAver.Location = New System.Drawing.Point(106, 338)
+        Me.CBMTAver.Size = New System.Drawing.Size(130, 22)
+        Me.CBMTAver.Name = "CBMTAver"
+        Me.CBMTAver.TabIndex = 8
         '
         'Label88
         '
@@ -2100,7 +2100,7 @@ Partial Public Class FrLMSerie
         '
         'ToolStrip3
         '
-        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBMTStart, Me.TSBMTStop, Me.TSBMTSTAtus, Me.ToolStripSeparator10, Me.TSBMTTRrigger, Me.TSBMTZtrigger, Me.ToolStripLabel5, Me.tstbMTtcylus, Me.ToolStripLabel3, Me.ToolStripButton5})
+        Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBMTStart, Me.TSBMTStop, Me.TSBMTStatus, Me.ToolStripSeparator10, Me.TSBMTTrigger, Me.TSBMTZtrigger, Me.ToolStripLabel5, Me.tstbMTtcyclus, Me.ToolStripLabel3, Me.ToolStripButton5})
         Me.ToolStrip3.Name = "ToolStrip3"
         Me.ToolStrip3.TabIndex = 37
         '
@@ -2117,20 +2117,20 @@ Partial Public Class FrLMSerie
         Me.TSBMTStop.Image = Global.VeltaRex.My.Resources.Resources.stop1
         Me.TSBMTStop.Name = "TSBMTStop"
         '
-        'TSBMTSTAtus
+        'TSBMTStatus
         '
-        Me.TSBMTSTAtus.Image = Global.VeltaRex.My.Resources.Resources.rot
-        Me.TSBMTSTAtus.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.TSBMTSTAtus.Name = "TSBMTSTAtus"
+        Me.TSBMTStatus.Image = Global.VeltaRex.My.Resources.Resources.rot
+        Me.TSBMTStatus.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.TSBMTStatus.Name = "TSBMTStatus"
         '
         'ToolStripSeparator10
         '
         Me.ToolStripSeparator10.Name = "ToolStripSeparator10"
         '
-        'TSBMTTRrigger
+        'TSBMTTrigger
         '
-        Me.TSBMTTRrigger.Text = "Trigger"
-        Me.TSBMTTRrigger.Name = "TSBMTTRrigger"
+        Me.TSBMTTrigger.Text = "Trigger"
+        Me.TSBMTTrigger.Name = "TSBMTTrigger"
         '
         'TSBMTZtrigger
         '
@@ -2143,10 +2143,10 @@ Partial Public Class FrLMSerie
         Me.ToolStripLabel5.Text = "Zyklus ms"
         Me.ToolStripLabel5.Name = "ToolStripLabel5"
         '
-        'tstbMTtcylus
+        'tstbMTtcyclus
         '
-        Me.tstbMTtcylus.Text = "1000"
-        Me.tstbMTtcylus.Name = "tstbMTtcylus"
+        Me.tstbMTtcyclus.Text = "1000"
+        Me.tstbMTtcyclus.Name = "tstbMTtcyclus"
         '
         'ToolStripLabel3
         '

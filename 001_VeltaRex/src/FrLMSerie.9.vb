@@ -182,7 +182,7 @@ Partial Public Class FrLMSerie
             Exit Sub
         End If
         If TSBZtrigger.BackColor = Color.LightGreen Then
-            If IsNumeric(tstbtcylus.Text) Then Timer1.Interval = CInt(tstbtcylus.Text) : Timer1.Start()
+            If IsNumeric(tstbtcyclus.Text) Then Timer1.Interval = CInt(tstbtcyclus.Text) : Timer1.Start()
         End If
         g.Datum = Date.Now : g.Zeit = Date.Now
         g.UnitID = UnitIDKurz(g.UnitID)
@@ -335,7 +335,7 @@ Partial Public Class FrLMSerie
     ''' One Microtest measurement through MTMessen: the channels switched on, judged against
     ''' LMT.B1 to B4, in DGMT1 and TCHMT1 while the series runs.
     ''' </summary>
-    Private Sub TSBMTTRrigger_Click(sender As Object, e As EventArgs) Handles TSBMTTRrigger.Click
+    Private Sub TSBMTTrigger_Click(sender As Object, e As EventArgs) Handles TSBMTTrigger.Click
         Dim Antwort As String = MTMessen()
         If Antwort = "" Or Antwort = "Timeout" Then MTLBPRIM.Text = "--.---" : Exit Sub
         Dim Kanäle() As ComboBox = {MTCBFunc1, MTCBFunc2, MTCBFunc3, MTCBFunc4}

@@ -86,7 +86,7 @@ Public Class LMSerieTests
         Assert.Equal({"Δ%", "ON"}, {f.CBMode1.Text, f.CBComp1.Text})
         Assert.Equal(1, MLMSerie.LMT.Aver)
         ' No reading for the two channels switched on: the trigger shows none
-        f.TSBMTTRrigger.PerformClick()
+        f.TSBMTTrigger.PerformClick()
         Assert.Equal("--.---", f.MTLBPRIM.Text)
     End Sub
 
@@ -585,7 +585,7 @@ Public Class LMSerieTests
         f.TBMTSern.Text = "M1"
         f.TSBMTZtrigger.PerformClick()
         f.TSBMTStart.PerformClick()
-        f.TSBMTTRrigger.PerformClick()
+        f.TSBMTTrigger.PerformClick()
         Assert.Equal({"1.020 ", "26.000 "}, {f.MTLBPRIM.Text, f.MTLBSEC.Text})
         ' The cyclic trigger sits behind the licence gate; its timer is started here directly
         Assert.False(f.Timer2.Enabled)
