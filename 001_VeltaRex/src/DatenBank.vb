@@ -9,9 +9,8 @@ Module DatenBank
         ' The run is written first because every result row is written with R, which carries the
         ' returned RunID.
         R.RunID = MCTLMMM.DB.RunSchreiben(con, g, R)
-        Dim mt As Integer = g.maxtest
         ' Steps are numbered from 1, and maxtest may not exceed 200.
-        For i = 1 To mt
+        For i = 1 To g.maxtest
             Takt(i).OC_Comp = ""
             Takt(i).SC_Comp = ""
             Takt(i).Load_Comp = ""

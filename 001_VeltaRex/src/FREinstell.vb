@@ -262,7 +262,6 @@ Public Class FREinstell
     ''' </summary>
     Private Sub BTProgs_Click(sender As System.Object, e As System.EventArgs) Handles BTProgs.Click, BTMK3.Click
         Dim Dialog As New FolderBrowserDialog
-        Dim OFD As New OpenFileDialog
         If sender.name = "BTProgs" Then
             Dialog.SelectedPath = A.ProgPfad
             If Dialog.ShowDialog() <> DialogResult.OK Then Exit Sub
@@ -284,7 +283,6 @@ Public Class FREinstell
         End If
         Dialog = Nothing
 
-        OFD = Nothing
         Geändert = True
     End Sub
 
@@ -517,14 +515,14 @@ Public Class FREinstell
 
 
     ''' <summary>
-    ''' Runs after every close, including cancel and apply. A result of 6 is MsgBoxResult.Yes, in
-    ''' which case the apply handler copies the still-existing control values and writes them.
+    ''' Runs after every close, including cancel and apply. On Yes the apply handler copies the
+    ''' still-existing control values and writes them.
     ''' </summary>
     Private Sub FREinstell_Closed(sender As Object, e As System.EventArgs) Handles Me.Closed
         Dim antwort As Integer
         If Geändert Then
             antwort = MsgBox(MSprache.GetLingu("speicherfrage"), MsgBoxStyle.YesNo)
-            If antwort = 6 Then 'ja Speichern
+            If antwort = MsgBoxResult.Yes Then 'ja Speichern
                 MÜbernehmen_Click(sender, e)
             End If
         End If
@@ -581,13 +579,11 @@ Public Class FREinstell
     ''' </summary>
     Private Sub BTFailbeep_Click(sender As Object, e As System.EventArgs) Handles BTFailbeep.Click
         Dim OFd As New OpenFileDialog
-        Dim datei As String
         OFd.InitialDirectory = A.Datapath
         OFd.Filter = "*.wav|*.wav"
         OFd.FileName = A.DatFileName
         If OFd.ShowDialog() <> DialogResult.OK Then Exit Sub
-        datei = OFd.FileName
-        TBFailBeep.Text = datei
+        TBFailBeep.Text = OFd.FileName
 
         OFd = Nothing
         Geändert = True

@@ -44,10 +44,8 @@ Public Class FRVerbindung
     ''' Fills the three tabs from ConStr(1..3), then checks the tables of the active setup.
     ''' </summary>
     Public Sub VerbZeiKetAnzeigen()
-        Dim konstr(), satz, eintrag() As String
-        Dim breite, i, j As Integer
-        Dim wert As String = ""
-        Dim bez As String
+        Dim konstr(), eintrag() As String
+        Dim breite As Integer
         'Tabellen auslesen
 
         If g.AktKonf = 0 Then g.AktKonf = 1
@@ -419,15 +417,15 @@ err_:
         Me.Close()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles TSBSQLErzeugen.Click
-        ErselleSQL()
+    Private Sub TSBSQLErzeugen_Click(sender As Object, e As EventArgs) Handles TSBSQLErzeugen.Click
+        ErstelleSQL()
     End Sub
 
     ''' <summary>
     ''' Rebuilds ConStr for the active setup from its text boxes. The result is not written to the
     ''' INI file here.
     ''' </summary>
-    Private Sub ErselleSQL()
+    Private Sub ErstelleSQL()
         Dim strcon As String = ""
         Select Case g.AktKonf
             Case 1

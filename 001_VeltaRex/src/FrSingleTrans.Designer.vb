@@ -25,7 +25,7 @@ Partial Class FrSingleTrans
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrSingleTrans))
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
-        Me.TSPAbbruch = New System.Windows.Forms.ToolStripButton()
+        Me.TSBAbbruch = New System.Windows.Forms.ToolStripButton()
         Me.TSBÜber = New System.Windows.Forms.ToolStripButton()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -62,20 +62,20 @@ Partial Class FrSingleTrans
         'ToolStrip1
         '
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSPAbbruch, Me.TSBÜber})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSBAbbruch, Me.TSBÜber})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(462, 31)
         Me.ToolStrip1.TabIndex = 1
         Me.ToolStrip1.Text = "ToolStrip1"
         '
-        'TSPAbbruch
+        'TSBAbbruch
         '
-        Me.TSPAbbruch.Image = CType(resources.GetObject("TSPAbbruch.Image"), System.Drawing.Image)
-        Me.TSPAbbruch.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.TSPAbbruch.Name = "TSPAbbruch"
-        Me.TSPAbbruch.Size = New System.Drawing.Size(71, 28)
-        Me.TSPAbbruch.Text = "Cancel"
+        Me.TSBAbbruch.Image = CType(resources.GetObject("TSBAbbruch.Image"), System.Drawing.Image)
+        Me.TSBAbbruch.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.TSBAbbruch.Name = "TSBAbbruch"
+        Me.TSBAbbruch.Size = New System.Drawing.Size(71, 28)
+        Me.TSBAbbruch.Text = "Cancel"
         '
         'TSBÜber
         '
@@ -281,7 +281,7 @@ Partial Class FrSingleTrans
 
     Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
     Friend WithEvents ToolStrip1 As ToolStrip
-    Friend WithEvents TSPAbbruch As ToolStripButton
+    Friend WithEvents TSBAbbruch As ToolStripButton
     Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
     Friend WithEvents TBFreq As TextBox
     Friend WithEvents Label1 As Label

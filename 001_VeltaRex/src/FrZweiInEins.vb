@@ -98,7 +98,7 @@ Public Class FrZweiInEins
     ''' Loading a new program makes any earlier comparison stale, so the indicator is reset to the
     ''' unequal state.
     ''' </summary>
-    Private Sub TSBLaden_Click(sender As Object, e As EventArgs) Handles TSBPLaden.Click
+    Private Sub TSBPLaden_Click(sender As Object, e As EventArgs) Handles TSBPLaden.Click
         Pladen()
         TSBV.Text = "Ungleich <>"
         TSBV.BackColor = Color.LightCyan
@@ -109,7 +109,6 @@ Public Class FrZweiInEins
         Dim s As String
         Dim ss As String()
         Dim speicher As String()
-        Dim TestDone As Boolean = False
         Dim AnzRDC As Integer
         Dim Anzacx As Integer
         Dim Anzturn As Integer
@@ -149,7 +148,6 @@ Public Class FrZweiInEins
             Dim para As String = ss(4)
             Dim name6ter As String = ss(5)
             Dim speicher2(6) As String
-            Dim splusc As Integer = 1
 
             speicher2 = para.Split(":")
             speicher2 = speicher2(1).Split(",")
@@ -365,8 +363,8 @@ Public Class FrZweiInEins
             DGVPara.Item("Cpara", DG1Pos).Value = "C"  ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standart
-            DGVPara.Item("CPrit", DG1Pos).Value = "" ''''Primäturns
+            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standard
+            DGVPara.Item("CPrit", DG1Pos).Value = "" ''''Primärturns
             DGVPara.Item("CPol", DG1Pos).Value = "" ''''Polarität
             DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
             DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
@@ -407,8 +405,8 @@ Public Class FrZweiInEins
             DGVPara.Item("Cpara", DG1Pos).Value = sss(7) ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standart
-            DGVPara.Item("CPrit", DG1Pos).Value = sss(8) ''''Primäturns
+            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standard
+            DGVPara.Item("CPrit", DG1Pos).Value = sss(8) ''''Primärturns
             DGVPara.Item("CPol", DG1Pos).Value = sss(9) ''''Polarität
             DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
             DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
@@ -445,7 +443,7 @@ Public Class FrZweiInEins
             DGVPara.Item("Cpara", DG1Pos).Value = sss(1) ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standart
+            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standard
             DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
             DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
             DGVPara.Item("CRate", DG1Pos).Value = sss(7) ''''Halten
@@ -482,7 +480,7 @@ Public Class FrZweiInEins
             DGVPara.Item("Cpara", DG1Pos).Value = "RDC" ''''Para
             DGVPara.Item("CFreq", DG1Pos).Value = "" ''''Freq
             DGVPara.Item("CVolt", DG1Pos).Value = "" ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(1) ''''Standart
+            DGVPara.Item("CStd", DG1Pos).Value = sss(1) ''''Standard
             DGVPara.Item("Cmax", DG1Pos).Value = sss(2) ''''Max
             DGVPara.Item("Cmin", DG1Pos).Value = sss(3) ''''Min
             DGVPara.Item("CRate", DG1Pos).Value = sss(4) ''''Halten
@@ -585,7 +583,7 @@ Public Class FrZweiInEins
     ''' <summary>
     ''' The chosen path goes to ZinE.PFile, My.Settings and the INI entry that Load reads.
     ''' </summary>
-    Private Sub TBTestfile_Click(sender As Object, e As EventArgs) Handles BTTestfile.Click
+    Private Sub BTTestfile_Click(sender As Object, e As EventArgs) Handles BTTestfile.Click
         Dim Wählen As New OpenFileDialog
 
         Wählen.Filter = "*.2i1|*.2i1"
@@ -856,16 +854,16 @@ Public Class FrZweiInEins
             T = My.Computer.FileSystem.ReadAllText(ZinE.Dfile)
             ' Splitting at CR leaves a leading LF on each following line, hence the Replace calls
             ' on the lines that are read.
-            Dim s As String() = T.Split(Chr(13))
+            Dim s As String() = T.Split(vbCr)
             s(0) = s(0).Replace(vbLf, "")
             s(1) = s(1).Replace(vbLf, "")
             s(9) = s(9).Replace(vbLf, "")
             If s(9).Substring(0, 3) = "Min" Then
                 Ergebkopf2(s(0), s(1), s(2)) 'füll Seite mit Ergebnisse aufbau
-                Fileauswerten2(s) 'Fülle DataGrid 2 mit Messerte
+                Fileauswerten2(s) 'Fülle DataGrid 2 mit Messwerte
             Else
                 Ergebkopf(s(0)) 'füll Seite mit Ergebnisse aufbau
-                Fileauswerten(s) 'Fülle DataGrid 2 mit Messerte
+                Fileauswerten(s) 'Fülle DataGrid 2 mit Messwerte
             End If
         End If
 
@@ -886,17 +884,17 @@ Public Class FrZweiInEins
         If ZinE.Dfile > "" Then
             IniDatei.WriteStringIni("2in1", "Datafile", TBErgebfile.Text, A.IniDatei)
             T = My.Computer.FileSystem.ReadAllText(ZinE.Dfile)
-            Dim s As String() = T.Split(Chr(13))
+            Dim s As String() = T.Split(vbCr)
             s(0) = s(0).Replace(vbLf, "")
             s(1) = s(1).Replace(vbLf, "")
             s(9) = s(9).Replace(vbLf, "")
 
             If s(9).Substring(0, 3) = "Min" Then
                 Ergebkopf2(s(0), s(1), s(2)) 'füll Seite mit Ergebnisse aufbau
-                Fileauswerten2(s) 'Fülle DataGrid 2 mit Messerte
+                Fileauswerten2(s) 'Fülle DataGrid 2 mit Messwerte
             Else
                 Ergebkopf(s(0)) 'füll Seite mit Ergebnisse aufbau
-                Fileauswerten(s) 'Fülle DataGrid 2 mit Messerte
+                Fileauswerten(s) 'Fülle DataGrid 2 mit Messwerte
             End If
             LBAnz.Text = CStr(g.Gut + g.Schlecht)
             Dim i = CInt(g.Gut + g.Schlecht)
@@ -996,9 +994,7 @@ Public Class FrZweiInEins
         Dim vergleich As Boolean = False
         Dim s1 As String
         Dim s2 As String
-        Dim ante As Integer
         Dim i As Integer
-        ante = DGVPara.RowCount
         If (DGErgeb.RowCount > 0 And DGVPara.RowCount > 0) Or DGHV.RowCount > 0 Then 'Grid1 (DGErgeb) gefüllt mit MessWerte
             For i = 0 To DGVPara.RowCount - 1
                 s1 = DGVPara(0, i).Value & "   " & DGVPara(2, i).Value
@@ -1037,7 +1033,7 @@ Public Class FrZweiInEins
         Sfile = Wählen.FileName
         If My.Computer.FileSystem.FileExists(Sfile) Then
             s = My.Computer.FileSystem.ReadAllText(Sfile)
-            Dim ss As String() = s.Split(Chr(13))
+            Dim ss As String() = s.Split(vbCr)
             DGErgeb.Columns.Clear()
             DGErgeb.Columns.AddRange(New DataGridViewColumn() {CNr, CWind, CFunc, CMinE, CMaxE, CValue, CEH, CPass})
             DGErgeb.Refresh()
@@ -1130,7 +1126,7 @@ Public Class FrZweiInEins
     ''' <summary>
     ''' The text is converted to Integer implicitly when it is assigned to BaudRate.
     ''' </summary>
-    Private Sub CBBaud626x_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBBoud626x.SelectedIndexChanged
+    Private Sub CBBoud626x_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBBoud626x.SelectedIndexChanged
         IniDatei.WriteStringIni("2in1", "Boud626x", CBBoud626x.Text, A.IniDatei)
         RS626x.BaudRate = CBBoud626x.Text
     End Sub
@@ -1147,7 +1143,6 @@ Public Class FrZweiInEins
     ''' identification query, through Abfragen.
     ''' </summary>
     Private Sub BTConnect_Click(sender As Object, e As EventArgs) Handles BTConnect.Click
-        Dim l As String
 
         RS626x.Close()
         RS626x.PortName = CB626X.Text
@@ -1170,14 +1165,14 @@ Public Class FrZweiInEins
         End Try
 
 
-        l = Abfragen(RS626x, "*IDN?")
+        Abfragen(RS626x, "*IDN?")
         Try
             RS7631.Open()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
 
-        l = Abfragen(RS7631, "*IDN?")
+        Abfragen(RS7631, "*IDN?")
 
 
     End Sub

@@ -6,7 +6,6 @@ Module MSprache
     Public sl(400) As String
 
     Sub LadeSprache()
-        Dim l As String = CultureInfo.CurrentCulture.TwoLetterISOLanguageName
         Try
             Dim culture = New CultureInfo("de")
             System.Threading.Thread.CurrentThread.CurrentUICulture = culture
@@ -22,13 +21,13 @@ Module MSprache
         Dim flds() As String = txt.Split(CChar(vbCr))
         Try
             For x = 0 To flds.Length - 1
-                Dim x2() As String = flds(x).Split(CChar(";"))
-                If (x2.Length >= 3) Then
+                Dim felder() As String = flds(x).Split(";"c)
+                If (felder.Length >= 3) Then
                     ' Trim also removes the line feed left at the start of each row when CRLF text
                     ' is split on CR alone.
-                    sl(x) = x2(0).Trim
-                    sp(1, x) = x2(1).Trim
-                    sp(2, x) = x2(2).Trim
+                    sl(x) = felder(0).Trim
+                    sp(1, x) = felder(1).Trim
+                    sp(2, x) = felder(2).Trim
                 End If
             Next
         Catch ex As Exception

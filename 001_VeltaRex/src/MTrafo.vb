@@ -77,7 +77,6 @@ Module MTrafo
         Return Answer
     End Function
     Sub TCPSchreiben(T As String, cp As MCTLMMM.ComportEinstellungen)
-        Dim Answer As String = ""
         Try
             cp.Writer.WriteLine(T & vbLf)
         Catch ex As Exception
@@ -104,7 +103,6 @@ Module MTrafo
         Dim Vor As Boolean
 
         Dim s As Single
-        Dim S1 As Single
 
         Vor = False
         If X < 0 Then
@@ -115,8 +113,7 @@ Module MTrafo
         If X = 0 Then Return 0
         Y = Int(Math.Log10(X) + 1)
         s = X * 10 ^ (st - Y)
-        S1 = Int(s + 0.5) * 10 ^ (Y - st)
-        DRound = S1
+        DRound = Int(s + 0.5) * 10 ^ (Y - st)
         If Vor = True Then
             DRound = DRound * (-1)
         End If
