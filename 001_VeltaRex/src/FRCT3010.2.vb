@@ -5,7 +5,7 @@ Partial Public Class FRCT3010
         MyBase.New()
         ' This runs before InitializeComponent, so anything it changes is in place before the
         ' designer code loads its resources.
-        Call MSprache.LadesAusgewählteSprach()
+        Call MSprache.LadeAusgewählteSprache()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
@@ -13,7 +13,7 @@ Partial Public Class FRCT3010
     End Sub
 
 
-    Public Sub LadeAusgewählteSprach()
+    Public Sub LadeAusgewählteSprache()
         ' The setting must name a culture known to .NET, or the constructor throws. This affects
         ' only the current thread.
         Dim kultur As New Globalization.CultureInfo(My.MySettings.Default.Sprache)

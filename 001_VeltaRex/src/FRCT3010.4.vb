@@ -614,7 +614,7 @@ naechsteDC:
         ' chosen language.
         My.Settings.Sprache = "en-GB"
         My.Settings.Save()
-        LadeAusgewählteSprach()
+        LadeAusgewählteSprache()
         Application.Restart()
 
     End Sub
@@ -623,7 +623,7 @@ naechsteDC:
 
         My.Settings.Sprache = "de-DE"
         My.Settings.Save()
-        LadeAusgewählteSprach()
+        LadeAusgewählteSprache()
         Application.Restart()
 
     End Sub

@@ -7,11 +7,11 @@ Partial Public Class FrLMSerie
     Sub New()
         ' This runs before InitializeComponent so that any culture it sets is already in effect
         ' when the controls get their text.
-        MSprache.LadesAusgewählteSprach()
+        MSprache.LadeAusgewählteSprache()
         ' Dieser Aufruf ist für den Windows Form-Designer erforderlich.
         InitializeComponent()
     End Sub
-    Public Sub LadeAusgewählteSprach()
+    Public Sub LadeAusgewählteSprache()
         ' An invalid culture name in the settings throws here.
         Dim SprachChanged = New CultureInfo(My.Settings.Sprache)
         System.Threading.Thread.CurrentThread.CurrentUICulture = SprachChanged

@@ -13,7 +13,7 @@ Partial Public Class FrLMSerie
     ''' in effect when the designer code loads the control texts.
     ''' </summary>
     Public Sub New()
-        MSprache.LadesAusgewählteSprach()
+        MSprache.LadeAusgewählteSprache()
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
@@ -25,7 +25,7 @@ Partial Public Class FrLMSerie
     ''' Only the UI culture changes, so number and date formatting keep the thread's current
     ''' culture. An unknown name in My.Settings.Sprache makes the CultureInfo constructor throw.
     ''' </summary>
-    Public Sub LadeAusgewählteSprach()
+    Public Sub LadeAusgewählteSprache()
 
         'es wird die gewählte Sprache in den Ciltureinfo geladen.
         Dim culture As New Globalization.CultureInfo(My.Settings.Sprache)

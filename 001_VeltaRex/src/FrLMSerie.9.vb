@@ -430,14 +430,14 @@ Partial Public Class FrLMSerie
     Private Sub TSBEnglisch_Click(sender As Object, e As EventArgs) Handles TSBEnglisch.Click
         My.Settings.Sprache = "en-GB"
         My.Settings.Save()
-        LadeAusgewählteSprach()
+        LadeAusgewählteSprache()
         Application.Restart()
     End Sub
 
     Private Sub TSBDeutsch_Click(sender As Object, e As EventArgs) Handles TSBDeutsch.Click
         My.Settings.Sprache = "de-DE"
         My.Settings.Save()
-        LadeAusgewählteSprach()
+        LadeAusgewählteSprache()
         Application.Restart()
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class FrMMSerie
     Public Sub New()
 
         ' Dieser Aufruf ist für den Designer erforderlich.
-        MSprache.LadesAusgewählteSprach()
+        MSprache.LadeAusgewählteSprache()
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
@@ -17,7 +17,7 @@ Partial Public Class FrMMSerie
     ''' <summary>
     ''' Sets only the UI culture from the saved language.
     ''' </summary>
-    Public Sub LadeAusgewählteSprach()
+    Public Sub LadeAusgewählteSprache()
         Dim culture As New Globalization.CultureInfo(My.Settings.Sprache)
         System.Threading.Thread.CurrentThread.CurrentUICulture = culture
     End Sub
@@ -238,7 +238,7 @@ Partial Public Class FrMMSerie
         If Teile.Length > 1 Then
             Select Case Teile(1)
                 Case "m"
-                    ' CDbl parses with the thread's CurrentCulture, which LadeAusgewählteSprach
+                    ' CDbl parses with the thread's CurrentCulture, which LadeAusgewählteSprache
                     ' does not set, because it changes only the UI culture.
                     Wert = CDbl(Teile(0)) * 0.001
                 Case "µ"

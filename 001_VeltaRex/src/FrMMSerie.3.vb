@@ -459,14 +459,14 @@ Partial Public Class FrMMSerie
         ' chosen language.
         My.Settings.Sprache = "en-GB"
         My.Settings.Save()
-        LadeAusgewählteSprach()
+        LadeAusgewählteSprache()
         Application.Restart()
     End Sub
 
     Private Sub TSBDeutsch_Click(sender As Object, e As EventArgs) Handles TSBDeutsch.Click
         My.Settings.Sprache = "de-DE"
         My.Settings.Save()
-        LadeAusgewählteSprach()
+        LadeAusgewählteSprache()
         Application.Restart()
     End Sub
 

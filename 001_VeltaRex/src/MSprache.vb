@@ -13,7 +13,7 @@ Module MSprache
             MsgBox(ex.Message)
         End Try
     End Sub
-    Sub LadesAusgewählteSprach()
+    Sub LadeAusgewählteSprache()
         Dim culture = New CultureInfo(My.Settings.Sprache)
         System.Threading.Thread.CurrentThread.CurrentUICulture = culture
     End Sub
