@@ -297,7 +297,7 @@ Public Class CT3010Tests
         Laden_und_Starten()
         f.TSBTrigger.PerformClick()
         Assert.True(Warten(Function() f.LBAnz.Text = "1"))
-        A.MK3Path = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(CT3010Tests).Assembly.Location), "..", "..", "..", "..", "..", "001_VeltaRex", "MK3"))
+        A.MK3Path = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(CT3010Tests).Assembly.Location), "..", "..", "..", "..", "..", "VeltaRex", "MK3"))
         Dim PDF As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         IO.Directory.CreateDirectory(PDF)
         Dim Vorher = IO.Directory.GetFiles(PDF)

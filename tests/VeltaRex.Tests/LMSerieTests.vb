@@ -606,7 +606,7 @@ Public Class LMSerieTests
     <Fact>
     Sub Serienmessung_druckt_das_Protokoll()
         Fenster("LM1020A")
-        A.MK3Path = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LMSerieTests).Assembly.Location), "..", "..", "..", "..", "..", "001_VeltaRex", "MK3"))
+        A.MK3Path = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LMSerieTests).Assembly.Location), "..", "..", "..", "..", "..", "VeltaRex", "MK3"))
         Dim PDF As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         IO.Directory.CreateDirectory(PDF)
         Dim Vorher = IO.Directory.GetFiles(PDF)
