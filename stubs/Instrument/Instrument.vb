@@ -17,7 +17,7 @@ Imports System.Text
 ''' echoed to the console.
 ''' </summary>
 Module Instrument
-    ''' <summary>Field, byte offset and kind (b byte, f 4-byte float, t text) of FRCT3010.4.vb Auswerten2.</summary>
+    ''' <summary>Field, byte offset and kind (b byte, f 4-byte float, t text) of FRCT3010.Auswertung.vb Auswerten2.</summary>
     Const ProgrammFelder As String = "TrId 1 t,FileVers 18 t,PriSet 26 b,SecSet 27 b,Pin 52 b," &
         "Turns.On 1012 b,Turns.Mode 1013 b,Turns.ImtMode 1014 b,Turns.Freq 1016 f,Turns.Volt 1020 f,Turns.Std 1024 f,Turns.Dev 1184 f,Turns.Lo 1344 f,Turns.Hi 1504 f," &
         "Lx.On 1664 b,Lx.QOn 1665 b,Lx.EquMode 1666 b,Lx.MultiFreq 1667 b,Lx.ImtMode 1668 b,Lx.Volt 1670 f,Lx.Freq 1674 f,Lx.Std 1998 f,Lx.Dev 2158 f,Lx.Lo 2318 f,Lx.Hi 2478 f," &
@@ -25,7 +25,7 @@ Module Instrument
         "ACR.On 3928 b,ACR.ImtMode 3929 b,ACR.Freq 3930 f,ACR.Volt 3934 f,ACR.Bias 3938 f,ACR.Std 4098 f,ACR.Dev 4258 f,ACR.Lo 4418 f,ACR.Hi 4578 f," &
         "DCR.On 4738 b,DCR.ImtMode 4739 b,DCR.Freq 4740 f,DCR.Volt 4744 f,DCR.Bias 4748 f,DCR.Std 4908 f,DCR.Dev 5068 f,DCR.Lo 5228 f,DCR.Hi 5388 f," &
         "Lk.On 5548 b,Lk.ImtMode 5550 b,Lk.Volt 5552 f,Lk.Freq 5556 f,Lk.Std 6320 f,Lk.Dev 6480 f,Lk.Lo 6640 f,Lk.Hi 6800 f"
-    ''' <summary>The same for the result frame that FRCT3010.3.vb auswerten reads; byte 0 is "+".</summary>
+    ''' <summary>The same for the result frame that FRCT3010.Serie.vb auswerten reads; byte 0 is "+".</summary>
     Const ErgebnisFelder As String = "Seiten 1 b,Turn 10 f,Lx 170 f,Lk 330 f,Cx 490 f,DCR 650 f,LxQ 810 f,Rs 970 f,Zx 1130 f," &
         "PF.Pol 1290 t,PF.Turn 1330 b,PF.Lx 1370 b,PF.Lk 1410 b,PF.Cx 1450 b,PF.DCR 1490 b,PF.LxQ 1530 b,PF.Rs 1570 b,PF.Zx 1610 b"
 

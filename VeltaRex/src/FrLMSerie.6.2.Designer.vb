@@ -1,4 +1,0 @@
-Partial Class FrLMSerie
-    Inherits System.Windows.Forms.Form
-
-End Class
