@@ -1,6 +1,6 @@
 Imports System.Data
 Imports OleDbStandIn
-Imports MCTLMMM
+Imports VeltaRex.MCTLMMM
 Module DatenBank
     Public SPSTRING As String
 

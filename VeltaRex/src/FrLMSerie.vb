@@ -1,6 +1,6 @@
 Imports MTrafodll
 Imports TalsavexDBDll
-Imports TeeChart
+Imports Steema.TeeChart
 Imports System.ComponentModel
 Imports System.Threading
 Imports sev.Helpers

@@ -1,5 +1,5 @@
 Imports System.Windows.Forms
-Imports MTrafo
+Imports VeltaRex.MTrafo
 Imports Steema.TeeChart.Styles
 
 Partial Public Class FrMMSerie

@@ -3,7 +3,7 @@ Imports SecurityAPI
 Imports System.IO.Ports
 Imports OleDbStandIn
 Imports MTrafodll
-Imports TeeChart
+Imports Steema.TeeChart
 Imports System.Threading
 Module MTrafo
     Public MT As New MTrafodll.MTrafo
