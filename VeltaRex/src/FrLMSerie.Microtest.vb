@@ -24,7 +24,7 @@ Partial Public Class FrLMSerie
         MCTLMMM.Schreiben(":MEAS:TIME " & CBMTSpeed.Text)
         LMT.Speed = CBMTSpeed.Text
     End Sub
-    Private Sub CBMTLevel_sel(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBMTLevel.SelectedIndexChanged
+    Private Sub CBMTLevel_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBMTLevel.SelectedIndexChanged
         LMT.LevelVal = SetLevel(CBMTLevel.Text)
     End Sub
 

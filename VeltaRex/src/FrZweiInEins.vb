@@ -10,7 +10,7 @@ Public Class FrZweiInEins
     ''' <summary>
     ''' Index of the last row added to DGVPara; the loaders set it and then hand it to DGtotakt.
     ''' </summary>
-    Dim DG1Pos As Integer
+    Dim DGVParaPos As Integer
     ''' <summary>
     ''' Index of the last row added to DGHV while the HV block of a test program is read.
     ''' </summary>
@@ -121,7 +121,7 @@ Public Class FrZweiInEins
 
         ' Row positions and step numbering restart, so a reload overwrites Takt from step 1
         ' onward.
-        DG1Pos = 0
+        DGVParaPos = 0
         DGHVPos = 0
         TaktZ = 0
 
@@ -300,12 +300,12 @@ Public Class FrZweiInEins
             sss = ss(d).Split(","c)
 
             DGVPara.RowCount += 1
-            DG1Pos = DGVPara.RowCount - 1
-            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("Cpara", DG1Pos).Value = "Short"
+            DGVParaPos = DGVPara.RowCount - 1
+            DGVPara.Item("CPrim", DGVParaPos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DGVParaPos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DGVParaPos).Value = "Short"
             TaktZ += 1
-            DGtotakt(TaktZ, DG1Pos, False)
+            DGtotakt(TaktZ, DGVParaPos, False)
         Next
 
     End Sub
@@ -323,21 +323,21 @@ Public Class FrZweiInEins
             i += 1
             s(i) = s(i).Replace(vbCr, "")
             DGVPara.RowCount += 1
-            DG1Pos = DGVPara.RowCount - 1
+            DGVParaPos = DGVPara.RowCount - 1
 
             ss = s(i).Split(";"c)
 
             sss = ss(0).Split(","c)
 
-            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("Cpara", DG1Pos).Value = sss(2) ''''Para
-            DGVPara.Item("CFreq", DG1Pos).Value = sss(3) ''''Freq
-            DGVPara.Item("CVolt", DG1Pos).Value = sss(4) ''''Volt
-            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
+            DGVPara.Item("CPrim", DGVParaPos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DGVParaPos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DGVParaPos).Value = sss(2) ''''Para
+            DGVPara.Item("CFreq", DGVParaPos).Value = sss(3) ''''Freq
+            DGVPara.Item("CVolt", DGVParaPos).Value = sss(4) ''''Volt
+            DGVPara.Item("Cmax", DGVParaPos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DGVParaPos).Value = sss(6) ''''Min
             TaktZ += 1
-            DGtotakt(TaktZ, DG1Pos, False)
+            DGtotakt(TaktZ, DGVParaPos, False)
 
         Next
     End Sub
@@ -355,27 +355,27 @@ Public Class FrZweiInEins
             i += 1
             s(i) = s(i).Replace(vbCr, "")
             DGVPara.RowCount += 1
-            DG1Pos = DGVPara.RowCount - 1
+            DGVParaPos = DGVPara.RowCount - 1
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
-            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("Cpara", DG1Pos).Value = "C"  ''''Para
-            DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
-            DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standard
-            DGVPara.Item("CPrit", DG1Pos).Value = "" ''''Primärturns
-            DGVPara.Item("CPol", DG1Pos).Value = "" ''''Polarität
-            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
-            DGVPara.Item("CRate", DG1Pos).Value = sss(7) ''''Halten
-            DGVPara.Item("CDLY", DG1Pos).Value = sss(8) ''''Pre DLY
-            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
-            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
-            DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
+            DGVPara.Item("CPrim", DGVParaPos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DGVParaPos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DGVParaPos).Value = "C"  ''''Para
+            DGVPara.Item("CFreq", DGVParaPos).Value = sss(2) ''''Freq
+            DGVPara.Item("CVolt", DGVParaPos).Value = sss(3) ''''Volt
+            DGVPara.Item("CStd", DGVParaPos).Value = sss(4) ''''Standard
+            DGVPara.Item("CPrit", DGVParaPos).Value = "" ''''Primärturns
+            DGVPara.Item("CPol", DGVParaPos).Value = "" ''''Polarität
+            DGVPara.Item("Cmax", DGVParaPos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DGVParaPos).Value = sss(6) ''''Min
+            DGVPara.Item("CRate", DGVParaPos).Value = sss(7) ''''Halten
+            DGVPara.Item("CDLY", DGVParaPos).Value = sss(8) ''''Pre DLY
+            DGVPara.Item("CPinP", DGVParaPos).Value = ss(1)
+            DGVPara.Item("CPinM", DGVParaPos).Value = ss(2)
+            DGVPara.Item("CShort1", DGVParaPos).Value = ss(3)
+            DGVPara.Item("CDevia", DGVParaPos).Value = ss(4)
             TaktZ += 1
-            DGtotakt(TaktZ, DG1Pos, False)
+            DGtotakt(TaktZ, DGVParaPos, False)
 
         Next
     End Sub
@@ -395,29 +395,29 @@ Public Class FrZweiInEins
 
             s(i) = s(i).Replace(vbCr, "")
             DGVPara.RowCount += 1
-            DG1Pos = DGVPara.RowCount - 1
+            DGVParaPos = DGVPara.RowCount - 1
 
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
 
-            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("CSec", DG1Pos).Value = sss(1) ''''Jnr
-            DGVPara.Item("Cpara", DG1Pos).Value = sss(7) ''''Para
-            DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
-            DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standard
-            DGVPara.Item("CPrit", DG1Pos).Value = sss(8) ''''Primärturns
-            DGVPara.Item("CPol", DG1Pos).Value = sss(9) ''''Polarität
-            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
-            DGVPara.Item("CRate", DG1Pos).Value = sss(10) ''''Halten
-            DGVPara.Item("CDLY", DG1Pos).Value = sss(5) ''''Pre DLY
-            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
-            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
-            DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
+            DGVPara.Item("CPrim", DGVParaPos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("CSec", DGVParaPos).Value = sss(1) ''''Jnr
+            DGVPara.Item("Cpara", DGVParaPos).Value = sss(7) ''''Para
+            DGVPara.Item("CFreq", DGVParaPos).Value = sss(2) ''''Freq
+            DGVPara.Item("CVolt", DGVParaPos).Value = sss(3) ''''Volt
+            DGVPara.Item("CStd", DGVParaPos).Value = sss(4) ''''Standard
+            DGVPara.Item("CPrit", DGVParaPos).Value = sss(8) ''''Primärturns
+            DGVPara.Item("CPol", DGVParaPos).Value = sss(9) ''''Polarität
+            DGVPara.Item("Cmax", DGVParaPos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DGVParaPos).Value = sss(6) ''''Min
+            DGVPara.Item("CRate", DGVParaPos).Value = sss(10) ''''Halten
+            DGVPara.Item("CDLY", DGVParaPos).Value = sss(5) ''''Pre DLY
+            DGVPara.Item("CPinP", DGVParaPos).Value = ss(1)
+            DGVPara.Item("CPinM", DGVParaPos).Value = ss(2)
+            DGVPara.Item("CShort1", DGVParaPos).Value = ss(3)
+            DGVPara.Item("CDevia", DGVParaPos).Value = ss(4)
             TaktZ += 1
-            DGtotakt(TaktZ, DG1Pos, False)
+            DGtotakt(TaktZ, DGVParaPos, False)
         Next
     End Sub
 
@@ -435,26 +435,26 @@ Public Class FrZweiInEins
             i += 1
 
             DGVPara.RowCount += 1
-            DG1Pos = DGVPara.RowCount - 1
+            DGVParaPos = DGVPara.RowCount - 1
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
 
-            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("Cpara", DG1Pos).Value = sss(1) ''''Para
-            DGVPara.Item("CFreq", DG1Pos).Value = sss(2) ''''Freq
-            DGVPara.Item("CVolt", DG1Pos).Value = sss(3) ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(4) ''''Standard
-            DGVPara.Item("Cmax", DG1Pos).Value = sss(5) ''''Max
-            DGVPara.Item("Cmin", DG1Pos).Value = sss(6) ''''Min
-            DGVPara.Item("CRate", DG1Pos).Value = sss(7) ''''Halten
-            DGVPara.Item("CBias", DG1Pos).Value = sss(8) ''''Bias
-            DGVPara.Item("CDLY", DG1Pos).Value = sss(9) ''''Pre DLY
-            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
-            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
-            DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
+            DGVPara.Item("CPrim", DGVParaPos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("Cpara", DGVParaPos).Value = sss(1) ''''Para
+            DGVPara.Item("CFreq", DGVParaPos).Value = sss(2) ''''Freq
+            DGVPara.Item("CVolt", DGVParaPos).Value = sss(3) ''''Volt
+            DGVPara.Item("CStd", DGVParaPos).Value = sss(4) ''''Standard
+            DGVPara.Item("Cmax", DGVParaPos).Value = sss(5) ''''Max
+            DGVPara.Item("Cmin", DGVParaPos).Value = sss(6) ''''Min
+            DGVPara.Item("CRate", DGVParaPos).Value = sss(7) ''''Halten
+            DGVPara.Item("CBias", DGVParaPos).Value = sss(8) ''''Bias
+            DGVPara.Item("CDLY", DGVParaPos).Value = sss(9) ''''Pre DLY
+            DGVPara.Item("CPinP", DGVParaPos).Value = ss(1)
+            DGVPara.Item("CPinM", DGVParaPos).Value = ss(2)
+            DGVPara.Item("CShort1", DGVParaPos).Value = ss(3)
+            DGVPara.Item("CDevia", DGVParaPos).Value = ss(4)
             TaktZ += 1
-            DGtotakt(TaktZ, DG1Pos, False)
+            DGtotakt(TaktZ, DGVParaPos, False)
         Next
     End Sub
 
@@ -473,24 +473,24 @@ Public Class FrZweiInEins
             i += 1
             s(i) = s(i).Replace(vbCr, "")
             DGVPara.RowCount += 1
-            DG1Pos = DGVPara.RowCount - 1
+            DGVParaPos = DGVPara.RowCount - 1
             ss = s(i).Split(";"c)
             sss = ss(0).Split(","c)
-            DGVPara.Item("CPrim", DG1Pos).Value = sss(0) ''''Wind(SJ)
-            DGVPara.Item("Cpara", DG1Pos).Value = "RDC" ''''Para
-            DGVPara.Item("CFreq", DG1Pos).Value = "" ''''Freq
-            DGVPara.Item("CVolt", DG1Pos).Value = "" ''''Volt
-            DGVPara.Item("CStd", DG1Pos).Value = sss(1) ''''Standard
-            DGVPara.Item("Cmax", DG1Pos).Value = sss(2) ''''Max
-            DGVPara.Item("Cmin", DG1Pos).Value = sss(3) ''''Min
-            DGVPara.Item("CRate", DG1Pos).Value = sss(4) ''''Halten
-            DGVPara.Item("CDLY", DG1Pos).Value = sss(5) ''''Pre DLY
-            DGVPara.Item("CPinP", DG1Pos).Value = ss(1)
-            DGVPara.Item("CPinM", DG1Pos).Value = ss(2)
-            DGVPara.Item("CShort1", DG1Pos).Value = ss(3)
-            DGVPara.Item("CDevia", DG1Pos).Value = ss(4)
+            DGVPara.Item("CPrim", DGVParaPos).Value = sss(0) ''''Wind(SJ)
+            DGVPara.Item("Cpara", DGVParaPos).Value = "RDC" ''''Para
+            DGVPara.Item("CFreq", DGVParaPos).Value = "" ''''Freq
+            DGVPara.Item("CVolt", DGVParaPos).Value = "" ''''Volt
+            DGVPara.Item("CStd", DGVParaPos).Value = sss(1) ''''Standard
+            DGVPara.Item("Cmax", DGVParaPos).Value = sss(2) ''''Max
+            DGVPara.Item("Cmin", DGVParaPos).Value = sss(3) ''''Min
+            DGVPara.Item("CRate", DGVParaPos).Value = sss(4) ''''Halten
+            DGVPara.Item("CDLY", DGVParaPos).Value = sss(5) ''''Pre DLY
+            DGVPara.Item("CPinP", DGVParaPos).Value = ss(1)
+            DGVPara.Item("CPinM", DGVParaPos).Value = ss(2)
+            DGVPara.Item("CShort1", DGVParaPos).Value = ss(3)
+            DGVPara.Item("CDevia", DGVParaPos).Value = ss(4)
             TaktZ += 1
-            DGtotakt(TaktZ, DG1Pos, False)
+            DGtotakt(TaktZ, DGVParaPos, False)
 
         Next
 

@@ -10,7 +10,7 @@ Module MMMSerie
     Public Structure MMserie
         Dim Average As Integer
         Dim LimitLow As Single
-        Dim Limitheight As Single
+        Dim LimitHigh As Single
         Dim Limitstate As Boolean
         Dim Station As Integer
         Dim PulseWidth As Integer
