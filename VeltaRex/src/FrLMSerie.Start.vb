@@ -27,7 +27,7 @@ Partial Public Class FrLMSerie
     ''' </summary>
     Public Sub LadeAusgewählteSprache()
 
-        'es wird die gewählte Sprache in den Ciltureinfo geladen.
+        'es wird die gewählte Sprache in die CultureInfo geladen.
         Dim culture As New Globalization.CultureInfo(My.Settings.Sprache)
         System.Threading.Thread.CurrentThread.CurrentUICulture = culture
     End Sub

@@ -35,42 +35,15 @@ Partial Public Class FrLMSerie
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents CB2disp As System.Windows.Forms.ComboBox
 
-    ''' <summary>
-    ''' Starts as Nothing, as every String field does until assigned. Calling a String method on it
-    ''' before the first assignment throws NullReferenceException.
-    ''' </summary>
     Private SendString As String
-    ''' <summary>
-    ''' Starts at 0 with each new form instance. Incrementing past 2147483647 raises
-    ''' OverflowException unless integer overflow checks are turned off for the project.
-    ''' </summary>
     Private LaufNr As Integer
-    ''' <summary>
-    ''' False when the form is created. It stays at whatever value the last assignment gave it, so a
-    ''' run that ends through an exception leaves it set unless the code resets it.
-    ''' </summary>
     Private Gestartet As Boolean
-    ''' <summary>
-    ''' False when the form is created, and changed only by assignments in the form's own code.
-    ''' </summary>
     Private NichtReag As Boolean
 
-    ''' <summary>
-    ''' Nothing until first assigned, like the String field after it. Both keep their last value
-    ''' across runs within the same form instance.
-    ''' </summary>
     Private Level As String
     Private Funkt As String
 
     Private ZZ As Integer
-    ''' <summary>
-    ''' False when the form is created. Because Windows Forms timer and control events all run on
-    ''' the UI thread, a value set by one handler is seen by the next handler that runs without any
-    ''' locking.
-    ''' </summary>
     Private abbruch As Boolean
-    ''' <summary>
-    ''' Nothing until first assigned. Any path built from it before then yields no usable file name.
-    ''' </summary>
     Private timefile As String
 End Class

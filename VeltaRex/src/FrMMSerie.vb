@@ -15,23 +15,9 @@ Partial Public Class FrMMSerie
     Private components As System.ComponentModel.IContainer
 
 
-    ''' <summary>
-    ''' In a class body, Dim declares a Private field. These fields are shared by every handler in
-    ''' the form, including the serial port handlers that run on other threads.
-    ''' </summary>
     Dim SendString As String
-    ''' <summary>
-    ''' An Integer field starts at 0 until code assigns it.
-    ''' </summary>
     Dim Laufnr As Integer
-    ''' <summary>
-    ''' A Boolean field starts as False, so the form opens in the not-set state.
-    ''' </summary>
     Dim gestartet As Boolean
-    ''' <summary>
-    ''' A String field starts as Nothing, not as an empty string. Code that reads it before
-    ''' assigning must allow for Nothing.
-    ''' </summary>
     Dim Folder As String
     Dim ZZ As Integer
 End Class
