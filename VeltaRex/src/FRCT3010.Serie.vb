@@ -114,7 +114,7 @@ Partial Public Class FRCT3010
         Adresse = Adresszeiger
         ' This byte gives the number of sides. A value of 4 switches to the four-grid layout, and
         ' it also sets how many grids are filled below.
-        AnzahlSeiten = cf(Adresszeiger + 1) ' Anzahl Seiten
+        AnzahlSeiten = cf(Adresszeiger + 1)
         Dim Grid As DataGridView
         AktTaktNr = 1
         A.OverallPassFail = 1
